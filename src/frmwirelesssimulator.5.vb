@@ -30,8 +30,8 @@ Partial Public Class frmwirelesssimulator
         End If
         strtext = e.Node.Text
         ' Both texts are trimmed so that padded node labels still equal the literals below.
-        strtext = Trim(strtext)
-        parenttext = Trim(parenttext)
+        strtext = Strings.Trim(strtext)
+        parenttext = Strings.Trim(parenttext)
         ' "Summary", "Multicast", "Ports" and "Country" occur in more than one section, so they
         ' are told apart by lbldisplay.Text. The display procedures keep that label set to the
         ' current section.

@@ -3,7 +3,7 @@ Imports System.Runtime.InteropServices.Marshal
 Imports System.Data.OleDb
 Imports System.Drawing.Printing
 
-Module modcon
+Public Module modcon
 
 
     Public con As System.Data.OleDb.OleDbConnection
