@@ -76,7 +76,7 @@ Partial Public Class frmwirelesssimulator
         Me.Close()
     End Sub
 
-    Private Sub frmwirelesssimulator_FormClosing(sender As System.Object, e As System.Windows.Forms.FormClosingEventArgs)
+    Private Sub frmwirelesssimulator_FormClosing(sender As System.Object, e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         Dim blncancel As Boolean = e.Cancel
         Select Case e.CloseReason
             Case CloseReason.UserClosing

@@ -41,7 +41,7 @@ Partial Public Class frmwirelesssimulator
     ''' Buttons are set before any panel is shown. All panels are hidden first, so the monitor panel
     ''' is the only one visible when the form opens.
     ''' </summary>
-    Private Sub frmwirelesssimulator_Load(sender As Object, e As EventArgs)
+    Private Sub frmwirelesssimulator_Load(sender As Object, e As EventArgs) Handles Me.Load
         '/ Form load
         procto_endisbuttons()
         procto_vis_inviscontrols()
@@ -190,8 +190,8 @@ Partial Public Class frmwirelesssimulator
         ' is the right arrow used on parent nodes, and index 2 is the down arrow. Both files must
         ' sit in the application folder, otherwise Image.FromFile throws FileNotFoundException and
         ' the menu is not built.
-        ilist.Images.Add(Image.FromFile(My.Application.Info.DirectoryPath + "\img_rightarrow.jpg"))
-        ilist.Images.Add(Image.FromFile(My.Application.Info.DirectoryPath + "\img_downarrow.jpg"))
+        ilist.Images.Add(Image.FromFile(Path.Combine(My.Application.Info.DirectoryPath, "img_rightarrow.jpg")))
+        ilist.Images.Add(Image.FromFile(Path.Combine(My.Application.Info.DirectoryPath, "img_downarrow.jpg")))
         treDevices.ImageList = ilist
 
         ' Nodes that set no index of their own use index 0, the blank image.

@@ -1,0 +1,73 @@
+Imports System.Reflection
+
+''' <summary>
+''' Drives the real form as a user would: shows it, clicks tree nodes and answers the message
+''' boxes that a click raises.
+''' </summary>
+Public Module Ui
+
+    ''' <summary>Creates and shows the simulator for the question that TestDb.OpenQuestion opened.</summary>
+    Public Function Open() As frmwirelesssimulator
+        Dim frm As New frmwirelesssimulator
+        frm.Show()
+        Application.DoEvents()
+        Return frm
+    End Function
+
+    ''' <summary>
+    ''' Runs the action; each message box it raises is noted and answered with the given result.
+    ''' Returns the texts of those message boxes in order.
+    ''' </summary>
+    Public Function Answering(ByVal answer As DialogResult, ByVal action As Action) As List(Of String)
+        Dim seen As New List(Of String)
+        Dim timer As New Timer With {.Interval = 30}
+        AddHandler timer.Tick,
+            Sub()
+                For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
+                    If f.Modal AndAlso f.DialogResult = DialogResult.None Then
+                        seen.Add(MessageText(f))
+                        f.DialogResult = answer
+                    End If
+                Next
+            End Sub
+        timer.Start()
+        Try
+            action()
+            Application.DoEvents()
+        Finally
+            timer.Stop()
+            timer.Dispose()
+        End Try
+        Return seen
+    End Function
+
+    Public Function Messages(ByVal action As Action) As List(Of String)
+        Return Answering(DialogResult.OK, action)
+    End Function
+
+    ' Mono draws a message box's text itself and keeps it in a private field.
+    Private Function MessageText(ByVal box As Form) As String
+        Dim field As FieldInfo = box.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
+        Return If(field Is Nothing, box.Text, CStr(field.GetValue(box)))
+    End Function
+
+    ''' <summary>Finds a tree node by its path of texts and raises the click a user makes on it.</summary>
+    Public Function ClickNode(ByVal frm As frmwirelesssimulator, ByVal ParamArray path() As String) As TreeNode
+        Dim nodes As TreeNodeCollection = frm.treDevices.Nodes
+        Dim node As TreeNode = Nothing
+        For Each text As String In path
+            node = nodes.Cast(Of TreeNode).First(Function(n) n.Text.Trim() = text)
+            nodes = node.Nodes
+        Next
+        Dim raise As MethodInfo = GetType(TreeView).GetMethod("OnNodeMouseClick", BindingFlags.NonPublic Or BindingFlags.Instance)
+        raise.Invoke(frm.treDevices, {New TreeNodeMouseClickEventArgs(node, MouseButtons.Left, 1, 0, 0)})
+        Application.DoEvents()
+        Return node
+    End Function
+
+    ''' <summary>The content page now shown in the content host.</summary>
+    Public Function Page(ByVal frm As frmwirelesssimulator) As Control
+        Return frm.panelnav5.Controls.Cast(Of Control).First(Function(c) c.Visible)
+    End Function
+
+End Module
