@@ -1533,7 +1533,7 @@ Partial Class frmwirelesssimulator
         '
         'butgo
         '
-        Me.butgo.Location = New System.Drawing.Point(420, 12)
+        Me.butgo.Location = New System.Drawing.Point(670, 5)
         Me.butgo.Name = "butgo"
         Me.butgo.Size = New System.Drawing.Size(90, 27)
         Me.butgo.Text = "Go"
@@ -1541,7 +1541,7 @@ Partial Class frmwirelesssimulator
         'cbowlans
         '
         Me.cbowlans.Items.AddRange(New Object() {"Create New", "Disable Selected", "Enable Selected", "Remove Selected"})
-        Me.cbowlans.Location = New System.Drawing.Point(250, 172)
+        Me.cbowlans.Location = New System.Drawing.Point(480, 7)
         Me.cbowlans.Name = "cbowlans"
         Me.cbowlans.Size = New System.Drawing.Size(180, 22)
         Me.cbowlans.Text = "Create New"
@@ -1549,28 +1549,28 @@ Partial Class frmwirelesssimulator
         'LinkLabel2
         '
         Me.LinkLabel2.AutoSize = True
-        Me.LinkLabel2.Location = New System.Drawing.Point(20, 144)
+        Me.LinkLabel2.Location = New System.Drawing.Point(10, 10)
         Me.LinkLabel2.Name = "LinkLabel2"
         Me.LinkLabel2.Text = "[Clear Filter]"
         '
         'LinkLabel1
         '
         Me.LinkLabel1.AutoSize = True
-        Me.LinkLabel1.Location = New System.Drawing.Point(20, 116)
+        Me.LinkLabel1.Location = New System.Drawing.Point(110, 10)
         Me.LinkLabel1.Name = "LinkLabel1"
         Me.LinkLabel1.Text = "[Change Filter]"
         '
         'Label9
         '
         Me.Label9.AutoSize = True
-        Me.Label9.Location = New System.Drawing.Point(20, 88)
+        Me.Label9.Location = New System.Drawing.Point(230, 10)
         Me.Label9.Name = "Label9"
         Me.Label9.Text = "Current Filter:"
         '
         'lblcurfilter
         '
         Me.lblcurfilter.AutoSize = True
-        Me.lblcurfilter.Location = New System.Drawing.Point(20, 60)
+        Me.lblcurfilter.Location = New System.Drawing.Point(330, 10)
         Me.lblcurfilter.Name = "lblcurfilter"
         Me.lblcurfilter.Text = "None"
         '
@@ -1715,91 +1715,91 @@ Partial Class frmwirelesssimulator
         'chkvlanfeature
         '
         Me.chkvlanfeature.AutoSize = True
-        Me.chkvlanfeature.Location = New System.Drawing.Point(250, 536)
+        Me.chkvlanfeature.Location = New System.Drawing.Point(250, 253)
         Me.chkvlanfeature.Name = "chkvlanfeature"
         Me.chkvlanfeature.Text = "Enabled"
         '
         'chkbroadcastssid
         '
         Me.chkbroadcastssid.AutoSize = True
-        Me.chkbroadcastssid.Location = New System.Drawing.Point(250, 508)
+        Me.chkbroadcastssid.Location = New System.Drawing.Point(250, 281)
         Me.chkbroadcastssid.Name = "chkbroadcastssid"
         Me.chkbroadcastssid.Text = "Enabled"
         '
         'Label31
         '
         Me.Label31.AutoSize = True
-        Me.Label31.Location = New System.Drawing.Point(20, 480)
+        Me.Label31.Location = New System.Drawing.Point(20, 284)
         Me.Label31.Name = "Label31"
         Me.Label31.Text = "Broadcast SSID"
         '
         'Label30
         '
         Me.Label30.AutoSize = True
-        Me.Label30.Location = New System.Drawing.Point(20, 452)
+        Me.Label30.Location = New System.Drawing.Point(20, 256)
         Me.Label30.Name = "Label30"
         Me.Label30.Text = "Multicast Vlan Feature"
         '
         'cbointerfacegroup
         '
         Me.cbointerfacegroup.Items.AddRange(New Object() {"Management"})
-        Me.cbointerfacegroup.Location = New System.Drawing.Point(250, 424)
+        Me.cbointerfacegroup.Location = New System.Drawing.Point(250, 225)
         Me.cbointerfacegroup.Name = "cbointerfacegroup"
         Me.cbointerfacegroup.Size = New System.Drawing.Size(180, 22)
         '
         'Label29
         '
         Me.Label29.AutoSize = True
-        Me.Label29.Location = New System.Drawing.Point(20, 396)
+        Me.Label29.Location = New System.Drawing.Point(20, 228)
         Me.Label29.Name = "Label29"
         Me.Label29.Text = "Interface"
         '
         'cboradiopolicy
         '
         Me.cboradiopolicy.Items.AddRange(New Object() {"All", "802.11a only", "802.11b only", "802.11g only", "802.11b/g only", "802.11a/g only"})
-        Me.cboradiopolicy.Location = New System.Drawing.Point(250, 368)
+        Me.cboradiopolicy.Location = New System.Drawing.Point(250, 197)
         Me.cboradiopolicy.Name = "cboradiopolicy"
         Me.cboradiopolicy.Size = New System.Drawing.Size(180, 22)
         '
         'Label28
         '
         Me.Label28.AutoSize = True
-        Me.Label28.Location = New System.Drawing.Point(20, 340)
+        Me.Label28.Location = New System.Drawing.Point(20, 200)
         Me.Label28.Name = "Label28"
         Me.Label28.Text = "Radio Policy"
         '
         'Label27
         '
         Me.Label27.AutoSize = True
-        Me.Label27.Location = New System.Drawing.Point(20, 312)
+        Me.Label27.Location = New System.Drawing.Point(250, 169)
         Me.Label27.Name = "Label27"
-        Me.Label27.Text = "[WPA2][Auth(802.1X)] (security-policy value line)"
+        Me.Label27.Text = "[WPA2][Auth(802.1X)]"
         '
         'chkwlanstatus
         '
         Me.chkwlanstatus.AutoSize = True
-        Me.chkwlanstatus.Location = New System.Drawing.Point(250, 284)
+        Me.chkwlanstatus.Location = New System.Drawing.Point(250, 141)
         Me.chkwlanstatus.Name = "chkwlanstatus"
         Me.chkwlanstatus.Text = "Enabled"
         '
         'lblssid
         '
         Me.lblssid.AutoSize = True
-        Me.lblssid.Location = New System.Drawing.Point(20, 256)
+        Me.lblssid.Location = New System.Drawing.Point(250, 113)
         Me.lblssid.Name = "lblssid"
         Me.lblssid.Text = ""
         '
         'lblwlantype1
         '
         Me.lblwlantype1.AutoSize = True
-        Me.lblwlantype1.Location = New System.Drawing.Point(20, 228)
+        Me.lblwlantype1.Location = New System.Drawing.Point(250, 85)
         Me.lblwlantype1.Name = "lblwlantype1"
         Me.lblwlantype1.Text = ""
         '
         'lblwlanprofname
         '
         Me.lblwlanprofname.AutoSize = True
-        Me.lblwlanprofname.Location = New System.Drawing.Point(20, 200)
+        Me.lblwlanprofname.Location = New System.Drawing.Point(250, 57)
         Me.lblwlanprofname.Name = "lblwlanprofname"
         Me.lblwlanprofname.Text = ""
         '
@@ -1919,14 +1919,14 @@ Partial Class frmwirelesssimulator
         '
         'txtpskformat
         '
-        Me.txtpskformat.Location = New System.Drawing.Point(250, 368)
+        Me.txtpskformat.Location = New System.Drawing.Point(250, 340)
         Me.txtpskformat.Name = "txtpskformat"
         Me.txtpskformat.Size = New System.Drawing.Size(180, 22)
         '
         'Label24
         '
         Me.Label24.AutoSize = True
-        Me.Label24.Location = New System.Drawing.Point(20, 340)
+        Me.Label24.Location = New System.Drawing.Point(20, 312)
         Me.Label24.Name = "Label24"
         Me.Label24.Text = "Layer 2 Security"
         '
@@ -1940,7 +1940,7 @@ Partial Class frmwirelesssimulator
         'cbolayer2security
         '
         Me.cbolayer2security.Items.AddRange(New Object() {"None", "WPA+WPA2"})
-        Me.cbolayer2security.Location = New System.Drawing.Point(250, 312)
+        Me.cbolayer2security.Location = New System.Drawing.Point(250, 309)
         Me.cbolayer2security.Name = "cbolayer2security"
         Me.cbolayer2security.Size = New System.Drawing.Size(180, 22)
         '
@@ -2038,70 +2038,70 @@ Partial Class frmwirelesssimulator
         'cbolayer3sec
         '
         Me.cbolayer3sec.Items.AddRange(New Object() {"None", "VPN Pass-Through"})
-        Me.cbolayer3sec.Location = New System.Drawing.Point(250, 228)
+        Me.cbolayer3sec.Location = New System.Drawing.Point(250, 225)
         Me.cbolayer3sec.Name = "cbolayer3sec"
         Me.cbolayer3sec.Size = New System.Drawing.Size(180, 22)
         '
         'lbllayer3sec
         '
         Me.lbllayer3sec.AutoSize = True
-        Me.lbllayer3sec.Location = New System.Drawing.Point(20, 200)
+        Me.lbllayer3sec.Location = New System.Drawing.Point(20, 228)
         Me.lbllayer3sec.Name = "lbllayer3sec"
         Me.lbllayer3sec.Text = "Layer 3 Security"
         '
         'rdolayer3authentication
         '
         Me.rdolayer3authentication.AutoSize = True
-        Me.rdolayer3authentication.Location = New System.Drawing.Point(250, 172)
+        Me.rdolayer3authentication.Location = New System.Drawing.Point(250, 200)
         Me.rdolayer3authentication.Name = "rdolayer3authentication"
         Me.rdolayer3authentication.Text = "Authentication"
         '
         'chkoverrideglobalconfig
         '
         Me.chkoverrideglobalconfig.AutoSize = True
-        Me.chkoverrideglobalconfig.Location = New System.Drawing.Point(250, 141)
+        Me.chkoverrideglobalconfig.Location = New System.Drawing.Point(250, 169)
         Me.chkoverrideglobalconfig.Name = "chkoverrideglobalconfig"
         Me.chkoverrideglobalconfig.Text = "Enable"
         '
         'lbloverrideglobalconfig
         '
         Me.lbloverrideglobalconfig.AutoSize = True
-        Me.lbloverrideglobalconfig.Location = New System.Drawing.Point(20, 144)
+        Me.lbloverrideglobalconfig.Location = New System.Drawing.Point(20, 172)
         Me.lbloverrideglobalconfig.Name = "lbloverrideglobalconfig"
         Me.lbloverrideglobalconfig.Text = "Over-ride Global Config"
         '
         'cbopreauthacl
         '
         Me.cbopreauthacl.Items.AddRange(New Object() {"none"})
-        Me.cbopreauthacl.Location = New System.Drawing.Point(250, 113)
+        Me.cbopreauthacl.Location = New System.Drawing.Point(250, 141)
         Me.cbopreauthacl.Name = "cbopreauthacl"
         Me.cbopreauthacl.Size = New System.Drawing.Size(180, 22)
         '
         'lblpreauthacl
         '
         Me.lblpreauthacl.AutoSize = True
-        Me.lblpreauthacl.Location = New System.Drawing.Point(20, 116)
+        Me.lblpreauthacl.Location = New System.Drawing.Point(20, 144)
         Me.lblpreauthacl.Name = "lblpreauthacl"
         Me.lblpreauthacl.Text = "Preauthentication ACL"
         '
         'rdosplashwebreq
         '
         Me.rdosplashwebreq.AutoSize = True
-        Me.rdosplashwebreq.Location = New System.Drawing.Point(250, 88)
+        Me.rdosplashwebreq.Location = New System.Drawing.Point(250, 116)
         Me.rdosplashwebreq.Name = "rdosplashwebreq"
         Me.rdosplashwebreq.Text = "Splash Page Web Redirect"
         '
         'rdoconditionalwebreq
         '
         Me.rdoconditionalwebreq.AutoSize = True
-        Me.rdoconditionalwebreq.Location = New System.Drawing.Point(250, 60)
+        Me.rdoconditionalwebreq.Location = New System.Drawing.Point(250, 88)
         Me.rdoconditionalwebreq.Name = "rdoconditionalwebreq"
         Me.rdoconditionalwebreq.Text = "Conditional Web Redirect"
         '
         'rdolayer3passthrough
         '
         Me.rdolayer3passthrough.AutoSize = True
-        Me.rdolayer3passthrough.Location = New System.Drawing.Point(250, 197)
+        Me.rdolayer3passthrough.Location = New System.Drawing.Point(250, 60)
         Me.rdolayer3passthrough.Name = "rdolayer3passthrough"
         Me.rdolayer3passthrough.Text = "Passthrough"
         '
@@ -2290,56 +2290,56 @@ Partial Class frmwirelesssimulator
         'chkapcac
         '
         Me.chkapcac.AutoSize = True
-        Me.chkapcac.Location = New System.Drawing.Point(250, 169)
+        Me.chkapcac.Location = New System.Drawing.Point(250, 141)
         Me.chkapcac.Name = "chkapcac"
         Me.chkapcac.Text = "Enabled"
         '
         'chkclientcac
         '
         Me.chkclientcac.AutoSize = True
-        Me.chkclientcac.Location = New System.Drawing.Point(250, 197)
+        Me.chkclientcac.Location = New System.Drawing.Point(250, 169)
         Me.chkclientcac.Name = "chkclientcac"
         Me.chkclientcac.Text = "Enabled"
         '
         'lblclientcac
         '
         Me.lblclientcac.AutoSize = True
-        Me.lblclientcac.Location = New System.Drawing.Point(20, 200)
+        Me.lblclientcac.Location = New System.Drawing.Point(20, 172)
         Me.lblclientcac.Name = "lblclientcac"
         Me.lblclientcac.Text = "7920 Client CAC"
         '
         'lblapcac
         '
         Me.lblapcac.AutoSize = True
-        Me.lblapcac.Location = New System.Drawing.Point(20, 172)
+        Me.lblapcac.Location = New System.Drawing.Point(20, 144)
         Me.lblapcac.Name = "lblapcac"
         Me.lblapcac.Text = "7920 AP CAC"
         '
         'cbowmmpolicy
         '
         Me.cbowmmpolicy.Items.AddRange(New Object() {"Allowed", "Disabled", "Required"})
-        Me.cbowmmpolicy.Location = New System.Drawing.Point(250, 141)
+        Me.cbowmmpolicy.Location = New System.Drawing.Point(250, 113)
         Me.cbowmmpolicy.Name = "cbowmmpolicy"
         Me.cbowmmpolicy.Size = New System.Drawing.Size(180, 22)
         '
         'lblwmmpolicy
         '
         Me.lblwmmpolicy.AutoSize = True
-        Me.lblwmmpolicy.Location = New System.Drawing.Point(20, 144)
+        Me.lblwmmpolicy.Location = New System.Drawing.Point(20, 116)
         Me.lblwmmpolicy.Name = "lblwmmpolicy"
         Me.lblwmmpolicy.Text = "WMM Policy"
         '
         'Label25
         '
         Me.Label25.AutoSize = True
-        Me.Label25.Location = New System.Drawing.Point(20, 116)
+        Me.Label25.Location = New System.Drawing.Point(20, 88)
         Me.Label25.Name = "Label25"
         Me.Label25.Text = "WMM"
         '
         'cboqos
         '
         Me.cboqos.Items.AddRange(New Object() {"Silver (best effort)", "Gold (video)", "Platinum (voice)", "Bronze (background)"})
-        Me.cboqos.Location = New System.Drawing.Point(250, 88)
+        Me.cboqos.Location = New System.Drawing.Point(250, 57)
         Me.cboqos.Name = "cboqos"
         Me.cboqos.Size = New System.Drawing.Size(180, 22)
         '
@@ -2385,41 +2385,41 @@ Partial Class frmwirelesssimulator
         'Label36
         '
         Me.Label36.AutoSize = True
-        Me.Label36.Location = New System.Drawing.Point(20, 704)
+        Me.Label36.Location = New System.Drawing.Point(20, 396)
         Me.Label36.Name = "Label36"
         Me.Label36.Text = "Allow AAA Override"
         '
         'CheckBox8
         '
         Me.CheckBox8.AutoSize = True
-        Me.CheckBox8.Location = New System.Drawing.Point(250, 676)
+        Me.CheckBox8.Location = New System.Drawing.Point(250, 393)
         Me.CheckBox8.Name = "CheckBox8"
         Me.CheckBox8.Text = "Enabled"
         '
         'CheckBox1
         '
         Me.CheckBox1.AutoSize = True
-        Me.CheckBox1.Location = New System.Drawing.Point(250, 648)
+        Me.CheckBox1.Location = New System.Drawing.Point(250, 365)
         Me.CheckBox1.Name = "CheckBox1"
         Me.CheckBox1.Text = "Enabled"
         '
         'Label37
         '
         Me.Label37.AutoSize = True
-        Me.Label37.Location = New System.Drawing.Point(20, 620)
+        Me.Label37.Location = New System.Drawing.Point(20, 368)
         Me.Label37.Name = "Label37"
         Me.Label37.Text = "Coverage Hole Detection"
         '
         'Label38
         '
         Me.Label38.AutoSize = True
-        Me.Label38.Location = New System.Drawing.Point(20, 592)
+        Me.Label38.Location = New System.Drawing.Point(20, 340)
         Me.Label38.Name = "Label38"
         Me.Label38.Text = "Maximum Allowed Clients"
         '
         'txtwlanmaxallowedclients
         '
-        Me.txtwlanmaxallowedclients.Location = New System.Drawing.Point(250, 564)
+        Me.txtwlanmaxallowedclients.Location = New System.Drawing.Point(250, 337)
         Me.txtwlanmaxallowedclients.Name = "txtwlanmaxallowedclients"
         Me.txtwlanmaxallowedclients.Size = New System.Drawing.Size(180, 22)
         Me.txtwlanmaxallowedclients.Text = "0"
@@ -2427,34 +2427,34 @@ Partial Class frmwirelesssimulator
         'CheckBox2
         '
         Me.CheckBox2.AutoSize = True
-        Me.CheckBox2.Location = New System.Drawing.Point(250, 536)
+        Me.CheckBox2.Location = New System.Drawing.Point(250, 309)
         Me.CheckBox2.Name = "CheckBox2"
         Me.CheckBox2.Text = "Enabled"
         '
         'Label39
         '
         Me.Label39.AutoSize = True
-        Me.Label39.Location = New System.Drawing.Point(20, 508)
+        Me.Label39.Location = New System.Drawing.Point(20, 312)
         Me.Label39.Name = "Label39"
         Me.Label39.Text = "Aironet IE"
         '
         'lblwlanensessiontimeout
         '
         Me.lblwlanensessiontimeout.AutoSize = True
-        Me.lblwlanensessiontimeout.Location = New System.Drawing.Point(20, 480)
+        Me.lblwlanensessiontimeout.Location = New System.Drawing.Point(20, 284)
         Me.lblwlanensessiontimeout.Name = "lblwlanensessiontimeout"
         Me.lblwlanensessiontimeout.Text = "Enable Session Timeout"
         '
         'Label41
         '
         Me.Label41.AutoSize = True
-        Me.Label41.Location = New System.Drawing.Point(20, 452)
+        Me.Label41.Location = New System.Drawing.Point(20, 256)
         Me.Label41.Name = "Label41"
         Me.Label41.Text = "Diagnostic Channel"
         '
         'txtwlanensessiontimeout
         '
-        Me.txtwlanensessiontimeout.Location = New System.Drawing.Point(250, 477)
+        Me.txtwlanensessiontimeout.Location = New System.Drawing.Point(250, 225)
         Me.txtwlanensessiontimeout.Name = "txtwlanensessiontimeout"
         Me.txtwlanensessiontimeout.Size = New System.Drawing.Size(180, 22)
         Me.txtwlanensessiontimeout.Visible = False
@@ -2462,28 +2462,28 @@ Partial Class frmwirelesssimulator
         '
         'TextBox8
         '
-        Me.TextBox8.Location = New System.Drawing.Point(250, 424)
+        Me.TextBox8.Location = New System.Drawing.Point(250, 113)
         Me.TextBox8.Name = "TextBox8"
         Me.TextBox8.Size = New System.Drawing.Size(180, 22)
         '
         'chkwlanensessiontimeout
         '
         Me.chkwlanensessiontimeout.AutoSize = True
-        Me.chkwlanensessiontimeout.Location = New System.Drawing.Point(250, 365)
+        Me.chkwlanensessiontimeout.Location = New System.Drawing.Point(250, 281)
         Me.chkwlanensessiontimeout.Name = "chkwlanensessiontimeout"
         Me.chkwlanensessiontimeout.Text = ""
         '
         'CheckBox7
         '
         Me.CheckBox7.AutoSize = True
-        Me.CheckBox7.Location = New System.Drawing.Point(250, 396)
+        Me.CheckBox7.Location = New System.Drawing.Point(250, 197)
         Me.CheckBox7.Name = "CheckBox7"
         Me.CheckBox7.Text = "Enabled"
         '
         'lblwlanensessiontimeoutsec
         '
         Me.lblwlanensessiontimeoutsec.AutoSize = True
-        Me.lblwlanensessiontimeoutsec.Location = New System.Drawing.Point(20, 368)
+        Me.lblwlanensessiontimeoutsec.Location = New System.Drawing.Point(20, 228)
         Me.lblwlanensessiontimeoutsec.Name = "lblwlanensessiontimeoutsec"
         Me.lblwlanensessiontimeoutsec.Visible = False
         Me.lblwlanensessiontimeoutsec.Text = "Session Timeout (secs)"
@@ -2491,68 +2491,68 @@ Partial Class frmwirelesssimulator
         'Label43
         '
         Me.Label43.AutoSize = True
-        Me.Label43.Location = New System.Drawing.Point(20, 340)
+        Me.Label43.Location = New System.Drawing.Point(20, 200)
         Me.Label43.Name = "Label43"
         Me.Label43.Text = "Client Exclusion"
         '
         'CheckBox4
         '
         Me.CheckBox4.AutoSize = True
-        Me.CheckBox4.Location = New System.Drawing.Point(250, 312)
+        Me.CheckBox4.Location = New System.Drawing.Point(250, 253)
         Me.CheckBox4.Name = "CheckBox4"
         Me.CheckBox4.Text = "Enabled"
         '
         'ComboBox2
         '
-        Me.ComboBox2.Location = New System.Drawing.Point(250, 284)
+        Me.ComboBox2.Location = New System.Drawing.Point(250, 169)
         Me.ComboBox2.Name = "ComboBox2"
         Me.ComboBox2.Size = New System.Drawing.Size(180, 22)
         '
         'Label44
         '
         Me.Label44.AutoSize = True
-        Me.Label44.Location = New System.Drawing.Point(20, 256)
+        Me.Label44.Location = New System.Drawing.Point(20, 172)
         Me.Label44.Name = "Label44"
         Me.Label44.Text = "Override Interface ACL"
         '
         'Label45
         '
         Me.Label45.AutoSize = True
-        Me.Label45.Location = New System.Drawing.Point(20, 228)
+        Me.Label45.Location = New System.Drawing.Point(20, 144)
         Me.Label45.Name = "Label45"
         Me.Label45.Text = "P2P Blocking Action"
         '
         'Label46
         '
         Me.Label46.AutoSize = True
-        Me.Label46.Location = New System.Drawing.Point(20, 200)
+        Me.Label46.Location = New System.Drawing.Point(20, 116)
         Me.Label46.Name = "Label46"
         Me.Label46.Text = "Timeout Value (secs)"
         '
         'ComboBox1
         '
-        Me.ComboBox1.Location = New System.Drawing.Point(250, 172)
+        Me.ComboBox1.Location = New System.Drawing.Point(250, 141)
         Me.ComboBox1.Name = "ComboBox1"
         Me.ComboBox1.Size = New System.Drawing.Size(180, 22)
         '
         'CheckBox5
         '
         Me.CheckBox5.AutoSize = True
-        Me.CheckBox5.Location = New System.Drawing.Point(250, 144)
+        Me.CheckBox5.Location = New System.Drawing.Point(250, 85)
         Me.CheckBox5.Name = "CheckBox5"
         Me.CheckBox5.Text = "Enabled"
         '
         'Label47
         '
         Me.Label47.AutoSize = True
-        Me.Label47.Location = New System.Drawing.Point(20, 116)
+        Me.Label47.Location = New System.Drawing.Point(20, 88)
         Me.Label47.Name = "Label47"
         Me.Label47.Text = "Static IP Tunneling"
         '
         'CheckBox6
         '
         Me.CheckBox6.AutoSize = True
-        Me.CheckBox6.Location = New System.Drawing.Point(250, 88)
+        Me.CheckBox6.Location = New System.Drawing.Point(250, 57)
         Me.CheckBox6.Name = "CheckBox6"
         Me.CheckBox6.Text = "Enabled"
         '

@@ -32,6 +32,19 @@ Public Module TestDb
         procto_accdatabase()
     End Sub
 
+    ''' <summary>A question's row in tbl_wirelesscontroller_qusans, unanswered.</summary>
+    Public Function Question(ByVal qid As Integer, ByVal tblname As String, ByVal fieldtype As String) As String
+        Return String.Format("insert into tbl_wirelesscontroller_qusans(qid,tblname,fieldtype,userans,corans) values({0},'{1}','{2}','UA','')", qid, tblname, fieldtype)
+    End Function
+
+    ''' <summary>The WLAN that an enable/disable or remove question starts with.</summary>
+    Public Function MyWlan(ByVal qid As Integer) As String
+        Return "insert into tbl_wlans(wlantype,wlanprofname,wlanSSID,wlanid,wlanstatus,radiopolicy,interfacegroup,mcastvlanfeature,broadcastssid," &
+            "layer2security,macfiltering,wpapolicy,wpa2policy,wpa2encryption,authkeymgmt,pskformat,pskvalue,qosvalue,WMMpolicy,apcac,clientcac," &
+            "maxallowclient,qid,userstatus,AnsCor) values('WLAN','MyWLAN','CCNA',1,0,'All','Management',0,1,'WPA+WPA2',0,0,1,'AES','802.1x','ASCII'," &
+            "'NA','Silver (best effort)','Allowed',0,0,0," & qid & ",1,0)"
+    End Function
+
     ''' <summary>The first column of the first row a query gives, read apart from the form.</summary>
     Public Function Scalar(ByVal sql As String) As Object
         Using cn As New SqliteConnection("Data Source=" & Path.Combine(gstrpath, "CCST-Networking.mdb") & ";Version=3")

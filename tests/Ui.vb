@@ -65,6 +65,20 @@ Public Module Ui
         Return node
     End Function
 
+    ''' <summary>Clicks a grid cell's content, as a user clicks a link in the grid.</summary>
+    Public Sub ClickCell(ByVal grid As DataGridView, ByVal column As Integer, ByVal row As Integer)
+        grid.CurrentCell = grid.Rows(row).Cells(column)
+        Dim args As New DataGridViewCellEventArgs(column, row)
+        GetType(DataGridView).GetMethod("OnCellClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(grid, {args})
+        GetType(DataGridView).GetMethod("OnCellContentClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(grid, {args})
+        Application.DoEvents()
+    End Sub
+
+    ''' <summary>The values of one column of a grid, top to bottom.</summary>
+    Public Function Column(ByVal grid As DataGridView, ByVal index As Integer) As String()
+        Return grid.Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells(index).Value)).ToArray()
+    End Function
+
     ''' <summary>The content page now shown in the content host.</summary>
     Public Function Page(ByVal frm As frmwirelesssimulator) As Control
         Return frm.panelnav5.Controls.Cast(Of Control).First(Function(c) c.Visible)
