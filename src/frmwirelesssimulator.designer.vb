@@ -3112,7 +3112,7 @@ Partial Class frmwirelesssimulator
         'cboqosprotocol
         '
         Me.cboqosprotocol.Items.AddRange(New Object() {"None", "802.1p"})
-        Me.cboqosprotocol.Location = New System.Drawing.Point(250, 339)
+        Me.cboqosprotocol.Location = New System.Drawing.Point(250, 311)
         Me.cboqosprotocol.Name = "cboqosprotocol"
         Me.cboqosprotocol.Size = New System.Drawing.Size(180, 22)
         '
@@ -3125,35 +3125,35 @@ Partial Class frmwirelesssimulator
         'lblqosprotocol
         '
         Me.lblqosprotocol.AutoSize = True
-        Me.lblqosprotocol.Location = New System.Drawing.Point(20, 342)
+        Me.lblqosprotocol.Location = New System.Drawing.Point(20, 314)
         Me.lblqosprotocol.Name = "lblqosprotocol"
         Me.lblqosprotocol.Text = "Protocol Type"
         '
         'lblqosdescp
         '
         Me.lblqosdescp.AutoSize = True
-        Me.lblqosdescp.Location = New System.Drawing.Point(20, 314)
+        Me.lblqosdescp.Location = New System.Drawing.Point(20, 286)
         Me.lblqosdescp.Name = "lblqosdescp"
         Me.lblqosdescp.Text = "Description"
         '
         'lblqosprofilename
         '
         Me.lblqosprofilename.AutoSize = True
-        Me.lblqosprofilename.Location = New System.Drawing.Point(20, 286)
+        Me.lblqosprofilename.Location = New System.Drawing.Point(20, 258)
         Me.lblqosprofilename.Name = "lblqosprofilename"
         Me.lblqosprofilename.Text = ""
         '
         'lblqosprofname
         '
         Me.lblqosprofname.AutoSize = True
-        Me.lblqosprofname.Location = New System.Drawing.Point(20, 258)
+        Me.lblqosprofname.Location = New System.Drawing.Point(20, 230)
         Me.lblqosprofname.Name = "lblqosprofname"
         Me.lblqosprofname.Text = "QoS Profile Name"
         '
         'lblqosprofileedit
         '
         Me.lblqosprofileedit.AutoSize = True
-        Me.lblqosprofileedit.Location = New System.Drawing.Point(20, 230)
+        Me.lblqosprofileedit.Location = New System.Drawing.Point(20, 15)
         Me.lblqosprofileedit.Name = "lblqosprofileedit"
         Me.lblqosprofileedit.Text = "QoS Profiles"
         '
