@@ -3471,7 +3471,7 @@ Partial Class frmwirelesssimulator
         Me.dgradiusserver.AllowUserToAddRows = False
         Me.dgradiusserver.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
         Me.dgradiusserver.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.DataGridViewCheckBoxColumn1, Me.DataGridViewCheckBoxColumn2, Me.DataGridViewLinkColumn1, Me.DataGridViewTextBoxColumn13, Me.DataGridViewTextBoxColumn14, Me.DataGridViewTextBoxColumn15, Me.DataGridViewTextBoxColumn16})
-        Me.dgradiusserver.Location = New System.Drawing.Point(20, 400)
+        Me.dgradiusserver.Location = New System.Drawing.Point(20, 190)
         Me.dgradiusserver.Name = "dgradiusserver"
         Me.dgradiusserver.Size = New System.Drawing.Size(640, 150)
         '
@@ -3503,7 +3503,7 @@ Partial Class frmwirelesssimulator
         'lblserverind
         '
         Me.lblserverind.AutoSize = True
-        Me.lblserverind.Location = New System.Drawing.Point(20, 536)
+        Me.lblserverind.Location = New System.Drawing.Point(158, 15)
         Me.lblserverind.Name = "lblserverind"
         Me.lblserverind.Text = ""
         '
@@ -3686,14 +3686,14 @@ Partial Class frmwirelesssimulator
         '
         'cboserverindex
         '
-        Me.cboserverindex.Location = New System.Drawing.Point(250, 85)
+        Me.cboserverindex.Location = New System.Drawing.Point(158, 12)
         Me.cboserverindex.Name = "cboserverindex"
         Me.cboserverindex.Size = New System.Drawing.Size(180, 22)
         '
         'lblserverindex
         '
         Me.lblserverindex.AutoSize = True
-        Me.lblserverindex.Location = New System.Drawing.Point(20, 88)
+        Me.lblserverindex.Location = New System.Drawing.Point(12, 15)
         Me.lblserverindex.Name = "lblserverindex"
         Me.lblserverindex.Text = "Server Index (Priority)"
         '
