@@ -48,7 +48,7 @@ Public Class FrameTests
     Public Sub Monitor_and_wireless_pages_show_their_text()
         TestDb.OpenQuestion(7, False, Question)
         Dim frm As frmwirelesssimulator = Ui.Open()
-        Dim pages = {
+        Ui.ShowsPages(frm, {
             ({"MONITOR", "AccessPoints", "Radios", "802.11a/n"}, "lblwirelessallaps", "802.11a/n Radios"),
             ({"MONITOR", "AccessPoints", "Radios", "802.11b/g/n"}, "lblwirelessallaps", "802.11b/g/n Radios"),
             ({"MONITOR", "Cisco CleanAir", "802.11a/n", "Interference Devices"}, "lblmonitortext", "802.11a/n Cisco APs >Interference Devices"),
@@ -90,15 +90,7 @@ Public Class FrameTests
             ({"MANAGEMENT", "Local Management Users"}, "lblmonitortext", "Local Management Users"),
             ({"MANAGEMENT", "User Sessions"}, "lblmonitortext", "CLI Sessions"),
             ({"MANAGEMENT", "Tech Support", "AP Crash Log"}, "lblmonitortext", "AP Crash Logs"),
-            ({"COMMANDS", "Login Banner"}, "lblmonitortext", "Login Banner")}
-        For Each p In pages
-            Dim menu As Button = frm.panelnav1.Controls.OfType(Of Button).First(Function(b) b.Text = p.Item1(0))
-            menu.PerformClick()
-            Ui.ClickNode(frm, p.Item1.Skip(1).ToArray())
-            Dim title As Control = frm.Controls.Find(p.Item2, True)(0)
-            Assert.True(title.Visible AndAlso Ui.Page(frm).Contains(title), String.Join(" > ", p.Item1))
-            Assert.Equal(p.Item3, title.Text)
-        Next
+            ({"COMMANDS", "Login Banner"}, "lblmonitortext", "Login Banner")})
 
         frm.butwireless.PerformClick()
         Assert.Same(frm.panelwireless, Ui.Page(frm))

@@ -113,7 +113,7 @@ Public Class SecurityTests
     <Fact>
     Public Sub Security_tree_pages_show_their_text()
         Dim frm As frmwirelesssimulator = OpenSecurity()
-        Dim pages = {
+        Ui.ShowsPages(frm, {
             ({"SECURITY", "AAA", "RADIUS", "Fallback"}, "lblwebloginpage", "RADIUS > Fallback Parameters"),
             ({"SECURITY", "Web Auth", "Web Login Page"}, "lblwebloginpage", "Web Login Page"),
             ({"SECURITY", "Web Auth", "Certificate"}, "lblwebloginpage", "Web Authentication Certificate"),
@@ -130,14 +130,7 @@ Public Class SecurityTests
             ({"SECURITY", "AAA", "Password Policies"}, "lblappolicies1", "Password Policies - Local Management User and AP"),
             ({"MONITOR", "Statistics", "Mobility Statistics"}, "lblappolicies1", "Mobility Statistics"),
             ({"WIRELESS", "Advanced", "Band Select"}, "lbllocaleapgeneral1", "Band Select"),
-            ({"WIRELESS", "Advanced", "Load Balancing"}, "lbllocaleapgeneral1", "Load Balancing")}
-        For Each p In pages
-            frm.panelnav1.Controls.OfType(Of Button).First(Function(b) b.Text = p.Item1(0)).PerformClick()
-            Ui.ClickNode(frm, p.Item1.Skip(1).ToArray())
-            Dim title As Control = frm.Controls.Find(p.Item2, True)(0)
-            Assert.True(title.Visible AndAlso Ui.Page(frm).Contains(title), String.Join(" > ", p.Item1))
-            Assert.Equal(p.Item3, title.Text)
-        Next
+            ({"WIRELESS", "Advanced", "Load Balancing"}, "lbllocaleapgeneral1", "Load Balancing")})
         frm.Close()
     End Sub
 

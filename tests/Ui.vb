@@ -79,6 +79,20 @@ Public Module Ui
         Return grid.Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells(index).Value)).ToArray()
     End Function
 
+    ''' <summary>
+    ''' Opens each page by its menu button and tree path, and checks that the page is shown with
+    ''' its title label holding the expected text.
+    ''' </summary>
+    Public Sub ShowsPages(ByVal frm As frmwirelesssimulator, ByVal pages As (String(), String, String)())
+        For Each p In pages
+            frm.panelnav1.Controls.OfType(Of Button).First(Function(b) b.Text = p.Item1(0)).PerformClick()
+            ClickNode(frm, p.Item1.Skip(1).ToArray())
+            Dim title As Control = frm.Controls.Find(p.Item2, True)(0)
+            Assert.True(title.Visible AndAlso Page(frm).Contains(title), String.Join(" > ", p.Item1))
+            Assert.Equal(p.Item3, title.Text)
+        Next
+    End Sub
+
     ''' <summary>The content page now shown in the content host.</summary>
     Public Function Page(ByVal frm As frmwirelesssimulator) As Control
         Return frm.panelnav5.Controls.Cast(Of Control).First(Function(c) c.Visible)
