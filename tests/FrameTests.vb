@@ -114,20 +114,24 @@ Public Class FrameTests
         frm.Close()
     End Sub
 
+    ''' <summary>Opens the window with the button, then checks that only one is open at a time and that it opens again once closed.</summary>
+    Private Shared Function OpensOneWindowAtATime(Of T As Form)(ByVal button As Button) As T
+        Assert.Empty(Ui.Messages(Sub() button.PerformClick()))
+        Dim window As T = Application.OpenForms.OfType(Of T).Single()
+        Assert.Equal({"Already opened"}, Ui.Messages(Sub() button.PerformClick()))
+        window.Close()
+        button.PerformClick()
+        Return Application.OpenForms.OfType(Of T).Single()
+    End Function
+
     <Fact>
     Public Sub Show_answer_opens_one_window_with_the_correct_answer()
         TestDb.OpenQuestion(7, False, Question)
         Dim frm As frmwirelesssimulator = Ui.Open()
 
-        Assert.Empty(Ui.Messages(Sub() frm.butshowans.PerformClick()))
-        Dim answer As frmshowcorans = Application.OpenForms.OfType(Of frmshowcorans).Single()
+        Dim answer As frmshowcorans = OpensOneWindowAtATime(Of frmshowcorans)(frm.butshowans)
         Assert.Equal("gold#Video traffic#802.1p", answer.txtcorans.Text)
-        Assert.Equal({"Already opened"}, Ui.Messages(Sub() frm.butshowans.PerformClick()))
-
         answer.Close()
-        frm.butshowans.PerformClick()
-        Assert.Single(Application.OpenForms.OfType(Of frmshowcorans))
-        Application.OpenForms.OfType(Of frmshowcorans).Single().Close()
         frm.Close()
     End Sub
 
@@ -137,15 +141,8 @@ Public Class FrameTests
         gstrflashcard = "<p>Gold is for video.</p>"
         Dim frm As frmwirelesssimulator = Ui.Open()
 
-        Assert.Empty(Ui.Messages(Sub() frm.butflashcard.PerformClick()))
         ' Mono's WebBrowser has no HTML engine and keeps no text, so only the window is checked.
-        Dim card As frmhtmlflashcard = Application.OpenForms.OfType(Of frmhtmlflashcard).Single()
-        Assert.Equal({"Already opened"}, Ui.Messages(Sub() frm.butflashcard.PerformClick()))
-
-        card.Close()
-        frm.butflashcard.PerformClick()
-        Assert.Single(Application.OpenForms.OfType(Of frmhtmlflashcard))
-        Application.OpenForms.OfType(Of frmhtmlflashcard).Single().Close()
+        OpensOneWindowAtATime(Of frmhtmlflashcard)(frm.butflashcard).Close()
         frm.Close()
     End Sub
 
