@@ -830,7 +830,7 @@ Partial Class frmwirelesssimulator
         Me.tblmain.Dock = System.Windows.Forms.DockStyle.Fill
         Me.tblmain.ColumnCount = 2
         Me.tblmain.RowCount = 4
-        Me.tblmain.ColumnStyles.Add(New System.Windows.Forms.ColumnStyle(System.Windows.Forms.SizeType.Absolute, 210.0!))
+        Me.tblmain.ColumnStyles.Add(New System.Windows.Forms.ColumnStyle(System.Windows.Forms.SizeType.Absolute, 250.0!))
         Me.tblmain.ColumnStyles.Add(New System.Windows.Forms.ColumnStyle(System.Windows.Forms.SizeType.Percent, 100.0!))
         Me.tblmain.RowStyles.Add(New System.Windows.Forms.RowStyle(System.Windows.Forms.SizeType.Absolute, 70.0!))
         Me.tblmain.RowStyles.Add(New System.Windows.Forms.RowStyle(System.Windows.Forms.SizeType.Absolute, 34.0!))
@@ -925,91 +925,91 @@ Partial Class frmwirelesssimulator
         '
         Me.buthelp.Location = New System.Drawing.Point(6, 36)
         Me.buthelp.Name = "buthelp"
-        Me.buthelp.Size = New System.Drawing.Size(104, 27)
+        Me.buthelp.Size = New System.Drawing.Size(116, 27)
         Me.buthelp.Text = "HELP"
         '
         'butcommands
         '
-        Me.butcommands.Location = New System.Drawing.Point(654, 4)
+        Me.butcommands.Location = New System.Drawing.Point(726, 4)
         Me.butcommands.Name = "butcommands"
-        Me.butcommands.Size = New System.Drawing.Size(104, 27)
+        Me.butcommands.Size = New System.Drawing.Size(116, 27)
         Me.butcommands.Text = "COMMANDS"
         '
         'butrefresh
         '
-        Me.butrefresh.Location = New System.Drawing.Point(546, 36)
+        Me.butrefresh.Location = New System.Drawing.Point(606, 36)
         Me.butrefresh.Name = "butrefresh"
-        Me.butrefresh.Size = New System.Drawing.Size(104, 27)
+        Me.butrefresh.Size = New System.Drawing.Size(116, 27)
         Me.butrefresh.Text = "Refresh"
         '
         'butlogout
         '
-        Me.butlogout.Location = New System.Drawing.Point(438, 36)
+        Me.butlogout.Location = New System.Drawing.Point(486, 36)
         Me.butlogout.Name = "butlogout"
-        Me.butlogout.Size = New System.Drawing.Size(104, 27)
+        Me.butlogout.Size = New System.Drawing.Size(116, 27)
         Me.butlogout.Text = "Logout"
         '
         'butping
         '
-        Me.butping.Location = New System.Drawing.Point(330, 36)
+        Me.butping.Location = New System.Drawing.Point(366, 36)
         Me.butping.Name = "butping"
-        Me.butping.Size = New System.Drawing.Size(104, 27)
+        Me.butping.Size = New System.Drawing.Size(116, 27)
         Me.butping.Text = "Ping"
         '
         'butsaveconf
         '
-        Me.butsaveconf.Location = New System.Drawing.Point(222, 36)
+        Me.butsaveconf.Location = New System.Drawing.Point(246, 36)
         Me.butsaveconf.Name = "butsaveconf"
-        Me.butsaveconf.Size = New System.Drawing.Size(104, 27)
+        Me.butsaveconf.Size = New System.Drawing.Size(116, 27)
         Me.butsaveconf.Text = "Save Configuration"
         '
         'butmanagement
         '
-        Me.butmanagement.Location = New System.Drawing.Point(546, 4)
+        Me.butmanagement.Location = New System.Drawing.Point(606, 4)
         Me.butmanagement.Name = "butmanagement"
-        Me.butmanagement.Size = New System.Drawing.Size(104, 27)
+        Me.butmanagement.Size = New System.Drawing.Size(116, 27)
         Me.butmanagement.Text = "MANAGEMENT"
         '
         'butfeedback
         '
-        Me.butfeedback.Location = New System.Drawing.Point(114, 36)
+        Me.butfeedback.Location = New System.Drawing.Point(126, 36)
         Me.butfeedback.Name = "butfeedback"
-        Me.butfeedback.Size = New System.Drawing.Size(104, 27)
+        Me.butfeedback.Size = New System.Drawing.Size(116, 27)
         Me.butfeedback.Text = "FEEDBACK"
         '
         'butsecurity
         '
-        Me.butsecurity.Location = New System.Drawing.Point(438, 4)
+        Me.butsecurity.Location = New System.Drawing.Point(486, 4)
         Me.butsecurity.Name = "butsecurity"
-        Me.butsecurity.Size = New System.Drawing.Size(104, 27)
+        Me.butsecurity.Size = New System.Drawing.Size(116, 27)
         Me.butsecurity.Text = "SECURITY"
         '
         'butwireless
         '
-        Me.butwireless.Location = New System.Drawing.Point(330, 4)
+        Me.butwireless.Location = New System.Drawing.Point(366, 4)
         Me.butwireless.Name = "butwireless"
-        Me.butwireless.Size = New System.Drawing.Size(104, 27)
+        Me.butwireless.Size = New System.Drawing.Size(116, 27)
         Me.butwireless.Text = "WIRELESS"
         '
         'butcontroller
         '
-        Me.butcontroller.Location = New System.Drawing.Point(222, 4)
+        Me.butcontroller.Location = New System.Drawing.Point(246, 4)
         Me.butcontroller.Name = "butcontroller"
-        Me.butcontroller.Size = New System.Drawing.Size(104, 27)
+        Me.butcontroller.Size = New System.Drawing.Size(116, 27)
         Me.butcontroller.Text = "CONTROLLER"
         '
         'butwlans
         '
-        Me.butwlans.Location = New System.Drawing.Point(114, 4)
+        Me.butwlans.Location = New System.Drawing.Point(126, 4)
         Me.butwlans.Name = "butwlans"
-        Me.butwlans.Size = New System.Drawing.Size(104, 27)
+        Me.butwlans.Size = New System.Drawing.Size(116, 27)
         Me.butwlans.Text = "WLANs"
         '
         'butmonitor
         '
         Me.butmonitor.Location = New System.Drawing.Point(6, 4)
         Me.butmonitor.Name = "butmonitor"
-        Me.butmonitor.Size = New System.Drawing.Size(104, 27)
+        Me.butmonitor.Size = New System.Drawing.Size(116, 27)
         Me.butmonitor.Text = "MONITOR"
         '
         'Label2
@@ -1036,35 +1036,35 @@ Partial Class frmwirelesssimulator
         '
         Me.butcancelandexit.Location = New System.Drawing.Point(10, 8)
         Me.butcancelandexit.Name = "butcancelandexit"
-        Me.butcancelandexit.Size = New System.Drawing.Size(125, 30)
+        Me.butcancelandexit.Size = New System.Drawing.Size(140, 30)
         Me.butcancelandexit.Text = "Cancel && Exit"
         '
         'butsaveandexit
         '
-        Me.butsaveandexit.Location = New System.Drawing.Point(145, 8)
+        Me.butsaveandexit.Location = New System.Drawing.Point(160, 8)
         Me.butsaveandexit.Name = "butsaveandexit"
-        Me.butsaveandexit.Size = New System.Drawing.Size(125, 30)
+        Me.butsaveandexit.Size = New System.Drawing.Size(140, 30)
         Me.butsaveandexit.Text = "Save && Exit"
         '
         'butreset
         '
-        Me.butreset.Location = New System.Drawing.Point(280, 8)
+        Me.butreset.Location = New System.Drawing.Point(310, 8)
         Me.butreset.Name = "butreset"
-        Me.butreset.Size = New System.Drawing.Size(125, 30)
+        Me.butreset.Size = New System.Drawing.Size(140, 30)
         Me.butreset.Text = "Reset"
         '
         'butshowans
         '
-        Me.butshowans.Location = New System.Drawing.Point(415, 8)
+        Me.butshowans.Location = New System.Drawing.Point(460, 8)
         Me.butshowans.Name = "butshowans"
-        Me.butshowans.Size = New System.Drawing.Size(125, 30)
+        Me.butshowans.Size = New System.Drawing.Size(140, 30)
         Me.butshowans.Text = "Show Answer"
         '
         'butflashcard
         '
-        Me.butflashcard.Location = New System.Drawing.Point(550, 8)
+        Me.butflashcard.Location = New System.Drawing.Point(610, 8)
         Me.butflashcard.Name = "butflashcard"
-        Me.butflashcard.Size = New System.Drawing.Size(125, 30)
+        Me.butflashcard.Size = New System.Drawing.Size(140, 30)
         Me.butflashcard.Text = "Flash Card"
         '
         'tblwlans
@@ -1587,54 +1587,54 @@ Partial Class frmwirelesssimulator
         '
         'cbowlanid
         '
-        Me.cbowlanid.Location = New System.Drawing.Point(250, 141)
+        Me.cbowlanid.Location = New System.Drawing.Point(160, 136)
         Me.cbowlanid.Name = "cbowlanid"
         Me.cbowlanid.Size = New System.Drawing.Size(180, 22)
         '
         'lblwlanid
         '
         Me.lblwlanid.AutoSize = True
-        Me.lblwlanid.Location = New System.Drawing.Point(20, 144)
+        Me.lblwlanid.Location = New System.Drawing.Point(20, 139)
         Me.lblwlanid.Name = "lblwlanid"
         Me.lblwlanid.Text = "ID"
         '
         'txtwlanssid
         '
-        Me.txtwlanssid.Location = New System.Drawing.Point(250, 113)
+        Me.txtwlanssid.Location = New System.Drawing.Point(160, 108)
         Me.txtwlanssid.Name = "txtwlanssid"
         Me.txtwlanssid.Size = New System.Drawing.Size(180, 22)
         '
         'lblwlanssid
         '
         Me.lblwlanssid.AutoSize = True
-        Me.lblwlanssid.Location = New System.Drawing.Point(20, 116)
+        Me.lblwlanssid.Location = New System.Drawing.Point(20, 111)
         Me.lblwlanssid.Name = "lblwlanssid"
         Me.lblwlanssid.Text = "SSID"
         '
         'txtwlanprofname
         '
-        Me.txtwlanprofname.Location = New System.Drawing.Point(250, 85)
+        Me.txtwlanprofname.Location = New System.Drawing.Point(160, 80)
         Me.txtwlanprofname.Name = "txtwlanprofname"
         Me.txtwlanprofname.Size = New System.Drawing.Size(180, 22)
         '
         'lblwlanprfname
         '
         Me.lblwlanprfname.AutoSize = True
-        Me.lblwlanprfname.Location = New System.Drawing.Point(20, 88)
+        Me.lblwlanprfname.Location = New System.Drawing.Point(20, 83)
         Me.lblwlanprfname.Name = "lblwlanprfname"
         Me.lblwlanprfname.Text = "Profile Name"
         '
         'cbowlantype
         '
         Me.cbowlantype.Items.AddRange(New Object() {"WLAN"})
-        Me.cbowlantype.Location = New System.Drawing.Point(250, 57)
+        Me.cbowlantype.Location = New System.Drawing.Point(160, 52)
         Me.cbowlantype.Name = "cbowlantype"
         Me.cbowlantype.Size = New System.Drawing.Size(180, 22)
         '
         'lblwlantype
         '
         Me.lblwlantype.AutoSize = True
-        Me.lblwlantype.Location = New System.Drawing.Point(20, 60)
+        Me.lblwlantype.Location = New System.Drawing.Point(20, 55)
         Me.lblwlantype.Name = "lblwlantype"
         Me.lblwlantype.Text = "Type"
         '
@@ -1715,126 +1715,126 @@ Partial Class frmwirelesssimulator
         'chkvlanfeature
         '
         Me.chkvlanfeature.AutoSize = True
-        Me.chkvlanfeature.Location = New System.Drawing.Point(250, 253)
+        Me.chkvlanfeature.Location = New System.Drawing.Point(200, 208)
         Me.chkvlanfeature.Name = "chkvlanfeature"
         Me.chkvlanfeature.Text = "Enabled"
         '
         'chkbroadcastssid
         '
         Me.chkbroadcastssid.AutoSize = True
-        Me.chkbroadcastssid.Location = New System.Drawing.Point(250, 281)
+        Me.chkbroadcastssid.Location = New System.Drawing.Point(200, 236)
         Me.chkbroadcastssid.Name = "chkbroadcastssid"
         Me.chkbroadcastssid.Text = "Enabled"
         '
         'Label31
         '
         Me.Label31.AutoSize = True
-        Me.Label31.Location = New System.Drawing.Point(20, 284)
+        Me.Label31.Location = New System.Drawing.Point(12, 237)
         Me.Label31.Name = "Label31"
         Me.Label31.Text = "Broadcast SSID"
         '
         'Label30
         '
         Me.Label30.AutoSize = True
-        Me.Label30.Location = New System.Drawing.Point(20, 256)
+        Me.Label30.Location = New System.Drawing.Point(12, 209)
         Me.Label30.Name = "Label30"
         Me.Label30.Text = "Multicast Vlan Feature"
         '
         'cbointerfacegroup
         '
         Me.cbointerfacegroup.Items.AddRange(New Object() {"Management"})
-        Me.cbointerfacegroup.Location = New System.Drawing.Point(250, 225)
+        Me.cbointerfacegroup.Location = New System.Drawing.Point(200, 178)
         Me.cbointerfacegroup.Name = "cbointerfacegroup"
         Me.cbointerfacegroup.Size = New System.Drawing.Size(180, 22)
         '
         'Label29
         '
         Me.Label29.AutoSize = True
-        Me.Label29.Location = New System.Drawing.Point(20, 228)
+        Me.Label29.Location = New System.Drawing.Point(12, 181)
         Me.Label29.Name = "Label29"
         Me.Label29.Text = "Interface"
         '
         'cboradiopolicy
         '
         Me.cboradiopolicy.Items.AddRange(New Object() {"All", "802.11a only", "802.11b only", "802.11g only", "802.11b/g only", "802.11a/g only"})
-        Me.cboradiopolicy.Location = New System.Drawing.Point(250, 197)
+        Me.cboradiopolicy.Location = New System.Drawing.Point(200, 150)
         Me.cboradiopolicy.Name = "cboradiopolicy"
         Me.cboradiopolicy.Size = New System.Drawing.Size(180, 22)
         '
         'Label28
         '
         Me.Label28.AutoSize = True
-        Me.Label28.Location = New System.Drawing.Point(20, 200)
+        Me.Label28.Location = New System.Drawing.Point(12, 153)
         Me.Label28.Name = "Label28"
         Me.Label28.Text = "Radio Policy"
         '
         'Label27
         '
         Me.Label27.AutoSize = True
-        Me.Label27.Location = New System.Drawing.Point(250, 169)
+        Me.Label27.Location = New System.Drawing.Point(200, 125)
         Me.Label27.Name = "Label27"
         Me.Label27.Text = "[WPA2][Auth(802.1X)]"
         '
         'chkwlanstatus
         '
         Me.chkwlanstatus.AutoSize = True
-        Me.chkwlanstatus.Location = New System.Drawing.Point(250, 141)
+        Me.chkwlanstatus.Location = New System.Drawing.Point(200, 96)
         Me.chkwlanstatus.Name = "chkwlanstatus"
         Me.chkwlanstatus.Text = "Enabled"
         '
         'lblssid
         '
         Me.lblssid.AutoSize = True
-        Me.lblssid.Location = New System.Drawing.Point(250, 113)
+        Me.lblssid.Location = New System.Drawing.Point(200, 69)
         Me.lblssid.Name = "lblssid"
         Me.lblssid.Text = ""
         '
         'lblwlantype1
         '
         Me.lblwlantype1.AutoSize = True
-        Me.lblwlantype1.Location = New System.Drawing.Point(250, 85)
+        Me.lblwlantype1.Location = New System.Drawing.Point(200, 41)
         Me.lblwlantype1.Name = "lblwlantype1"
         Me.lblwlantype1.Text = ""
         '
         'lblwlanprofname
         '
         Me.lblwlanprofname.AutoSize = True
-        Me.lblwlanprofname.Location = New System.Drawing.Point(250, 57)
+        Me.lblwlanprofname.Location = New System.Drawing.Point(200, 13)
         Me.lblwlanprofname.Name = "lblwlanprofname"
         Me.lblwlanprofname.Text = ""
         '
         'Label23
         '
         Me.Label23.AutoSize = True
-        Me.Label23.Location = New System.Drawing.Point(20, 172)
+        Me.Label23.Location = New System.Drawing.Point(12, 125)
         Me.Label23.Name = "Label23"
         Me.Label23.Text = "Security Policies"
         '
         'Label22
         '
         Me.Label22.AutoSize = True
-        Me.Label22.Location = New System.Drawing.Point(20, 144)
+        Me.Label22.Location = New System.Drawing.Point(12, 97)
         Me.Label22.Name = "Label22"
         Me.Label22.Text = "Status"
         '
         'Label21
         '
         Me.Label21.AutoSize = True
-        Me.Label21.Location = New System.Drawing.Point(20, 116)
+        Me.Label21.Location = New System.Drawing.Point(12, 69)
         Me.Label21.Name = "Label21"
         Me.Label21.Text = "SSID"
         '
         'Label20
         '
         Me.Label20.AutoSize = True
-        Me.Label20.Location = New System.Drawing.Point(20, 88)
+        Me.Label20.Location = New System.Drawing.Point(12, 41)
         Me.Label20.Name = "Label20"
         Me.Label20.Text = "Type"
         '
         'Label19
         '
         Me.Label19.AutoSize = True
-        Me.Label19.Location = New System.Drawing.Point(20, 60)
+        Me.Label19.Location = New System.Drawing.Point(12, 13)
         Me.Label19.Name = "Label19"
         Me.Label19.Text = "Profile Name"
         '
@@ -1919,363 +1919,363 @@ Partial Class frmwirelesssimulator
         '
         'txtpskformat
         '
-        Me.txtpskformat.Location = New System.Drawing.Point(250, 340)
+        Me.txtpskformat.Location = New System.Drawing.Point(310, 178)
         Me.txtpskformat.Name = "txtpskformat"
         Me.txtpskformat.Size = New System.Drawing.Size(180, 22)
         '
         'Label24
         '
         Me.Label24.AutoSize = True
-        Me.Label24.Location = New System.Drawing.Point(20, 312)
+        Me.Label24.Location = New System.Drawing.Point(12, 13)
         Me.Label24.Name = "Label24"
         Me.Label24.Text = "Layer 2 Security"
         '
         'cbopskformat
         '
         Me.cbopskformat.Items.AddRange(New Object() {"ASCII", "HEX"})
-        Me.cbopskformat.Location = New System.Drawing.Point(250, 281)
+        Me.cbopskformat.Location = New System.Drawing.Point(200, 178)
         Me.cbopskformat.Name = "cbopskformat"
-        Me.cbopskformat.Size = New System.Drawing.Size(180, 22)
+        Me.cbopskformat.Size = New System.Drawing.Size(100, 22)
         '
         'cbolayer2security
         '
         Me.cbolayer2security.Items.AddRange(New Object() {"None", "WPA+WPA2"})
-        Me.cbolayer2security.Location = New System.Drawing.Point(250, 309)
+        Me.cbolayer2security.Location = New System.Drawing.Point(200, 10)
         Me.cbolayer2security.Name = "cbolayer2security"
         Me.cbolayer2security.Size = New System.Drawing.Size(180, 22)
         '
         'lblpskformat
         '
         Me.lblpskformat.AutoSize = True
-        Me.lblpskformat.Location = New System.Drawing.Point(20, 284)
+        Me.lblpskformat.Location = New System.Drawing.Point(12, 181)
         Me.lblpskformat.Name = "lblpskformat"
         Me.lblpskformat.Text = "PSK Format"
         '
         'chkmacfiltering
         '
         Me.chkmacfiltering.AutoSize = True
-        Me.chkmacfiltering.Location = New System.Drawing.Point(250, 256)
+        Me.chkmacfiltering.Location = New System.Drawing.Point(400, 12)
         Me.chkmacfiltering.Name = "chkmacfiltering"
         Me.chkmacfiltering.Text = "MAC Filtering"
         '
         'cboauthkeymgmt
         '
         Me.cboauthkeymgmt.Items.AddRange(New Object() {"802.1X", "PSK", "CCKM", "802.1X+CCKM"})
-        Me.cboauthkeymgmt.Location = New System.Drawing.Point(250, 197)
+        Me.cboauthkeymgmt.Location = New System.Drawing.Point(200, 150)
         Me.cboauthkeymgmt.Name = "cboauthkeymgmt"
         Me.cboauthkeymgmt.Size = New System.Drawing.Size(180, 22)
         '
         'lblwpaparameters
         '
         Me.lblwpaparameters.AutoSize = True
-        Me.lblwpaparameters.Location = New System.Drawing.Point(20, 228)
+        Me.lblwpaparameters.Location = New System.Drawing.Point(12, 41)
         Me.lblwpaparameters.Name = "lblwpaparameters"
         Me.lblwpaparameters.Text = "WPA+WPA2 Parameters"
         '
         'lblauthkeymgmt
         '
         Me.lblauthkeymgmt.AutoSize = True
-        Me.lblauthkeymgmt.Location = New System.Drawing.Point(20, 200)
+        Me.lblauthkeymgmt.Location = New System.Drawing.Point(12, 153)
         Me.lblauthkeymgmt.Name = "lblauthkeymgmt"
         Me.lblauthkeymgmt.Text = "Auth Key Mgmt"
         '
         'chkwpatkip
         '
         Me.chkwpatkip.AutoSize = True
-        Me.chkwpatkip.Location = New System.Drawing.Point(250, 172)
+        Me.chkwpatkip.Location = New System.Drawing.Point(270, 124)
         Me.chkwpatkip.Name = "chkwpatkip"
         Me.chkwpatkip.Text = "TKIP"
         '
         'lblwpapolicy
         '
         Me.lblwpapolicy.AutoSize = True
-        Me.lblwpapolicy.Location = New System.Drawing.Point(20, 144)
+        Me.lblwpapolicy.Location = New System.Drawing.Point(12, 69)
         Me.lblwpapolicy.Name = "lblwpapolicy"
         Me.lblwpapolicy.Text = "WPA Policy"
         '
         'chkwpaaes
         '
         Me.chkwpaaes.AutoSize = True
-        Me.chkwpaaes.Location = New System.Drawing.Point(250, 116)
+        Me.chkwpaaes.Location = New System.Drawing.Point(200, 124)
         Me.chkwpaaes.Name = "chkwpaaes"
         Me.chkwpaaes.Text = "AES"
         '
         'chkwpapolicy
         '
         Me.chkwpapolicy.AutoSize = True
-        Me.chkwpapolicy.Location = New System.Drawing.Point(250, 141)
+        Me.chkwpapolicy.Location = New System.Drawing.Point(200, 68)
         Me.chkwpapolicy.Name = "chkwpapolicy"
         Me.chkwpapolicy.Text = ""
         '
         'chkwpa2policy
         '
         Me.chkwpa2policy.AutoSize = True
-        Me.chkwpa2policy.Location = New System.Drawing.Point(250, 57)
+        Me.chkwpa2policy.Location = New System.Drawing.Point(200, 96)
         Me.chkwpa2policy.Name = "chkwpa2policy"
         Me.chkwpa2policy.Text = ""
         '
         'lblwpa2encryption
         '
         Me.lblwpa2encryption.AutoSize = True
-        Me.lblwpa2encryption.Location = New System.Drawing.Point(20, 88)
+        Me.lblwpa2encryption.Location = New System.Drawing.Point(12, 125)
         Me.lblwpa2encryption.Name = "lblwpa2encryption"
         Me.lblwpa2encryption.Text = "WPA2 Encryption"
         '
         'lblwpa2policy
         '
         Me.lblwpa2policy.AutoSize = True
-        Me.lblwpa2policy.Location = New System.Drawing.Point(20, 60)
+        Me.lblwpa2policy.Location = New System.Drawing.Point(12, 97)
         Me.lblwpa2policy.Name = "lblwpa2policy"
         Me.lblwpa2policy.Text = "WPA2 Policy"
         '
         'chkwebpolicy
         '
         Me.chkwebpolicy.AutoSize = True
-        Me.chkwebpolicy.Location = New System.Drawing.Point(250, 256)
+        Me.chkwebpolicy.Location = New System.Drawing.Point(12, 40)
         Me.chkwebpolicy.Name = "chkwebpolicy"
         Me.chkwebpolicy.Text = "Web Policy"
         '
         'cbolayer3sec
         '
         Me.cbolayer3sec.Items.AddRange(New Object() {"None", "VPN Pass-Through"})
-        Me.cbolayer3sec.Location = New System.Drawing.Point(250, 225)
+        Me.cbolayer3sec.Location = New System.Drawing.Point(200, 10)
         Me.cbolayer3sec.Name = "cbolayer3sec"
         Me.cbolayer3sec.Size = New System.Drawing.Size(180, 22)
         '
         'lbllayer3sec
         '
         Me.lbllayer3sec.AutoSize = True
-        Me.lbllayer3sec.Location = New System.Drawing.Point(20, 228)
+        Me.lbllayer3sec.Location = New System.Drawing.Point(12, 13)
         Me.lbllayer3sec.Name = "lbllayer3sec"
         Me.lbllayer3sec.Text = "Layer 3 Security"
         '
         'rdolayer3authentication
         '
         Me.rdolayer3authentication.AutoSize = True
-        Me.rdolayer3authentication.Location = New System.Drawing.Point(250, 200)
+        Me.rdolayer3authentication.Location = New System.Drawing.Point(32, 68)
         Me.rdolayer3authentication.Name = "rdolayer3authentication"
         Me.rdolayer3authentication.Text = "Authentication"
         '
         'chkoverrideglobalconfig
         '
         Me.chkoverrideglobalconfig.AutoSize = True
-        Me.chkoverrideglobalconfig.Location = New System.Drawing.Point(250, 169)
+        Me.chkoverrideglobalconfig.Location = New System.Drawing.Point(200, 208)
         Me.chkoverrideglobalconfig.Name = "chkoverrideglobalconfig"
         Me.chkoverrideglobalconfig.Text = "Enable"
         '
         'lbloverrideglobalconfig
         '
         Me.lbloverrideglobalconfig.AutoSize = True
-        Me.lbloverrideglobalconfig.Location = New System.Drawing.Point(20, 172)
+        Me.lbloverrideglobalconfig.Location = New System.Drawing.Point(12, 209)
         Me.lbloverrideglobalconfig.Name = "lbloverrideglobalconfig"
         Me.lbloverrideglobalconfig.Text = "Over-ride Global Config"
         '
         'cbopreauthacl
         '
         Me.cbopreauthacl.Items.AddRange(New Object() {"none"})
-        Me.cbopreauthacl.Location = New System.Drawing.Point(250, 141)
+        Me.cbopreauthacl.Location = New System.Drawing.Point(200, 178)
         Me.cbopreauthacl.Name = "cbopreauthacl"
         Me.cbopreauthacl.Size = New System.Drawing.Size(180, 22)
         '
         'lblpreauthacl
         '
         Me.lblpreauthacl.AutoSize = True
-        Me.lblpreauthacl.Location = New System.Drawing.Point(20, 144)
+        Me.lblpreauthacl.Location = New System.Drawing.Point(12, 181)
         Me.lblpreauthacl.Name = "lblpreauthacl"
         Me.lblpreauthacl.Text = "Preauthentication ACL"
         '
         'rdosplashwebreq
         '
         Me.rdosplashwebreq.AutoSize = True
-        Me.rdosplashwebreq.Location = New System.Drawing.Point(250, 116)
+        Me.rdosplashwebreq.Location = New System.Drawing.Point(32, 152)
         Me.rdosplashwebreq.Name = "rdosplashwebreq"
         Me.rdosplashwebreq.Text = "Splash Page Web Redirect"
         '
         'rdoconditionalwebreq
         '
         Me.rdoconditionalwebreq.AutoSize = True
-        Me.rdoconditionalwebreq.Location = New System.Drawing.Point(250, 88)
+        Me.rdoconditionalwebreq.Location = New System.Drawing.Point(32, 124)
         Me.rdoconditionalwebreq.Name = "rdoconditionalwebreq"
         Me.rdoconditionalwebreq.Text = "Conditional Web Redirect"
         '
         'rdolayer3passthrough
         '
         Me.rdolayer3passthrough.AutoSize = True
-        Me.rdolayer3passthrough.Location = New System.Drawing.Point(250, 60)
+        Me.rdolayer3passthrough.Location = New System.Drawing.Point(32, 96)
         Me.rdolayer3passthrough.Name = "rdolayer3passthrough"
         Me.rdolayer3passthrough.Text = "Passthrough"
         '
         'lbllocaleap2
         '
         Me.lbllocaleap2.AutoSize = True
-        Me.lbllocaleap2.Location = New System.Drawing.Point(20, 564)
+        Me.lbllocaleap2.Location = New System.Drawing.Point(12, 237)
         Me.lbllocaleap2.Name = "lbllocaleap2"
         Me.lbllocaleap2.Text = "Local EAP"
         '
         'chkradiusaccserver
         '
         Me.chkradiusaccserver.AutoSize = True
-        Me.chkradiusaccserver.Location = New System.Drawing.Point(250, 536)
+        Me.chkradiusaccserver.Location = New System.Drawing.Point(430, 96)
         Me.chkradiusaccserver.Name = "chkradiusaccserver"
         Me.chkradiusaccserver.Text = "Enabled"
         '
         'chkradiusauthserver
         '
         Me.chkradiusauthserver.AutoSize = True
-        Me.chkradiusauthserver.Location = New System.Drawing.Point(250, 508)
+        Me.chkradiusauthserver.Location = New System.Drawing.Point(230, 96)
         Me.chkradiusauthserver.Name = "chkradiusauthserver"
         Me.chkradiusauthserver.Text = "Enabled"
         '
         'cboldapserv3
         '
         Me.cboldapserv3.Items.AddRange(New Object() {"None"})
-        Me.cboldapserv3.Location = New System.Drawing.Point(250, 480)
+        Me.cboldapserv3.Location = New System.Drawing.Point(490, 206)
         Me.cboldapserv3.Name = "cboldapserv3"
-        Me.cboldapserv3.Size = New System.Drawing.Size(180, 22)
+        Me.cboldapserv3.Size = New System.Drawing.Size(120, 22)
         '
         'cboldapserv2
         '
         Me.cboldapserv2.Items.AddRange(New Object() {"None"})
-        Me.cboldapserv2.Location = New System.Drawing.Point(250, 452)
+        Me.cboldapserv2.Location = New System.Drawing.Point(360, 206)
         Me.cboldapserv2.Name = "cboldapserv2"
-        Me.cboldapserv2.Size = New System.Drawing.Size(180, 22)
+        Me.cboldapserv2.Size = New System.Drawing.Size(120, 22)
         '
         'cboldapserv1
         '
         Me.cboldapserv1.Items.AddRange(New Object() {"None"})
-        Me.cboldapserv1.Location = New System.Drawing.Point(250, 421)
+        Me.cboldapserv1.Location = New System.Drawing.Point(230, 206)
         Me.cboldapserv1.Name = "cboldapserv1"
-        Me.cboldapserv1.Size = New System.Drawing.Size(180, 22)
+        Me.cboldapserv1.Size = New System.Drawing.Size(120, 22)
         '
         'lblldapserver
         '
         Me.lblldapserver.AutoSize = True
-        Me.lblldapserver.Location = New System.Drawing.Point(20, 424)
+        Me.lblldapserver.Location = New System.Drawing.Point(12, 209)
         Me.lblldapserver.Name = "lblldapserver"
         Me.lblldapserver.Text = "LDAP Servers"
         '
         'chklocaleap
         '
         Me.chklocaleap.AutoSize = True
-        Me.chklocaleap.Location = New System.Drawing.Point(250, 393)
+        Me.chklocaleap.Location = New System.Drawing.Point(230, 264)
         Me.chklocaleap.Name = "chklocaleap"
         Me.chklocaleap.Text = "Enabled"
         '
         'lbllocaleap1
         '
         Me.lbllocaleap1.AutoSize = True
-        Me.lbllocaleap1.Location = New System.Drawing.Point(20, 396)
+        Me.lbllocaleap1.Location = New System.Drawing.Point(12, 265)
         Me.lbllocaleap1.Name = "lbllocaleap1"
         Me.lbllocaleap1.Text = "Local EAP Authentication"
         '
         'cboradiusaccserv3
         '
         Me.cboradiusaccserv3.Items.AddRange(New Object() {"None"})
-        Me.cboradiusaccserv3.Location = New System.Drawing.Point(250, 368)
+        Me.cboradiusaccserv3.Location = New System.Drawing.Point(430, 178)
         Me.cboradiusaccserv3.Name = "cboradiusaccserv3"
         Me.cboradiusaccserv3.Size = New System.Drawing.Size(180, 22)
         '
         'cboradiusauthserv3
         '
         Me.cboradiusauthserv3.Items.AddRange(New Object() {"None"})
-        Me.cboradiusauthserv3.Location = New System.Drawing.Point(250, 340)
+        Me.cboradiusauthserv3.Location = New System.Drawing.Point(230, 178)
         Me.cboradiusauthserv3.Name = "cboradiusauthserv3"
         Me.cboradiusauthserv3.Size = New System.Drawing.Size(180, 22)
         '
         'cboradiusaccserv2
         '
         Me.cboradiusaccserv2.Items.AddRange(New Object() {"None"})
-        Me.cboradiusaccserv2.Location = New System.Drawing.Point(250, 309)
+        Me.cboradiusaccserv2.Location = New System.Drawing.Point(430, 150)
         Me.cboradiusaccserv2.Name = "cboradiusaccserv2"
         Me.cboradiusaccserv2.Size = New System.Drawing.Size(180, 22)
         '
         'cboradiusauthserv2
         '
         Me.cboradiusauthserv2.Items.AddRange(New Object() {"None"})
-        Me.cboradiusauthserv2.Location = New System.Drawing.Point(250, 281)
+        Me.cboradiusauthserv2.Location = New System.Drawing.Point(230, 150)
         Me.cboradiusauthserv2.Name = "cboradiusauthserv2"
         Me.cboradiusauthserv2.Size = New System.Drawing.Size(180, 22)
         '
         'cboradiusaccserv1
         '
         Me.cboradiusaccserv1.Items.AddRange(New Object() {"None"})
-        Me.cboradiusaccserv1.Location = New System.Drawing.Point(250, 253)
+        Me.cboradiusaccserv1.Location = New System.Drawing.Point(430, 122)
         Me.cboradiusaccserv1.Name = "cboradiusaccserv1"
         Me.cboradiusaccserv1.Size = New System.Drawing.Size(180, 22)
         '
         'cboradiusauthserv1
         '
         Me.cboradiusauthserv1.Items.AddRange(New Object() {"None"})
-        Me.cboradiusauthserv1.Location = New System.Drawing.Point(250, 141)
+        Me.cboradiusauthserv1.Location = New System.Drawing.Point(230, 122)
         Me.cboradiusauthserv1.Name = "cboradiusauthserv1"
         Me.cboradiusauthserv1.Size = New System.Drawing.Size(180, 22)
         '
         'lblradiusservr3
         '
         Me.lblradiusservr3.AutoSize = True
-        Me.lblradiusservr3.Location = New System.Drawing.Point(20, 312)
+        Me.lblradiusservr3.Location = New System.Drawing.Point(12, 181)
         Me.lblradiusservr3.Name = "lblradiusservr3"
         Me.lblradiusservr3.Text = "Server 3"
         '
         'lblradiusservr2
         '
         Me.lblradiusservr2.AutoSize = True
-        Me.lblradiusservr2.Location = New System.Drawing.Point(20, 284)
+        Me.lblradiusservr2.Location = New System.Drawing.Point(12, 153)
         Me.lblradiusservr2.Name = "lblradiusservr2"
         Me.lblradiusservr2.Text = "Server 2"
         '
         'lblradiusservr1
         '
         Me.lblradiusservr1.AutoSize = True
-        Me.lblradiusservr1.Location = New System.Drawing.Point(20, 256)
+        Me.lblradiusservr1.Location = New System.Drawing.Point(12, 125)
         Me.lblradiusservr1.Name = "lblradiusservr1"
         Me.lblradiusservr1.Text = "Server 1"
         '
         'lblaccountserver
         '
         Me.lblaccountserver.AutoSize = True
-        Me.lblaccountserver.Location = New System.Drawing.Point(20, 228)
+        Me.lblaccountserver.Location = New System.Drawing.Point(430, 69)
         Me.lblaccountserver.Name = "lblaccountserver"
         Me.lblaccountserver.Text = "Accounting Servers"
         '
         'lblauthserver
         '
         Me.lblauthserver.AutoSize = True
-        Me.lblauthserver.Location = New System.Drawing.Point(20, 200)
+        Me.lblauthserver.Location = New System.Drawing.Point(230, 69)
         Me.lblauthserver.Name = "lblauthserver"
         Me.lblauthserver.Text = "Authentication Servers"
         '
         'chkradiusserverinterface
         '
         Me.chkradiusserverinterface.AutoSize = True
-        Me.chkradiusserverinterface.Location = New System.Drawing.Point(250, 169)
+        Me.chkradiusserverinterface.Location = New System.Drawing.Point(230, 40)
         Me.chkradiusserverinterface.Name = "chkradiusserverinterface"
         Me.chkradiusserverinterface.Text = "Enabled"
         '
         'lblradiusserverinterface
         '
         Me.lblradiusserverinterface.AutoSize = True
-        Me.lblradiusserverinterface.Location = New System.Drawing.Point(20, 172)
+        Me.lblradiusserverinterface.Location = New System.Drawing.Point(12, 41)
         Me.lblradiusserverinterface.Name = "lblradiusserverinterface"
         Me.lblradiusserverinterface.Text = "Radius Server Overwrite interface"
         '
         'lblradiusserver
         '
         Me.lblradiusserver.AutoSize = True
-        Me.lblradiusserver.Location = New System.Drawing.Point(20, 144)
+        Me.lblradiusserver.Location = New System.Drawing.Point(12, 97)
         Me.lblradiusserver.Name = "lblradiusserver"
         Me.lblradiusserver.Text = "Radius Servers"
         '
         'lblsecaaaserver
         '
         Me.lblsecaaaserver.AutoSize = True
-        Me.lblsecaaaserver.Location = New System.Drawing.Point(20, 116)
+        Me.lblsecaaaserver.Location = New System.Drawing.Point(12, 13)
         Me.lblsecaaaserver.Name = "lblsecaaaserver"
         Me.lblsecaaaserver.Text = "Select AAA servers below to override use of default servers on this WLAN"
         '
         'cboeapprofname
         '
-        Me.cboeapprofname.Location = New System.Drawing.Point(250, 88)
+        Me.cboeapprofname.Location = New System.Drawing.Point(230, 290)
         Me.cboeapprofname.Name = "cboeapprofname"
         Me.cboeapprofname.Size = New System.Drawing.Size(180, 22)
         Me.cboeapprofname.Enabled = False
@@ -2283,70 +2283,70 @@ Partial Class frmwirelesssimulator
         'lblwlaneapprofname
         '
         Me.lblwlaneapprofname.AutoSize = True
-        Me.lblwlaneapprofname.Location = New System.Drawing.Point(20, 60)
+        Me.lblwlaneapprofname.Location = New System.Drawing.Point(12, 293)
         Me.lblwlaneapprofname.Name = "lblwlaneapprofname"
         Me.lblwlaneapprofname.Text = "EAP Profile Name"
         '
         'chkapcac
         '
         Me.chkapcac.AutoSize = True
-        Me.chkapcac.Location = New System.Drawing.Point(250, 141)
+        Me.chkapcac.Location = New System.Drawing.Point(200, 96)
         Me.chkapcac.Name = "chkapcac"
         Me.chkapcac.Text = "Enabled"
         '
         'chkclientcac
         '
         Me.chkclientcac.AutoSize = True
-        Me.chkclientcac.Location = New System.Drawing.Point(250, 169)
+        Me.chkclientcac.Location = New System.Drawing.Point(200, 124)
         Me.chkclientcac.Name = "chkclientcac"
         Me.chkclientcac.Text = "Enabled"
         '
         'lblclientcac
         '
         Me.lblclientcac.AutoSize = True
-        Me.lblclientcac.Location = New System.Drawing.Point(20, 172)
+        Me.lblclientcac.Location = New System.Drawing.Point(12, 125)
         Me.lblclientcac.Name = "lblclientcac"
         Me.lblclientcac.Text = "7920 Client CAC"
         '
         'lblapcac
         '
         Me.lblapcac.AutoSize = True
-        Me.lblapcac.Location = New System.Drawing.Point(20, 144)
+        Me.lblapcac.Location = New System.Drawing.Point(12, 97)
         Me.lblapcac.Name = "lblapcac"
         Me.lblapcac.Text = "7920 AP CAC"
         '
         'cbowmmpolicy
         '
         Me.cbowmmpolicy.Items.AddRange(New Object() {"Allowed", "Disabled", "Required"})
-        Me.cbowmmpolicy.Location = New System.Drawing.Point(250, 113)
+        Me.cbowmmpolicy.Location = New System.Drawing.Point(200, 66)
         Me.cbowmmpolicy.Name = "cbowmmpolicy"
         Me.cbowmmpolicy.Size = New System.Drawing.Size(180, 22)
         '
         'lblwmmpolicy
         '
         Me.lblwmmpolicy.AutoSize = True
-        Me.lblwmmpolicy.Location = New System.Drawing.Point(20, 116)
+        Me.lblwmmpolicy.Location = New System.Drawing.Point(12, 69)
         Me.lblwmmpolicy.Name = "lblwmmpolicy"
         Me.lblwmmpolicy.Text = "WMM Policy"
         '
         'Label25
         '
         Me.Label25.AutoSize = True
-        Me.Label25.Location = New System.Drawing.Point(20, 88)
+        Me.Label25.Location = New System.Drawing.Point(12, 41)
         Me.Label25.Name = "Label25"
         Me.Label25.Text = "WMM"
         '
         'cboqos
         '
         Me.cboqos.Items.AddRange(New Object() {"Silver (best effort)", "Gold (video)", "Platinum (voice)", "Bronze (background)"})
-        Me.cboqos.Location = New System.Drawing.Point(250, 57)
+        Me.cboqos.Location = New System.Drawing.Point(200, 10)
         Me.cboqos.Name = "cboqos"
         Me.cboqos.Size = New System.Drawing.Size(180, 22)
         '
         'lblqos
         '
         Me.lblqos.AutoSize = True
-        Me.lblqos.Location = New System.Drawing.Point(20, 60)
+        Me.lblqos.Location = New System.Drawing.Point(12, 13)
         Me.lblqos.Name = "lblqos"
         Me.lblqos.Text = "Quality of Service (QoS)"
         '
@@ -2385,105 +2385,105 @@ Partial Class frmwirelesssimulator
         'Label36
         '
         Me.Label36.AutoSize = True
-        Me.Label36.Location = New System.Drawing.Point(20, 396)
+        Me.Label36.Location = New System.Drawing.Point(12, 13)
         Me.Label36.Name = "Label36"
         Me.Label36.Text = "Allow AAA Override"
         '
         'CheckBox8
         '
         Me.CheckBox8.AutoSize = True
-        Me.CheckBox8.Location = New System.Drawing.Point(250, 393)
+        Me.CheckBox8.Location = New System.Drawing.Point(200, 12)
         Me.CheckBox8.Name = "CheckBox8"
         Me.CheckBox8.Text = "Enabled"
         '
         'CheckBox1
         '
         Me.CheckBox1.AutoSize = True
-        Me.CheckBox1.Location = New System.Drawing.Point(250, 365)
+        Me.CheckBox1.Location = New System.Drawing.Point(200, 40)
         Me.CheckBox1.Name = "CheckBox1"
         Me.CheckBox1.Text = "Enabled"
         '
         'Label37
         '
         Me.Label37.AutoSize = True
-        Me.Label37.Location = New System.Drawing.Point(20, 368)
+        Me.Label37.Location = New System.Drawing.Point(12, 41)
         Me.Label37.Name = "Label37"
         Me.Label37.Text = "Coverage Hole Detection"
         '
         'Label38
         '
         Me.Label38.AutoSize = True
-        Me.Label38.Location = New System.Drawing.Point(20, 340)
+        Me.Label38.Location = New System.Drawing.Point(12, 237)
         Me.Label38.Name = "Label38"
         Me.Label38.Text = "Maximum Allowed Clients"
         '
         'txtwlanmaxallowedclients
         '
-        Me.txtwlanmaxallowedclients.Location = New System.Drawing.Point(250, 337)
+        Me.txtwlanmaxallowedclients.Location = New System.Drawing.Point(200, 234)
         Me.txtwlanmaxallowedclients.Name = "txtwlanmaxallowedclients"
-        Me.txtwlanmaxallowedclients.Size = New System.Drawing.Size(180, 22)
+        Me.txtwlanmaxallowedclients.Size = New System.Drawing.Size(70, 22)
         Me.txtwlanmaxallowedclients.Text = "0"
         '
         'CheckBox2
         '
         Me.CheckBox2.AutoSize = True
-        Me.CheckBox2.Location = New System.Drawing.Point(250, 309)
+        Me.CheckBox2.Location = New System.Drawing.Point(200, 96)
         Me.CheckBox2.Name = "CheckBox2"
         Me.CheckBox2.Text = "Enabled"
         '
         'Label39
         '
         Me.Label39.AutoSize = True
-        Me.Label39.Location = New System.Drawing.Point(20, 312)
+        Me.Label39.Location = New System.Drawing.Point(12, 97)
         Me.Label39.Name = "Label39"
         Me.Label39.Text = "Aironet IE"
         '
         'lblwlanensessiontimeout
         '
         Me.lblwlanensessiontimeout.AutoSize = True
-        Me.lblwlanensessiontimeout.Location = New System.Drawing.Point(20, 284)
+        Me.lblwlanensessiontimeout.Location = New System.Drawing.Point(12, 69)
         Me.lblwlanensessiontimeout.Name = "lblwlanensessiontimeout"
         Me.lblwlanensessiontimeout.Text = "Enable Session Timeout"
         '
         'Label41
         '
         Me.Label41.AutoSize = True
-        Me.Label41.Location = New System.Drawing.Point(20, 256)
+        Me.Label41.Location = New System.Drawing.Point(12, 125)
         Me.Label41.Name = "Label41"
         Me.Label41.Text = "Diagnostic Channel"
         '
         'txtwlanensessiontimeout
         '
-        Me.txtwlanensessiontimeout.Location = New System.Drawing.Point(250, 225)
+        Me.txtwlanensessiontimeout.Location = New System.Drawing.Point(430, 66)
         Me.txtwlanensessiontimeout.Name = "txtwlanensessiontimeout"
-        Me.txtwlanensessiontimeout.Size = New System.Drawing.Size(180, 22)
+        Me.txtwlanensessiontimeout.Size = New System.Drawing.Size(70, 22)
         Me.txtwlanensessiontimeout.Visible = False
         Me.txtwlanensessiontimeout.Text = "0"
         '
         'TextBox8
         '
-        Me.TextBox8.Location = New System.Drawing.Point(250, 113)
+        Me.TextBox8.Location = New System.Drawing.Point(430, 206)
         Me.TextBox8.Name = "TextBox8"
-        Me.TextBox8.Size = New System.Drawing.Size(180, 22)
+        Me.TextBox8.Size = New System.Drawing.Size(70, 22)
         '
         'chkwlanensessiontimeout
         '
         Me.chkwlanensessiontimeout.AutoSize = True
-        Me.chkwlanensessiontimeout.Location = New System.Drawing.Point(250, 281)
+        Me.chkwlanensessiontimeout.Location = New System.Drawing.Point(200, 68)
         Me.chkwlanensessiontimeout.Name = "chkwlanensessiontimeout"
         Me.chkwlanensessiontimeout.Text = ""
         '
         'CheckBox7
         '
         Me.CheckBox7.AutoSize = True
-        Me.CheckBox7.Location = New System.Drawing.Point(250, 197)
+        Me.CheckBox7.Location = New System.Drawing.Point(200, 208)
         Me.CheckBox7.Name = "CheckBox7"
         Me.CheckBox7.Text = "Enabled"
         '
         'lblwlanensessiontimeoutsec
         '
         Me.lblwlanensessiontimeoutsec.AutoSize = True
-        Me.lblwlanensessiontimeoutsec.Location = New System.Drawing.Point(20, 228)
+        Me.lblwlanensessiontimeoutsec.Location = New System.Drawing.Point(290, 69)
         Me.lblwlanensessiontimeoutsec.Name = "lblwlanensessiontimeoutsec"
         Me.lblwlanensessiontimeoutsec.Visible = False
         Me.lblwlanensessiontimeoutsec.Text = "Session Timeout (secs)"
@@ -2491,81 +2491,81 @@ Partial Class frmwirelesssimulator
         'Label43
         '
         Me.Label43.AutoSize = True
-        Me.Label43.Location = New System.Drawing.Point(20, 200)
+        Me.Label43.Location = New System.Drawing.Point(12, 209)
         Me.Label43.Name = "Label43"
         Me.Label43.Text = "Client Exclusion"
         '
         'CheckBox4
         '
         Me.CheckBox4.AutoSize = True
-        Me.CheckBox4.Location = New System.Drawing.Point(250, 253)
+        Me.CheckBox4.Location = New System.Drawing.Point(200, 124)
         Me.CheckBox4.Name = "CheckBox4"
         Me.CheckBox4.Text = "Enabled"
         '
         'ComboBox2
         '
-        Me.ComboBox2.Location = New System.Drawing.Point(250, 169)
+        Me.ComboBox2.Location = New System.Drawing.Point(200, 150)
         Me.ComboBox2.Name = "ComboBox2"
         Me.ComboBox2.Size = New System.Drawing.Size(180, 22)
         '
         'Label44
         '
         Me.Label44.AutoSize = True
-        Me.Label44.Location = New System.Drawing.Point(20, 172)
+        Me.Label44.Location = New System.Drawing.Point(12, 153)
         Me.Label44.Name = "Label44"
         Me.Label44.Text = "Override Interface ACL"
         '
         'Label45
         '
         Me.Label45.AutoSize = True
-        Me.Label45.Location = New System.Drawing.Point(20, 144)
+        Me.Label45.Location = New System.Drawing.Point(12, 181)
         Me.Label45.Name = "Label45"
         Me.Label45.Text = "P2P Blocking Action"
         '
         'Label46
         '
         Me.Label46.AutoSize = True
-        Me.Label46.Location = New System.Drawing.Point(20, 116)
+        Me.Label46.Location = New System.Drawing.Point(290, 209)
         Me.Label46.Name = "Label46"
         Me.Label46.Text = "Timeout Value (secs)"
         '
         'ComboBox1
         '
-        Me.ComboBox1.Location = New System.Drawing.Point(250, 141)
+        Me.ComboBox1.Location = New System.Drawing.Point(200, 178)
         Me.ComboBox1.Name = "ComboBox1"
         Me.ComboBox1.Size = New System.Drawing.Size(180, 22)
         '
         'CheckBox5
         '
         Me.CheckBox5.AutoSize = True
-        Me.CheckBox5.Location = New System.Drawing.Point(250, 85)
+        Me.CheckBox5.Location = New System.Drawing.Point(200, 264)
         Me.CheckBox5.Name = "CheckBox5"
         Me.CheckBox5.Text = "Enabled"
         '
         'Label47
         '
         Me.Label47.AutoSize = True
-        Me.Label47.Location = New System.Drawing.Point(20, 88)
+        Me.Label47.Location = New System.Drawing.Point(12, 265)
         Me.Label47.Name = "Label47"
         Me.Label47.Text = "Static IP Tunneling"
         '
         'CheckBox6
         '
         Me.CheckBox6.AutoSize = True
-        Me.CheckBox6.Location = New System.Drawing.Point(250, 57)
+        Me.CheckBox6.Location = New System.Drawing.Point(200, 292)
         Me.CheckBox6.Name = "CheckBox6"
         Me.CheckBox6.Text = "Enabled"
         '
         'Label48
         '
         Me.Label48.AutoSize = True
-        Me.Label48.Location = New System.Drawing.Point(20, 60)
+        Me.Label48.Location = New System.Drawing.Point(12, 293)
         Me.Label48.Name = "Label48"
         Me.Label48.Text = "DHCP Addr. Assignment"
         '
         'panelinterfaceedit
         '
-        Me.panelinterfaceedit.Location = New System.Drawing.Point(20, 790)
+        Me.panelinterfaceedit.Location = New System.Drawing.Point(20, 55)
         Me.panelinterfaceedit.Name = "panelinterfaceedit"
         Me.panelinterfaceedit.Size = New System.Drawing.Size(660, 420)
         Me.panelinterfaceedit.Visible = False
@@ -2619,7 +2619,7 @@ Partial Class frmwirelesssimulator
         Me.dgcontrollerinterface.AllowUserToAddRows = False
         Me.dgcontrollerinterface.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
         Me.dgcontrollerinterface.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.Column1, Me.DataGridViewTextBoxColumn1, Me.DataGridViewTextBoxColumn2, Me.DataGridViewTextBoxColumn3})
-        Me.dgcontrollerinterface.Location = New System.Drawing.Point(20, 620)
+        Me.dgcontrollerinterface.Location = New System.Drawing.Point(20, 48)
         Me.dgcontrollerinterface.Name = "dgcontrollerinterface"
         Me.dgcontrollerinterface.Size = New System.Drawing.Size(640, 150)
         '
@@ -2632,420 +2632,420 @@ Partial Class frmwirelesssimulator
         '
         'txtwebauthproxyredport
         '
-        Me.txtwebauthproxyredport.Location = New System.Drawing.Point(250, 533)
+        Me.txtwebauthproxyredport.Location = New System.Drawing.Point(220, 472)
         Me.txtwebauthproxyredport.Name = "txtwebauthproxyredport"
         Me.txtwebauthproxyredport.Size = New System.Drawing.Size(180, 22)
         '
         'lblinttempalarm1
         '
         Me.lblinttempalarm1.AutoSize = True
-        Me.lblinttempalarm1.Location = New System.Drawing.Point(20, 592)
+        Me.lblinttempalarm1.Location = New System.Drawing.Point(220, 419)
         Me.lblinttempalarm1.Name = "lblinttempalarm1"
         Me.lblinttempalarm1.Text = "0 to 65 C"
         '
         'lblcommercial
         '
         Me.lblcommercial.AutoSize = True
-        Me.lblcommercial.Location = New System.Drawing.Point(20, 564)
+        Me.lblcommercial.Location = New System.Drawing.Point(220, 391)
         Me.lblcommercial.Name = "lblcommercial"
         Me.lblcommercial.Text = "Commercial (0 to 40 C)"
         '
         'txtarptimeout
         '
-        Me.txtarptimeout.Location = New System.Drawing.Point(250, 393)
+        Me.txtarptimeout.Location = New System.Drawing.Point(220, 332)
         Me.txtarptimeout.Name = "txtarptimeout"
         Me.txtarptimeout.Size = New System.Drawing.Size(180, 22)
         '
         'txtuseridletimeout
         '
-        Me.txtuseridletimeout.Location = New System.Drawing.Point(250, 365)
+        Me.txtuseridletimeout.Location = New System.Drawing.Point(220, 304)
         Me.txtuseridletimeout.Name = "txtuseridletimeout"
         Me.txtuseridletimeout.Size = New System.Drawing.Size(180, 22)
         '
         'txtrfgroupname
         '
-        Me.txtrfgroupname.Location = New System.Drawing.Point(250, 337)
+        Me.txtrfgroupname.Location = New System.Drawing.Point(220, 276)
         Me.txtrfgroupname.Name = "txtrfgroupname"
         Me.txtrfgroupname.Size = New System.Drawing.Size(180, 22)
         '
         'txtdefmobdomname
         '
-        Me.txtdefmobdomname.Location = New System.Drawing.Point(250, 309)
+        Me.txtdefmobdomname.Location = New System.Drawing.Point(220, 248)
         Me.txtdefmobdomname.Name = "txtdefmobdomname"
         Me.txtdefmobdomname.Size = New System.Drawing.Size(180, 22)
         '
         'lblwebauthproxyredport
         '
         Me.lblwebauthproxyredport.AutoSize = True
-        Me.lblwebauthproxyredport.Location = New System.Drawing.Point(20, 536)
+        Me.lblwebauthproxyredport.Location = New System.Drawing.Point(20, 475)
         Me.lblwebauthproxyredport.Name = "lblwebauthproxyredport"
         Me.lblwebauthproxyredport.Text = "WebAuth Proxy Redirection Port"
         '
         'lblwebauthproxyredmode
         '
         Me.lblwebauthproxyredmode.AutoSize = True
-        Me.lblwebauthproxyredmode.Location = New System.Drawing.Point(20, 508)
+        Me.lblwebauthproxyredmode.Location = New System.Drawing.Point(20, 447)
         Me.lblwebauthproxyredmode.Name = "lblwebauthproxyredmode"
         Me.lblwebauthproxyredmode.Text = "WebAuth Proxy Redirection Mode"
         '
         'lblinttempalarm
         '
         Me.lblinttempalarm.AutoSize = True
-        Me.lblinttempalarm.Location = New System.Drawing.Point(20, 480)
+        Me.lblinttempalarm.Location = New System.Drawing.Point(20, 419)
         Me.lblinttempalarm.Name = "lblinttempalarm"
         Me.lblinttempalarm.Text = "Internal Temp Alarm Limits"
         '
         'lblopenv
         '
         Me.lblopenv.AutoSize = True
-        Me.lblopenv.Location = New System.Drawing.Point(20, 452)
+        Me.lblopenv.Location = New System.Drawing.Point(20, 391)
         Me.lblopenv.Name = "lblopenv"
         Me.lblopenv.Text = "Operating Environment"
         '
         'lblwebradiusauthentication
         '
         Me.lblwebradiusauthentication.AutoSize = True
-        Me.lblwebradiusauthentication.Location = New System.Drawing.Point(20, 424)
+        Me.lblwebradiusauthentication.Location = New System.Drawing.Point(20, 363)
         Me.lblwebradiusauthentication.Name = "lblwebradiusauthentication"
         Me.lblwebradiusauthentication.Text = "Web Radius Authentication"
         '
         'lblarptimeout
         '
         Me.lblarptimeout.AutoSize = True
-        Me.lblarptimeout.Location = New System.Drawing.Point(20, 396)
+        Me.lblarptimeout.Location = New System.Drawing.Point(20, 335)
         Me.lblarptimeout.Name = "lblarptimeout"
         Me.lblarptimeout.Text = "ARP Timeout (seconds)"
         '
         'lbluserideltimeout
         '
         Me.lbluserideltimeout.AutoSize = True
-        Me.lbluserideltimeout.Location = New System.Drawing.Point(20, 368)
+        Me.lbluserideltimeout.Location = New System.Drawing.Point(20, 307)
         Me.lbluserideltimeout.Name = "lbluserideltimeout"
         Me.lbluserideltimeout.Text = "User Idle Timeout (seconds)"
         '
         'lblrfgroupname
         '
         Me.lblrfgroupname.AutoSize = True
-        Me.lblrfgroupname.Location = New System.Drawing.Point(20, 340)
+        Me.lblrfgroupname.Location = New System.Drawing.Point(20, 279)
         Me.lblrfgroupname.Name = "lblrfgroupname"
         Me.lblrfgroupname.Text = "RF-Network Name"
         '
         'lbldefmobilitydomname
         '
         Me.lbldefmobilitydomname.AutoSize = True
-        Me.lbldefmobilitydomname.Location = New System.Drawing.Point(20, 312)
+        Me.lbldefmobilitydomname.Location = New System.Drawing.Point(20, 251)
         Me.lbldefmobilitydomname.Name = "lbldefmobilitydomname"
         Me.lbldefmobilitydomname.Text = "Default Mobility Domain Name"
         '
         'lblfastssidchange
         '
         Me.lblfastssidchange.AutoSize = True
-        Me.lblfastssidchange.Location = New System.Drawing.Point(20, 284)
+        Me.lblfastssidchange.Location = New System.Drawing.Point(20, 223)
         Me.lblfastssidchange.Name = "lblfastssidchange"
         Me.lblfastssidchange.Text = "Fast SSID change"
         '
         'cbowebauthproxyredmode
         '
         Me.cbowebauthproxyredmode.Items.AddRange(New Object() {"Disabled", "Enabled"})
-        Me.cbowebauthproxyredmode.Location = New System.Drawing.Point(250, 505)
+        Me.cbowebauthproxyredmode.Location = New System.Drawing.Point(220, 444)
         Me.cbowebauthproxyredmode.Name = "cbowebauthproxyredmode"
         Me.cbowebauthproxyredmode.Size = New System.Drawing.Size(180, 22)
         '
         'cbowebradiusauth
         '
         Me.cbowebradiusauth.Items.AddRange(New Object() {"PAP", "CHAP", "MD5-CHAP"})
-        Me.cbowebradiusauth.Location = New System.Drawing.Point(250, 421)
+        Me.cbowebradiusauth.Location = New System.Drawing.Point(220, 360)
         Me.cbowebradiusauth.Name = "cbowebradiusauth"
         Me.cbowebradiusauth.Size = New System.Drawing.Size(180, 22)
         '
         'cbofastssidchange
         '
         Me.cbofastssidchange.Items.AddRange(New Object() {"Disabled", "Enabled"})
-        Me.cbofastssidchange.Location = New System.Drawing.Point(250, 281)
+        Me.cbofastssidchange.Location = New System.Drawing.Point(220, 220)
         Me.cbofastssidchange.Name = "cbofastssidchange"
         Me.cbofastssidchange.Size = New System.Drawing.Size(180, 22)
         '
         'cboapfallback
         '
         Me.cboapfallback.Items.AddRange(New Object() {"Enabled", "Disabled"})
-        Me.cboapfallback.Location = New System.Drawing.Point(250, 253)
+        Me.cboapfallback.Location = New System.Drawing.Point(220, 192)
         Me.cboapfallback.Name = "cboapfallback"
         Me.cboapfallback.Size = New System.Drawing.Size(180, 22)
         '
         'lblapfallback
         '
         Me.lblapfallback.AutoSize = True
-        Me.lblapfallback.Location = New System.Drawing.Point(20, 256)
+        Me.lblapfallback.Location = New System.Drawing.Point(20, 195)
         Me.lblapfallback.Name = "lblapfallback"
         Me.lblapfallback.Text = "AP Fallback"
         '
         'lblapmulticastgroupadd
         '
         Me.lblapmulticastgroupadd.AutoSize = True
-        Me.lblapmulticastgroupadd.Location = New System.Drawing.Point(20, 228)
+        Me.lblapmulticastgroupadd.Location = New System.Drawing.Point(20, 167)
         Me.lblapmulticastgroupadd.Name = "lblapmulticastgroupadd"
         Me.lblapmulticastgroupadd.Text = "Multicast Group Address"
         '
         'txtapmulticastmode
         '
-        Me.txtapmulticastmode.Location = New System.Drawing.Point(250, 200)
+        Me.txtapmulticastmode.Location = New System.Drawing.Point(220, 164)
         Me.txtapmulticastmode.Name = "txtapmulticastmode"
         Me.txtapmulticastmode.Size = New System.Drawing.Size(180, 22)
         '
         'cboapmulticastmode
         '
         Me.cboapmulticastmode.Items.AddRange(New Object() {"Unicast", "Multicast"})
-        Me.cboapmulticastmode.Location = New System.Drawing.Point(250, 225)
+        Me.cboapmulticastmode.Location = New System.Drawing.Point(220, 136)
         Me.cboapmulticastmode.Name = "cboapmulticastmode"
         Me.cboapmulticastmode.Size = New System.Drawing.Size(180, 22)
         '
         'lblmulticastmode
         '
         Me.lblmulticastmode.AutoSize = True
-        Me.lblmulticastmode.Location = New System.Drawing.Point(20, 172)
+        Me.lblmulticastmode.Location = New System.Drawing.Point(20, 139)
         Me.lblmulticastmode.Name = "lblmulticastmode"
         Me.lblmulticastmode.Text = "AP Multicast Mode"
         '
         'cbobroadcastforwarding
         '
         Me.cbobroadcastforwarding.Items.AddRange(New Object() {"Disabled", "Enabled"})
-        Me.cbobroadcastforwarding.Location = New System.Drawing.Point(250, 144)
+        Me.cbobroadcastforwarding.Location = New System.Drawing.Point(220, 108)
         Me.cbobroadcastforwarding.Name = "cbobroadcastforwarding"
         Me.cbobroadcastforwarding.Size = New System.Drawing.Size(180, 22)
         '
         'lblcontrollerbroadcast
         '
         Me.lblcontrollerbroadcast.AutoSize = True
-        Me.lblcontrollerbroadcast.Location = New System.Drawing.Point(20, 116)
+        Me.lblcontrollerbroadcast.Location = New System.Drawing.Point(20, 111)
         Me.lblcontrollerbroadcast.Name = "lblcontrollerbroadcast"
         Me.lblcontrollerbroadcast.Text = "Broadcast Forwarding"
         '
         'cboflowcontrolmode
         '
         Me.cboflowcontrolmode.Items.AddRange(New Object() {"Disabled", "Enabled"})
-        Me.cboflowcontrolmode.Location = New System.Drawing.Point(250, 85)
+        Me.cboflowcontrolmode.Location = New System.Drawing.Point(220, 80)
         Me.cboflowcontrolmode.Name = "cboflowcontrolmode"
         Me.cboflowcontrolmode.Size = New System.Drawing.Size(180, 22)
         '
         'lblflowcontrolmode
         '
         Me.lblflowcontrolmode.AutoSize = True
-        Me.lblflowcontrolmode.Location = New System.Drawing.Point(20, 88)
+        Me.lblflowcontrolmode.Location = New System.Drawing.Point(20, 83)
         Me.lblflowcontrolmode.Name = "lblflowcontrolmode"
         Me.lblflowcontrolmode.Text = "802.3x Flow Control Mode"
         '
         'txtcontrollernmae
         '
-        Me.txtcontrollernmae.Location = New System.Drawing.Point(250, 57)
+        Me.txtcontrollernmae.Location = New System.Drawing.Point(220, 52)
         Me.txtcontrollernmae.Name = "txtcontrollernmae"
         Me.txtcontrollernmae.Size = New System.Drawing.Size(180, 22)
         '
         'lblcontrollername
         '
         Me.lblcontrollername.AutoSize = True
-        Me.lblcontrollername.Location = New System.Drawing.Point(20, 60)
+        Me.lblcontrollername.Location = New System.Drawing.Point(20, 55)
         Me.lblcontrollername.Name = "lblcontrollername"
         Me.lblcontrollername.Text = "Name"
         '
         'lblinteditmacaddr
         '
         Me.lblinteditmacaddr.AutoSize = True
-        Me.lblinteditmacaddr.Location = New System.Drawing.Point(20, 592)
+        Me.lblinteditmacaddr.Location = New System.Drawing.Point(180, 57)
         Me.lblinteditmacaddr.Name = "lblinteditmacaddr"
         Me.lblinteditmacaddr.Text = ""
         '
         'lblinteditiname
         '
         Me.lblinteditiname.AutoSize = True
-        Me.lblinteditiname.Location = New System.Drawing.Point(20, 564)
+        Me.lblinteditiname.Location = New System.Drawing.Point(180, 30)
         Me.lblinteditiname.Name = "lblinteditiname"
         Me.lblinteditiname.Text = ""
         '
         'txtsecdhcpserver
         '
-        Me.txtsecdhcpserver.Location = New System.Drawing.Point(250, 505)
+        Me.txtsecdhcpserver.Location = New System.Drawing.Point(180, 405)
         Me.txtsecdhcpserver.Name = "txtsecdhcpserver"
         Me.txtsecdhcpserver.Size = New System.Drawing.Size(180, 22)
         '
         'txtprimarydhcpserver
         '
-        Me.txtprimarydhcpserver.Location = New System.Drawing.Point(250, 477)
+        Me.txtprimarydhcpserver.Location = New System.Drawing.Point(180, 378)
         Me.txtprimarydhcpserver.Name = "txtprimarydhcpserver"
         Me.txtprimarydhcpserver.Size = New System.Drawing.Size(180, 22)
         '
         'cbointeditaclname
         '
         Me.cbointeditaclname.Items.AddRange(New Object() {"none"})
-        Me.cbointeditaclname.Location = New System.Drawing.Point(250, 533)
+        Me.cbointeditaclname.Location = New System.Drawing.Point(180, 459)
         Me.cbointeditaclname.Name = "cbointeditaclname"
         Me.cbointeditaclname.Size = New System.Drawing.Size(180, 22)
         '
         'lblinteditaclname
         '
         Me.lblinteditaclname.AutoSize = True
-        Me.lblinteditaclname.Location = New System.Drawing.Point(20, 536)
+        Me.lblinteditaclname.Location = New System.Drawing.Point(0, 462)
         Me.lblinteditaclname.Name = "lblinteditaclname"
         Me.lblinteditaclname.Text = "ACL Name"
         '
         'lblsecdhcpserver
         '
         Me.lblsecdhcpserver.AutoSize = True
-        Me.lblsecdhcpserver.Location = New System.Drawing.Point(20, 508)
+        Me.lblsecdhcpserver.Location = New System.Drawing.Point(0, 408)
         Me.lblsecdhcpserver.Name = "lblsecdhcpserver"
         Me.lblsecdhcpserver.Text = "Secondary DHCP Server"
         '
         'lblprimarydhcpserver
         '
         Me.lblprimarydhcpserver.AutoSize = True
-        Me.lblprimarydhcpserver.Location = New System.Drawing.Point(20, 480)
+        Me.lblprimarydhcpserver.Location = New System.Drawing.Point(0, 381)
         Me.lblprimarydhcpserver.Name = "lblprimarydhcpserver"
         Me.lblprimarydhcpserver.Text = "Primary DHCP Server"
         '
         'txtinteditgateway
         '
-        Me.txtinteditgateway.Location = New System.Drawing.Point(250, 449)
+        Me.txtinteditgateway.Location = New System.Drawing.Point(180, 324)
         Me.txtinteditgateway.Name = "txtinteditgateway"
         Me.txtinteditgateway.Size = New System.Drawing.Size(180, 22)
         '
         'txtinteditnetmask
         '
-        Me.txtinteditnetmask.Location = New System.Drawing.Point(250, 421)
+        Me.txtinteditnetmask.Location = New System.Drawing.Point(180, 297)
         Me.txtinteditnetmask.Name = "txtinteditnetmask"
         Me.txtinteditnetmask.Size = New System.Drawing.Size(180, 22)
         '
         'txtinteditipadd
         '
-        Me.txtinteditipadd.Location = New System.Drawing.Point(250, 393)
+        Me.txtinteditipadd.Location = New System.Drawing.Point(180, 270)
         Me.txtinteditipadd.Name = "txtinteditipadd"
         Me.txtinteditipadd.Size = New System.Drawing.Size(180, 22)
         '
         'txtinteditvlanid
         '
-        Me.txtinteditvlanid.Location = New System.Drawing.Point(250, 365)
+        Me.txtinteditvlanid.Location = New System.Drawing.Point(180, 243)
         Me.txtinteditvlanid.Name = "txtinteditvlanid"
         Me.txtinteditvlanid.Size = New System.Drawing.Size(180, 22)
         '
         'lblinteditgateway
         '
         Me.lblinteditgateway.AutoSize = True
-        Me.lblinteditgateway.Location = New System.Drawing.Point(20, 452)
+        Me.lblinteditgateway.Location = New System.Drawing.Point(0, 327)
         Me.lblinteditgateway.Name = "lblinteditgateway"
         Me.lblinteditgateway.Text = "Gateway"
         '
         'lblinteditnetmask
         '
         Me.lblinteditnetmask.AutoSize = True
-        Me.lblinteditnetmask.Location = New System.Drawing.Point(20, 424)
+        Me.lblinteditnetmask.Location = New System.Drawing.Point(0, 300)
         Me.lblinteditnetmask.Name = "lblinteditnetmask"
         Me.lblinteditnetmask.Text = "Netmask"
         '
         'lblinteditipadd
         '
         Me.lblinteditipadd.AutoSize = True
-        Me.lblinteditipadd.Location = New System.Drawing.Point(20, 396)
+        Me.lblinteditipadd.Location = New System.Drawing.Point(0, 273)
         Me.lblinteditipadd.Name = "lblinteditipadd"
         Me.lblinteditipadd.Text = "IP Address"
         '
         'lblinteditvlanid
         '
         Me.lblinteditvlanid.AutoSize = True
-        Me.lblinteditvlanid.Location = New System.Drawing.Point(20, 368)
+        Me.lblinteditvlanid.Location = New System.Drawing.Point(0, 246)
         Me.lblinteditvlanid.Name = "lblinteditvlanid"
         Me.lblinteditvlanid.Text = "VLAN Identifier"
         '
         'txtinteditportnum
         '
-        Me.txtinteditportnum.Location = New System.Drawing.Point(250, 337)
+        Me.txtinteditportnum.Location = New System.Drawing.Point(180, 189)
         Me.txtinteditportnum.Name = "txtinteditportnum"
         Me.txtinteditportnum.Size = New System.Drawing.Size(180, 22)
         '
         'lblinteditportnum
         '
         Me.lblinteditportnum.AutoSize = True
-        Me.lblinteditportnum.Location = New System.Drawing.Point(20, 340)
+        Me.lblinteditportnum.Location = New System.Drawing.Point(0, 192)
         Me.lblinteditportnum.Name = "lblinteditportnum"
         Me.lblinteditportnum.Text = "Port Number"
         '
         'txtquarantinevlanid
         '
-        Me.txtquarantinevlanid.Location = New System.Drawing.Point(250, 312)
+        Me.txtquarantinevlanid.Location = New System.Drawing.Point(180, 135)
         Me.txtquarantinevlanid.Name = "txtquarantinevlanid"
         Me.txtquarantinevlanid.Size = New System.Drawing.Size(180, 22)
         '
         'lblinteditquantinevlanid
         '
         Me.lblinteditquantinevlanid.AutoSize = True
-        Me.lblinteditquantinevlanid.Location = New System.Drawing.Point(20, 284)
+        Me.lblinteditquantinevlanid.Location = New System.Drawing.Point(0, 138)
         Me.lblinteditquantinevlanid.Name = "lblinteditquantinevlanid"
         Me.lblinteditquantinevlanid.Text = "Quarantine Vlan Id"
         '
         'chkquarantine
         '
         Me.chkquarantine.AutoSize = True
-        Me.chkquarantine.Location = New System.Drawing.Point(250, 253)
+        Me.chkquarantine.Location = New System.Drawing.Point(180, 110)
         Me.chkquarantine.Name = "chkquarantine"
         Me.chkquarantine.Text = ""
         '
         'lblquarantine
         '
         Me.lblquarantine.AutoSize = True
-        Me.lblquarantine.Location = New System.Drawing.Point(20, 256)
+        Me.lblquarantine.Location = New System.Drawing.Point(0, 111)
         Me.lblquarantine.Name = "lblquarantine"
         Me.lblquarantine.Text = "Quarantine"
         '
         'lblinteditmacadd
         '
         Me.lblinteditmacadd.AutoSize = True
-        Me.lblinteditmacadd.Location = New System.Drawing.Point(20, 228)
+        Me.lblinteditmacadd.Location = New System.Drawing.Point(0, 57)
         Me.lblinteditmacadd.Name = "lblinteditmacadd"
         Me.lblinteditmacadd.Text = "MAC Address"
         '
         'lblinteditintname
         '
         Me.lblinteditintname.AutoSize = True
-        Me.lblinteditintname.Location = New System.Drawing.Point(20, 200)
+        Me.lblinteditintname.Location = New System.Drawing.Point(0, 30)
         Me.lblinteditintname.Name = "lblinteditintname"
         Me.lblinteditintname.Text = "Interface Name"
         '
         'lblacllist
         '
         Me.lblacllist.AutoSize = True
-        Me.lblacllist.Location = New System.Drawing.Point(20, 172)
+        Me.lblacllist.Location = New System.Drawing.Point(0, 435)
         Me.lblacllist.Name = "lblacllist"
         Me.lblacllist.Text = "Access Control List"
         '
         'lbldhcpinfo
         '
         Me.lbldhcpinfo.AutoSize = True
-        Me.lbldhcpinfo.Location = New System.Drawing.Point(20, 144)
+        Me.lbldhcpinfo.Location = New System.Drawing.Point(0, 354)
         Me.lbldhcpinfo.Name = "lbldhcpinfo"
         Me.lbldhcpinfo.Text = "DHCP Information"
         '
         'lblinteditintadd
         '
         Me.lblinteditintadd.AutoSize = True
-        Me.lblinteditintadd.Location = New System.Drawing.Point(20, 116)
+        Me.lblinteditintadd.Location = New System.Drawing.Point(0, 219)
         Me.lblinteditintadd.Name = "lblinteditintadd"
         Me.lblinteditintadd.Text = "Interface Address"
         '
         'lblinteditphyinfo
         '
         Me.lblinteditphyinfo.AutoSize = True
-        Me.lblinteditphyinfo.Location = New System.Drawing.Point(20, 88)
+        Me.lblinteditphyinfo.Location = New System.Drawing.Point(0, 165)
         Me.lblinteditphyinfo.Name = "lblinteditphyinfo"
         Me.lblinteditphyinfo.Text = "Physical Information"
         '
         'lblinteditconfiguration
         '
         Me.lblinteditconfiguration.AutoSize = True
-        Me.lblinteditconfiguration.Location = New System.Drawing.Point(20, 60)
+        Me.lblinteditconfiguration.Location = New System.Drawing.Point(0, 84)
         Me.lblinteditconfiguration.Name = "lblinteditconfiguration"
         Me.lblinteditconfiguration.Text = "Configuration"
         '
         'lblinteditgeninfo
         '
         Me.lblinteditgeninfo.AutoSize = True
-        Me.lblinteditgeninfo.Location = New System.Drawing.Point(20, 15)
+        Me.lblinteditgeninfo.Location = New System.Drawing.Point(0, 3)
         Me.lblinteditgeninfo.Name = "lblinteditgeninfo"
         Me.lblinteditgeninfo.Text = "General Information"
         '
@@ -3376,12 +3376,12 @@ Partial Class frmwirelesssimulator
         'lblstationidtype1
         '
         Me.lblstationidtype1.AutoSize = True
-        Me.lblstationidtype1.Location = New System.Drawing.Point(20, 722)
+        Me.lblstationidtype1.Location = New System.Drawing.Point(345, 71)
         Me.lblstationidtype1.Name = "lblstationidtype1"
         '
         'panelradiusauthentication
         '
-        Me.panelradiusauthentication.Location = New System.Drawing.Point(20, 682)
+        Me.panelradiusauthentication.Location = New System.Drawing.Point(20, 38)
         Me.panelradiusauthentication.Name = "panelradiusauthentication"
         Me.panelradiusauthentication.Size = New System.Drawing.Size(660, 420)
         Me.panelradiusauthentication.Visible = False
@@ -3420,49 +3420,49 @@ Partial Class frmwirelesssimulator
         'cbomacdelimeter
         '
         Me.cbomacdelimeter.Items.AddRange(New Object() {"Colon", "Hyphen", "Single Hyphen", "No Delimiter"})
-        Me.cbomacdelimeter.Location = New System.Drawing.Point(250, 651)
+        Me.cbomacdelimeter.Location = New System.Drawing.Point(155, 156)
         Me.cbomacdelimeter.Name = "cbomacdelimeter"
         Me.cbomacdelimeter.Size = New System.Drawing.Size(180, 22)
         '
         'lblmacdelimeter
         '
         Me.lblmacdelimeter.AutoSize = True
-        Me.lblmacdelimeter.Location = New System.Drawing.Point(20, 654)
+        Me.lblmacdelimeter.Location = New System.Drawing.Point(26, 161)
         Me.lblmacdelimeter.Name = "lblmacdelimeter"
         Me.lblmacdelimeter.Text = "MAC Delimiter"
         '
         'lblaeskeywrap1
         '
         Me.lblaeskeywrap1.AutoSize = True
-        Me.lblaeskeywrap1.Location = New System.Drawing.Point(20, 626)
+        Me.lblaeskeywrap1.Location = New System.Drawing.Point(26, 132)
         Me.lblaeskeywrap1.Name = "lblaeskeywrap1"
         Me.lblaeskeywrap1.Text = "(Designed for FIPS customers and requires a key wrap compliant RADIUS server)"
         '
         'chkaeskeywrap
         '
         Me.chkaeskeywrap.AutoSize = True
-        Me.chkaeskeywrap.Location = New System.Drawing.Point(250, 595)
+        Me.chkaeskeywrap.Location = New System.Drawing.Point(155, 110)
         Me.chkaeskeywrap.Name = "chkaeskeywrap"
         Me.chkaeskeywrap.Text = ""
         '
         'lblaeskeywrap
         '
         Me.lblaeskeywrap.AutoSize = True
-        Me.lblaeskeywrap.Location = New System.Drawing.Point(20, 598)
+        Me.lblaeskeywrap.Location = New System.Drawing.Point(26, 109)
         Me.lblaeskeywrap.Name = "lblaeskeywrap"
         Me.lblaeskeywrap.Text = "Use AES Key Wrap"
         '
         'cbostationidtype
         '
         Me.cbostationidtype.Items.AddRange(New Object() {"IP Address", "System MAC Address", "AP MAC Address"})
-        Me.cbostationidtype.Location = New System.Drawing.Point(250, 567)
+        Me.cbostationidtype.Location = New System.Drawing.Point(155, 68)
         Me.cbostationidtype.Name = "cbostationidtype"
         Me.cbostationidtype.Size = New System.Drawing.Size(180, 22)
         '
         'lblstationidtype
         '
         Me.lblstationidtype.AutoSize = True
-        Me.lblstationidtype.Location = New System.Drawing.Point(20, 570)
+        Me.lblstationidtype.Location = New System.Drawing.Point(26, 71)
         Me.lblstationidtype.Name = "lblstationidtype"
         Me.lblstationidtype.Text = "Call Station ID Type"
         '
@@ -3471,9 +3471,9 @@ Partial Class frmwirelesssimulator
         Me.dgradiusserver.AllowUserToAddRows = False
         Me.dgradiusserver.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
         Me.dgradiusserver.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.DataGridViewCheckBoxColumn1, Me.DataGridViewCheckBoxColumn2, Me.DataGridViewLinkColumn1, Me.DataGridViewTextBoxColumn13, Me.DataGridViewTextBoxColumn14, Me.DataGridViewTextBoxColumn15, Me.DataGridViewTextBoxColumn16})
-        Me.dgradiusserver.Location = New System.Drawing.Point(20, 190)
+        Me.dgradiusserver.Location = New System.Drawing.Point(26, 195)
         Me.dgradiusserver.Name = "dgradiusserver"
-        Me.dgradiusserver.Size = New System.Drawing.Size(640, 150)
+        Me.dgradiusserver.Size = New System.Drawing.Size(540, 96)
         '
         'lblradiusdescription
         '
@@ -3487,18 +3487,18 @@ Partial Class frmwirelesssimulator
         Me.dgldap.AllowUserToAddRows = False
         Me.dgldap.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
         Me.dgldap.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.DataGridViewLinkColumn4, Me.DataGridViewTextBoxColumn21, Me.DataGridViewTextBoxColumn22, Me.DataGridViewTextBoxColumn23, Me.DataGridViewTextBoxColumn24})
-        Me.dgldap.Location = New System.Drawing.Point(20, 230)
+        Me.dgldap.Location = New System.Drawing.Point(20, 53)
         Me.dgldap.Name = "dgldap"
-        Me.dgldap.Size = New System.Drawing.Size(640, 150)
+        Me.dgldap.Size = New System.Drawing.Size(371, 132)
         '
         'dgradiusacc
         '
         Me.dgradiusacc.AllowUserToAddRows = False
         Me.dgradiusacc.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
         Me.dgradiusacc.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.DataGridViewCheckBoxColumn7, Me.DataGridViewLinkColumn5, Me.DataGridViewTextBoxColumn20, Me.DataGridViewTextBoxColumn25, Me.DataGridViewTextBoxColumn26, Me.DataGridViewTextBoxColumn27})
-        Me.dgradiusacc.Location = New System.Drawing.Point(20, 60)
+        Me.dgradiusacc.Location = New System.Drawing.Point(26, 109)
         Me.dgradiusacc.Name = "dgradiusacc"
-        Me.dgradiusacc.Size = New System.Drawing.Size(640, 150)
+        Me.dgradiusacc.Size = New System.Drawing.Size(540, 96)
         '
         'lblserverind
         '
@@ -3510,177 +3510,177 @@ Partial Class frmwirelesssimulator
         'lblservertimeoutseconds
         '
         Me.lblservertimeoutseconds.AutoSize = True
-        Me.lblservertimeoutseconds.Location = New System.Drawing.Point(20, 508)
+        Me.lblservertimeoutseconds.Location = New System.Drawing.Point(243, 300)
         Me.lblservertimeoutseconds.Name = "lblservertimeoutseconds"
         Me.lblservertimeoutseconds.Text = "seconds"
         '
         'txtservertimeout
         '
-        Me.txtservertimeout.Location = New System.Drawing.Point(250, 533)
+        Me.txtservertimeout.Location = New System.Drawing.Point(160, 293)
         Me.txtservertimeout.Name = "txtservertimeout"
-        Me.txtservertimeout.Size = New System.Drawing.Size(180, 22)
+        Me.txtservertimeout.Size = New System.Drawing.Size(75, 23)
         '
         'cboserverrfcsupport
         '
         Me.cboserverrfcsupport.Items.AddRange(New Object() {"Enabled", "Disabled"})
-        Me.cboserverrfcsupport.Location = New System.Drawing.Point(250, 505)
+        Me.cboserverrfcsupport.Location = New System.Drawing.Point(160, 264)
         Me.cboserverrfcsupport.Name = "cboserverrfcsupport"
         Me.cboserverrfcsupport.Size = New System.Drawing.Size(180, 22)
         '
         'cboserverstatus
         '
         Me.cboserverstatus.Items.AddRange(New Object() {"Enabled", "Disabled"})
-        Me.cboserverstatus.Location = New System.Drawing.Point(250, 365)
+        Me.cboserverstatus.Location = New System.Drawing.Point(160, 233)
         Me.cboserverstatus.Name = "cboserverstatus"
         Me.cboserverstatus.Size = New System.Drawing.Size(180, 22)
         '
         'chkipsec
         '
         Me.chkipsec.AutoSize = True
-        Me.chkipsec.Location = New System.Drawing.Point(250, 449)
+        Me.chkipsec.Location = New System.Drawing.Point(160, 371)
         Me.chkipsec.Name = "chkipsec"
         Me.chkipsec.Text = "Enable"
         '
         'chkmanagement
         '
         Me.chkmanagement.AutoSize = True
-        Me.chkmanagement.Location = New System.Drawing.Point(250, 480)
+        Me.chkmanagement.Location = New System.Drawing.Point(160, 346)
         Me.chkmanagement.Name = "chkmanagement"
         Me.chkmanagement.Text = "Enable"
         '
         'chknetworkuser
         '
         Me.chknetworkuser.AutoSize = True
-        Me.chknetworkuser.Location = New System.Drawing.Point(250, 393)
+        Me.chknetworkuser.Location = New System.Drawing.Point(160, 321)
         Me.chknetworkuser.Name = "chknetworkuser"
         Me.chknetworkuser.Text = "Enable"
         '
         'lblipsec
         '
         Me.lblipsec.AutoSize = True
-        Me.lblipsec.Location = New System.Drawing.Point(20, 452)
+        Me.lblipsec.Location = New System.Drawing.Point(12, 375)
         Me.lblipsec.Name = "lblipsec"
         Me.lblipsec.Text = "IPSec"
         '
         'lblradiusmanagement
         '
         Me.lblradiusmanagement.AutoSize = True
-        Me.lblradiusmanagement.Location = New System.Drawing.Point(20, 424)
+        Me.lblradiusmanagement.Location = New System.Drawing.Point(12, 347)
         Me.lblradiusmanagement.Name = "lblradiusmanagement"
         Me.lblradiusmanagement.Text = "Management"
         '
         'lblnetworkuser
         '
         Me.lblnetworkuser.AutoSize = True
-        Me.lblnetworkuser.Location = New System.Drawing.Point(20, 396)
+        Me.lblnetworkuser.Location = New System.Drawing.Point(12, 322)
         Me.lblnetworkuser.Name = "lblnetworkuser"
         Me.lblnetworkuser.Text = "Network User"
         '
         'lblservertimeout
         '
         Me.lblservertimeout.AutoSize = True
-        Me.lblservertimeout.Location = New System.Drawing.Point(20, 368)
+        Me.lblservertimeout.Location = New System.Drawing.Point(12, 300)
         Me.lblservertimeout.Name = "lblservertimeout"
         Me.lblservertimeout.Text = "Server Timeout"
         '
         'lblsupportedrfc
         '
         Me.lblsupportedrfc.AutoSize = True
-        Me.lblsupportedrfc.Location = New System.Drawing.Point(20, 340)
+        Me.lblsupportedrfc.Location = New System.Drawing.Point(12, 272)
         Me.lblsupportedrfc.Name = "lblsupportedrfc"
         Me.lblsupportedrfc.Text = "Support for RFC 3576"
         '
         'lblradiusserverstatus
         '
         Me.lblradiusserverstatus.AutoSize = True
-        Me.lblradiusserverstatus.Location = New System.Drawing.Point(20, 312)
+        Me.lblradiusserverstatus.Location = New System.Drawing.Point(12, 241)
         Me.lblradiusserverstatus.Name = "lblradiusserverstatus"
         Me.lblradiusserverstatus.Text = "Server Status"
         '
         'txtportnum
         '
-        Me.txtportnum.Location = New System.Drawing.Point(250, 281)
+        Me.txtportnum.Location = New System.Drawing.Point(160, 205)
         Me.txtportnum.Name = "txtportnum"
         Me.txtportnum.Size = New System.Drawing.Size(180, 22)
         '
         'lblportnum
         '
         Me.lblportnum.AutoSize = True
-        Me.lblportnum.Location = New System.Drawing.Point(20, 284)
+        Me.lblportnum.Location = New System.Drawing.Point(12, 212)
         Me.lblportnum.Name = "lblportnum"
         Me.lblportnum.Text = "Port Number"
         '
         'lblkeywrap2
         '
         Me.lblkeywrap2.AutoSize = True
-        Me.lblkeywrap2.Location = New System.Drawing.Point(20, 256)
+        Me.lblkeywrap2.Location = New System.Drawing.Point(181, 160)
         Me.lblkeywrap2.Name = "lblkeywrap2"
         Me.lblkeywrap2.Text = "(Designed for FIPS customers and requires a key wrap compliant RADIUS server)"
         '
         'chkkeywrap1
         '
         Me.chkkeywrap1.AutoSize = True
-        Me.chkkeywrap1.Location = New System.Drawing.Point(250, 225)
+        Me.chkkeywrap1.Location = New System.Drawing.Point(160, 165)
         Me.chkkeywrap1.Name = "chkkeywrap1"
         Me.chkkeywrap1.Text = ""
         '
         'lblkeywrap1
         '
         Me.lblkeywrap1.AutoSize = True
-        Me.lblkeywrap1.Location = New System.Drawing.Point(20, 228)
+        Me.lblkeywrap1.Location = New System.Drawing.Point(12, 160)
         Me.lblkeywrap1.Name = "lblkeywrap1"
         Me.lblkeywrap1.Text = "Key Wrap"
         '
         'txtconfirmsharedsecret
         '
-        Me.txtconfirmsharedsecret.Location = New System.Drawing.Point(250, 197)
+        Me.txtconfirmsharedsecret.Location = New System.Drawing.Point(160, 128)
         Me.txtconfirmsharedsecret.Name = "txtconfirmsharedsecret"
         Me.txtconfirmsharedsecret.Size = New System.Drawing.Size(180, 22)
         '
         'lblconfirmsharedsecret
         '
         Me.lblconfirmsharedsecret.AutoSize = True
-        Me.lblconfirmsharedsecret.Location = New System.Drawing.Point(20, 200)
+        Me.lblconfirmsharedsecret.Location = New System.Drawing.Point(12, 128)
         Me.lblconfirmsharedsecret.Name = "lblconfirmsharedsecret"
         Me.lblconfirmsharedsecret.Text = "Confirm Shared Secret"
         '
         'txtsharedsecret
         '
-        Me.txtsharedsecret.Location = New System.Drawing.Point(250, 169)
+        Me.txtsharedsecret.Location = New System.Drawing.Point(160, 100)
         Me.txtsharedsecret.Name = "txtsharedsecret"
         Me.txtsharedsecret.Size = New System.Drawing.Size(180, 22)
         '
         'cbosharedsecretformat
         '
         Me.cbosharedsecretformat.Items.AddRange(New Object() {"ASCII", "Hex"})
-        Me.cbosharedsecretformat.Location = New System.Drawing.Point(250, 141)
+        Me.cbosharedsecretformat.Location = New System.Drawing.Point(160, 71)
         Me.cbosharedsecretformat.Name = "cbosharedsecretformat"
-        Me.cbosharedsecretformat.Size = New System.Drawing.Size(180, 22)
+        Me.cbosharedsecretformat.Size = New System.Drawing.Size(136, 23)
         '
         'lblsharedsecret
         '
         Me.lblsharedsecret.AutoSize = True
-        Me.lblsharedsecret.Location = New System.Drawing.Point(20, 172)
+        Me.lblsharedsecret.Location = New System.Drawing.Point(12, 103)
         Me.lblsharedsecret.Name = "lblsharedsecret"
         Me.lblsharedsecret.Text = "Shared Secret"
         '
         'lblsharedsecretformat
         '
         Me.lblsharedsecretformat.AutoSize = True
-        Me.lblsharedsecretformat.Location = New System.Drawing.Point(20, 144)
+        Me.lblsharedsecretformat.Location = New System.Drawing.Point(12, 74)
         Me.lblsharedsecretformat.Name = "lblsharedsecretformat"
         Me.lblsharedsecretformat.Text = "Shared Secret Format"
         '
         'txtserveripadd
         '
-        Me.txtserveripadd.Location = New System.Drawing.Point(250, 113)
+        Me.txtserveripadd.Location = New System.Drawing.Point(158, 41)
         Me.txtserveripadd.Name = "txtserveripadd"
         Me.txtserveripadd.Size = New System.Drawing.Size(180, 22)
         '
         'lblserveripadd
         '
         Me.lblserveripadd.AutoSize = True
-        Me.lblserveripadd.Location = New System.Drawing.Point(20, 116)
+        Me.lblserveripadd.Location = New System.Drawing.Point(12, 41)
         Me.lblserveripadd.Name = "lblserveripadd"
         Me.lblserveripadd.Text = "Server IP Address"
         '
@@ -3700,21 +3700,21 @@ Partial Class frmwirelesssimulator
         'lbluserobjecttype
         '
         Me.lbluserobjecttype.AutoSize = True
-        Me.lbluserobjecttype.Location = New System.Drawing.Point(20, 60)
+        Me.lbluserobjecttype.Location = New System.Drawing.Point(12, 239)
         Me.lbluserobjecttype.Name = "lbluserobjecttype"
         Me.lbluserobjecttype.Text = "User Object Type"
         '
         'txtuserobjecttype
         '
-        Me.txtuserobjecttype.Location = New System.Drawing.Point(250, 57)
+        Me.txtuserobjecttype.Location = New System.Drawing.Point(158, 232)
         Me.txtuserobjecttype.Name = "txtuserobjecttype"
         Me.txtuserobjecttype.Size = New System.Drawing.Size(180, 22)
         '
         'paneleap1
         '
-        Me.paneleap1.Location = New System.Drawing.Point(20, 258)
+        Me.paneleap1.Location = New System.Drawing.Point(27, 52)
         Me.paneleap1.Name = "paneleap1"
-        Me.paneleap1.Size = New System.Drawing.Size(660, 420)
+        Me.paneleap1.Size = New System.Drawing.Size(560, 330)
         Me.paneleap1.Visible = False
         Me.paneleap1.Controls.Add(Me.lbllocaleapprofname)
         Me.paneleap1.Controls.Add(Me.cboeapcertissuer)
@@ -3758,9 +3758,9 @@ Partial Class frmwirelesssimulator
         Me.dglocaleap.AllowUserToAddRows = False
         Me.dglocaleap.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
         Me.dglocaleap.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.DataGridViewLinkColumn2, Me.DataGridViewCheckBoxColumn3, Me.DataGridViewCheckBoxColumn4, Me.DataGridViewCheckBoxColumn5, Me.DataGridViewCheckBoxColumn6})
-        Me.dglocaleap.Location = New System.Drawing.Point(20, 88)
+        Me.dglocaleap.Location = New System.Drawing.Point(27, 52)
         Me.dglocaleap.Name = "dglocaleap"
-        Me.dglocaleap.Size = New System.Drawing.Size(640, 150)
+        Me.dglocaleap.Size = New System.Drawing.Size(560, 150)
         '
         'lbllocaleap
         '
@@ -3771,176 +3771,176 @@ Partial Class frmwirelesssimulator
         '
         'txteapprofname
         '
-        Me.txteapprofname.Location = New System.Drawing.Point(250, 57)
+        Me.txteapprofname.Location = New System.Drawing.Point(102, 43)
         Me.txteapprofname.Name = "txteapprofname"
         Me.txteapprofname.Size = New System.Drawing.Size(180, 22)
         '
         'lbleapprofname
         '
         Me.lbleapprofname.AutoSize = True
-        Me.lbleapprofname.Location = New System.Drawing.Point(20, 60)
+        Me.lbleapprofname.Location = New System.Drawing.Point(20, 43)
         Me.lbleapprofname.Name = "lbleapprofname"
         Me.lbleapprofname.Text = "Profile Name"
         '
         'lbllocaleapprofname
         '
         Me.lbllocaleapprofname.AutoSize = True
-        Me.lbllocaleapprofname.Location = New System.Drawing.Point(20, 452)
+        Me.lbllocaleapprofname.Location = New System.Drawing.Point(12, 13)
         Me.lbllocaleapprofname.Name = "lbllocaleapprofname"
         Me.lbllocaleapprofname.Text = "Profile Name"
         '
         'cboeapcertissuer
         '
         Me.cboeapcertissuer.Items.AddRange(New Object() {"Cisco", "Vendor"})
-        Me.cboeapcertissuer.Location = New System.Drawing.Point(250, 424)
+        Me.cboeapcertissuer.Location = New System.Drawing.Point(200, 206)
         Me.cboeapcertissuer.Name = "cboeapcertissuer"
         Me.cboeapcertissuer.Size = New System.Drawing.Size(180, 22)
         '
         'lbleapfast
         '
         Me.lbleapfast.AutoSize = True
-        Me.lbleapfast.Location = New System.Drawing.Point(20, 396)
+        Me.lbleapfast.Location = New System.Drawing.Point(12, 69)
         Me.lbleapfast.Name = "lbleapfast"
         Me.lbleapfast.Text = "EAP-FAST"
         '
         'chkeapcacert
         '
         Me.chkeapcacert.AutoSize = True
-        Me.chkeapcacert.Location = New System.Drawing.Point(250, 253)
+        Me.chkeapcacert.Location = New System.Drawing.Point(200, 236)
         Me.chkeapcacert.Name = "chkeapcacert"
         Me.chkeapcacert.Text = "Enabled"
         '
         'lblpeap
         '
         Me.lblpeap.AutoSize = True
-        Me.lblpeap.Location = New System.Drawing.Point(20, 368)
+        Me.lblpeap.Location = New System.Drawing.Point(12, 125)
         Me.lblpeap.Name = "lblpeap"
         Me.lblpeap.Text = "PEAP"
         '
         'chkeapcertdate
         '
         Me.chkeapcertdate.AutoSize = True
-        Me.chkeapcertdate.Location = New System.Drawing.Point(250, 281)
+        Me.chkeapcertdate.Location = New System.Drawing.Point(200, 292)
         Me.chkeapcertdate.Name = "chkeapcertdate"
         Me.chkeapcertdate.Text = "Enabled"
         '
         'lbleaplocalcertificate
         '
         Me.lbleaplocalcertificate.AutoSize = True
-        Me.lbleaplocalcertificate.Location = New System.Drawing.Point(20, 340)
+        Me.lbleaplocalcertificate.Location = New System.Drawing.Point(12, 153)
         Me.lbleaplocalcertificate.Name = "lbleaplocalcertificate"
         Me.lbleaplocalcertificate.Text = "Local Certificate Required"
         '
         'chkeapcnident
         '
         Me.chkeapcnident.AutoSize = True
-        Me.chkeapcnident.Location = New System.Drawing.Point(250, 197)
+        Me.chkeapcnident.Location = New System.Drawing.Point(200, 264)
         Me.chkeapcnident.Name = "chkeapcnident"
         Me.chkeapcnident.Text = "Enabled"
         '
         'lbleapclientcertificate
         '
         Me.lbleapclientcertificate.AutoSize = True
-        Me.lbleapclientcertificate.Location = New System.Drawing.Point(20, 312)
+        Me.lbleapclientcertificate.Location = New System.Drawing.Point(12, 181)
         Me.lbleapclientcertificate.Name = "lbleapclientcertificate"
         Me.lbleapclientcertificate.Text = "Client Certificate Required"
         '
         'chkeapclientcert
         '
         Me.chkeapclientcert.AutoSize = True
-        Me.chkeapclientcert.Location = New System.Drawing.Point(250, 309)
+        Me.chkeapclientcert.Location = New System.Drawing.Point(200, 180)
         Me.chkeapclientcert.Name = "chkeapclientcert"
         Me.chkeapclientcert.Text = "Enabled"
         '
         'lbleapcertificateissuer
         '
         Me.lbleapcertificateissuer.AutoSize = True
-        Me.lbleapcertificateissuer.Location = New System.Drawing.Point(20, 284)
+        Me.lbleapcertificateissuer.Location = New System.Drawing.Point(12, 209)
         Me.lbleapcertificateissuer.Name = "lbleapcertificateissuer"
         Me.lbleapcertificateissuer.Text = "Certificate Issuer"
         '
         'chkeaplocalcert
         '
         Me.chkeaplocalcert.AutoSize = True
-        Me.chkeaplocalcert.Location = New System.Drawing.Point(250, 337)
+        Me.chkeaplocalcert.Location = New System.Drawing.Point(200, 152)
         Me.chkeaplocalcert.Name = "chkeaplocalcert"
         Me.chkeaplocalcert.Text = "Enabled"
         '
         'lbleapcacertificate
         '
         Me.lbleapcacertificate.AutoSize = True
-        Me.lbleapcacertificate.Location = New System.Drawing.Point(20, 256)
+        Me.lbleapcacertificate.Location = New System.Drawing.Point(12, 237)
         Me.lbleapcacertificate.Name = "lbleapcacertificate"
         Me.lbleapcacertificate.Text = "Check against CA certificates"
         '
         'chkpeap
         '
         Me.chkpeap.AutoSize = True
-        Me.chkpeap.Location = New System.Drawing.Point(250, 228)
+        Me.chkpeap.Location = New System.Drawing.Point(200, 124)
         Me.chkpeap.Name = "chkpeap"
         Me.chkpeap.Text = ""
         '
         'lbleapcnidentity
         '
         Me.lbleapcnidentity.AutoSize = True
-        Me.lbleapcnidentity.Location = New System.Drawing.Point(20, 200)
+        Me.lbleapcnidentity.Location = New System.Drawing.Point(12, 265)
         Me.lbleapcnidentity.Name = "lbleapcnidentity"
         Me.lbleapcnidentity.Text = "Verify Certificate CN Identity"
         '
         'chkeaptls
         '
         Me.chkeaptls.AutoSize = True
-        Me.chkeaptls.Location = New System.Drawing.Point(250, 85)
+        Me.chkeaptls.Location = New System.Drawing.Point(200, 96)
         Me.chkeaptls.Name = "chkeaptls"
         Me.chkeaptls.Text = ""
         '
         'lbleapdatevalidity
         '
         Me.lbleapdatevalidity.AutoSize = True
-        Me.lbleapdatevalidity.Location = New System.Drawing.Point(20, 172)
+        Me.lbleapdatevalidity.Location = New System.Drawing.Point(12, 293)
         Me.lbleapdatevalidity.Name = "lbleapdatevalidity"
         Me.lbleapdatevalidity.Text = "Check Certificate Date Validity"
         '
         'chkeapfast
         '
         Me.chkeapfast.AutoSize = True
-        Me.chkeapfast.Location = New System.Drawing.Point(250, 393)
+        Me.chkeapfast.Location = New System.Drawing.Point(200, 68)
         Me.chkeapfast.Name = "chkeapfast"
         Me.chkeapfast.Text = ""
         '
         'lblleap
         '
         Me.lblleap.AutoSize = True
-        Me.lblleap.Location = New System.Drawing.Point(20, 144)
+        Me.lblleap.Location = New System.Drawing.Point(12, 41)
         Me.lblleap.Name = "lblleap"
         Me.lblleap.Text = "LEAP"
         '
         'chkleap
         '
         Me.chkleap.AutoSize = True
-        Me.chkleap.Location = New System.Drawing.Point(250, 116)
+        Me.chkleap.Location = New System.Drawing.Point(200, 40)
         Me.chkleap.Name = "chkleap"
         Me.chkleap.Text = ""
         '
         'lbleaptls
         '
         Me.lbleaptls.AutoSize = True
-        Me.lbleaptls.Location = New System.Drawing.Point(20, 88)
+        Me.lbleaptls.Location = New System.Drawing.Point(12, 97)
         Me.lbleaptls.Name = "lbleaptls"
         Me.lbleaptls.Text = "EAP-TLS"
         '
         'lbllocaleapprofilename1
         '
         Me.lbllocaleapprofilename1.AutoSize = True
-        Me.lbllocaleapprofilename1.Location = New System.Drawing.Point(20, 60)
+        Me.lbllocaleapprofilename1.Location = New System.Drawing.Point(200, 13)
         Me.lbllocaleapprofilename1.Name = "lbllocaleapprofilename1"
         Me.lbllocaleapprofilename1.Text = ""
         '
         'panellocalnetusers1
         '
-        Me.panellocalnetusers1.Location = New System.Drawing.Point(20, 230)
+        Me.panellocalnetusers1.Location = New System.Drawing.Point(20, 62)
         Me.panellocalnetusers1.Name = "panellocalnetusers1"
-        Me.panellocalnetusers1.Size = New System.Drawing.Size(660, 420)
+        Me.panellocalnetusers1.Size = New System.Drawing.Size(560, 200)
         Me.panellocalnetusers1.Visible = False
         Me.panellocalnetusers1.Controls.Add(Me.lblnetusername)
         Me.panellocalnetusers1.Controls.Add(Me.lblnetpassword)
@@ -3981,86 +3981,86 @@ Partial Class frmwirelesssimulator
         Me.dglocalnetusers.AllowUserToAddRows = False
         Me.dglocalnetusers.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
         Me.dglocalnetusers.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.DataGridViewLinkColumn3, Me.DataGridViewTextBoxColumn17, Me.DataGridViewTextBoxColumn18, Me.DataGridViewTextBoxColumn19})
-        Me.dglocalnetusers.Location = New System.Drawing.Point(20, 60)
+        Me.dglocalnetusers.Location = New System.Drawing.Point(20, 62)
         Me.dglocalnetusers.Name = "dglocalnetusers"
-        Me.dglocalnetusers.Size = New System.Drawing.Size(640, 150)
+        Me.dglocalnetusers.Size = New System.Drawing.Size(560, 150)
         '
         'lblnetusername
         '
         Me.lblnetusername.AutoSize = True
-        Me.lblnetusername.Location = New System.Drawing.Point(20, 228)
+        Me.lblnetusername.Location = New System.Drawing.Point(12, 13)
         Me.lblnetusername.Name = "lblnetusername"
         Me.lblnetusername.Text = "User Name"
         '
         'lblnetpassword
         '
         Me.lblnetpassword.AutoSize = True
-        Me.lblnetpassword.Location = New System.Drawing.Point(20, 200)
+        Me.lblnetpassword.Location = New System.Drawing.Point(12, 41)
         Me.lblnetpassword.Name = "lblnetpassword"
         Me.lblnetpassword.Text = "Password"
         '
         'lblnetguestuser
         '
         Me.lblnetguestuser.AutoSize = True
-        Me.lblnetguestuser.Location = New System.Drawing.Point(20, 172)
+        Me.lblnetguestuser.Location = New System.Drawing.Point(12, 97)
         Me.lblnetguestuser.Name = "lblnetguestuser"
         Me.lblnetguestuser.Text = "Guest User"
         '
         'txtnetdescription
         '
-        Me.txtnetdescription.Location = New System.Drawing.Point(250, 113)
+        Me.txtnetdescription.Location = New System.Drawing.Point(160, 150)
         Me.txtnetdescription.Name = "txtnetdescription"
         Me.txtnetdescription.Size = New System.Drawing.Size(180, 22)
         '
         'lblnetconfirmpassword
         '
         Me.lblnetconfirmpassword.AutoSize = True
-        Me.lblnetconfirmpassword.Location = New System.Drawing.Point(20, 144)
+        Me.lblnetconfirmpassword.Location = New System.Drawing.Point(12, 69)
         Me.lblnetconfirmpassword.Name = "lblnetconfirmpassword"
         Me.lblnetconfirmpassword.Text = "Confirm Password"
         '
         'txtnetconfirmpassword
         '
-        Me.txtnetconfirmpassword.Location = New System.Drawing.Point(250, 141)
+        Me.txtnetconfirmpassword.Location = New System.Drawing.Point(160, 66)
         Me.txtnetconfirmpassword.Name = "txtnetconfirmpassword"
         Me.txtnetconfirmpassword.Size = New System.Drawing.Size(180, 22)
         '
         'lblnetdescription
         '
         Me.lblnetdescription.AutoSize = True
-        Me.lblnetdescription.Location = New System.Drawing.Point(20, 116)
+        Me.lblnetdescription.Location = New System.Drawing.Point(12, 153)
         Me.lblnetdescription.Name = "lblnetdescription"
         Me.lblnetdescription.Text = "Description"
         '
         'txtnetusername
         '
-        Me.txtnetusername.Location = New System.Drawing.Point(250, 225)
+        Me.txtnetusername.Location = New System.Drawing.Point(160, 10)
         Me.txtnetusername.Name = "txtnetusername"
         Me.txtnetusername.Size = New System.Drawing.Size(180, 22)
         '
         'lblnetwlanprofile
         '
         Me.lblnetwlanprofile.AutoSize = True
-        Me.lblnetwlanprofile.Location = New System.Drawing.Point(20, 88)
+        Me.lblnetwlanprofile.Location = New System.Drawing.Point(12, 125)
         Me.lblnetwlanprofile.Name = "lblnetwlanprofile"
         Me.lblnetwlanprofile.Text = "WLAN Profile"
         '
         'txtnetpassword
         '
-        Me.txtnetpassword.Location = New System.Drawing.Point(250, 197)
+        Me.txtnetpassword.Location = New System.Drawing.Point(160, 38)
         Me.txtnetpassword.Name = "txtnetpassword"
         Me.txtnetpassword.Size = New System.Drawing.Size(180, 22)
         '
         'chknetguestuser
         '
         Me.chknetguestuser.AutoSize = True
-        Me.chknetguestuser.Location = New System.Drawing.Point(250, 169)
+        Me.chknetguestuser.Location = New System.Drawing.Point(160, 96)
         Me.chknetguestuser.Name = "chknetguestuser"
         Me.chknetguestuser.Text = ""
         '
         'cbonetwanprofile
         '
-        Me.cbonetwanprofile.Location = New System.Drawing.Point(250, 60)
+        Me.cbonetwanprofile.Location = New System.Drawing.Point(160, 122)
         Me.cbonetwanprofile.Name = "cbonetwanprofile"
         Me.cbonetwanprofile.Size = New System.Drawing.Size(180, 22)
         '
@@ -4216,9 +4216,9 @@ Partial Class frmwirelesssimulator
         '
         'paneltacacsnew
         '
-        Me.paneltacacsnew.Location = New System.Drawing.Point(20, 230)
+        Me.paneltacacsnew.Location = New System.Drawing.Point(35, 52)
         Me.paneltacacsnew.Name = "paneltacacsnew"
-        Me.paneltacacsnew.Size = New System.Drawing.Size(660, 420)
+        Me.paneltacacsnew.Size = New System.Drawing.Size(392, 248)
         Me.paneltacacsnew.Visible = False
         Me.paneltacacsnew.Controls.Add(Me.lbltacacsservindex)
         Me.paneltacacsnew.Controls.Add(Me.lbltacacstimeoutsec)
@@ -4251,127 +4251,127 @@ Partial Class frmwirelesssimulator
         Me.dgtacacs.AllowUserToAddRows = False
         Me.dgtacacs.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
         Me.dgtacacs.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.DataGridViewTextBoxColumn28, Me.DataGridViewTextBoxColumn29, Me.DataGridViewTextBoxColumn30, Me.DataGridViewTextBoxColumn31})
-        Me.dgtacacs.Location = New System.Drawing.Point(20, 60)
+        Me.dgtacacs.Location = New System.Drawing.Point(35, 54)
         Me.dgtacacs.Name = "dgtacacs"
-        Me.dgtacacs.Size = New System.Drawing.Size(640, 150)
+        Me.dgtacacs.Size = New System.Drawing.Size(451, 130)
         '
         'lbltacacsservindex
         '
         Me.lbltacacsservindex.AutoSize = True
-        Me.lbltacacsservindex.Location = New System.Drawing.Point(20, 312)
+        Me.lbltacacsservindex.Location = New System.Drawing.Point(12, 11)
         Me.lbltacacsservindex.Name = "lbltacacsservindex"
         Me.lbltacacsservindex.Text = "Server Index (Priority)"
         '
         'lbltacacstimeoutsec
         '
         Me.lbltacacstimeoutsec.AutoSize = True
-        Me.lbltacacstimeoutsec.Location = New System.Drawing.Point(20, 284)
+        Me.lbltacacstimeoutsec.Location = New System.Drawing.Point(226, 207)
         Me.lbltacacstimeoutsec.Name = "lbltacacstimeoutsec"
         Me.lbltacacstimeoutsec.Text = "seconds"
         '
         'cbotacacsservindex
         '
-        Me.cbotacacsservindex.Location = New System.Drawing.Point(250, 309)
+        Me.cbotacacsservindex.Location = New System.Drawing.Point(160, 8)
         Me.cbotacacsservindex.Name = "cbotacacsservindex"
         Me.cbotacacsservindex.Size = New System.Drawing.Size(180, 22)
         '
         'cbotacacsserverstatus
         '
         Me.cbotacacsserverstatus.Items.AddRange(New Object() {"Enabled", "Disabled"})
-        Me.cbotacacsserverstatus.Location = New System.Drawing.Point(250, 225)
+        Me.cbotacacsserverstatus.Location = New System.Drawing.Point(160, 176)
         Me.cbotacacsserverstatus.Name = "cbotacacsserverstatus"
         Me.cbotacacsserverstatus.Size = New System.Drawing.Size(180, 22)
         '
         'lbltacacsserverind
         '
         Me.lbltacacsserverind.AutoSize = True
-        Me.lbltacacsserverind.Location = New System.Drawing.Point(20, 256)
+        Me.lbltacacsserverind.Location = New System.Drawing.Point(160, 11)
         Me.lbltacacsserverind.Name = "lbltacacsserverind"
         Me.lbltacacsserverind.Text = ""
         '
         'txttacacsservertimeout
         '
-        Me.txttacacsservertimeout.Location = New System.Drawing.Point(250, 253)
+        Me.txttacacsservertimeout.Location = New System.Drawing.Point(160, 204)
         Me.txttacacsservertimeout.Name = "txttacacsservertimeout"
-        Me.txttacacsservertimeout.Size = New System.Drawing.Size(180, 22)
+        Me.txttacacsservertimeout.Size = New System.Drawing.Size(60, 22)
         '
         'lbltacacsservipadd
         '
         Me.lbltacacsservipadd.AutoSize = True
-        Me.lbltacacsservipadd.Location = New System.Drawing.Point(20, 228)
+        Me.lbltacacsservipadd.Location = New System.Drawing.Point(12, 39)
         Me.lbltacacsservipadd.Name = "lbltacacsservipadd"
         Me.lbltacacsservipadd.Text = "Server IP Address"
         '
         'txttacacsportnum
         '
-        Me.txttacacsportnum.Location = New System.Drawing.Point(250, 141)
+        Me.txttacacsportnum.Location = New System.Drawing.Point(160, 148)
         Me.txttacacsportnum.Name = "txttacacsportnum"
         Me.txttacacsportnum.Size = New System.Drawing.Size(180, 22)
         '
         'lbltacacssharedsecretformat
         '
         Me.lbltacacssharedsecretformat.AutoSize = True
-        Me.lbltacacssharedsecretformat.Location = New System.Drawing.Point(20, 200)
+        Me.lbltacacssharedsecretformat.Location = New System.Drawing.Point(12, 67)
         Me.lbltacacssharedsecretformat.Name = "lbltacacssharedsecretformat"
         Me.lbltacacssharedsecretformat.Text = "Shared Secret Format"
         '
         'txttacacsconfirmsharedsecret
         '
-        Me.txttacacsconfirmsharedsecret.Location = New System.Drawing.Point(250, 169)
+        Me.txttacacsconfirmsharedsecret.Location = New System.Drawing.Point(160, 120)
         Me.txttacacsconfirmsharedsecret.Name = "txttacacsconfirmsharedsecret"
         Me.txttacacsconfirmsharedsecret.Size = New System.Drawing.Size(180, 22)
         '
         'lbltacacsconfirmsharedsecret
         '
         Me.lbltacacsconfirmsharedsecret.AutoSize = True
-        Me.lbltacacsconfirmsharedsecret.Location = New System.Drawing.Point(20, 172)
+        Me.lbltacacsconfirmsharedsecret.Location = New System.Drawing.Point(12, 123)
         Me.lbltacacsconfirmsharedsecret.Name = "lbltacacsconfirmsharedsecret"
         Me.lbltacacsconfirmsharedsecret.Text = "Confirm Shared Secret"
         '
         'lbltacacsportnum
         '
         Me.lbltacacsportnum.AutoSize = True
-        Me.lbltacacsportnum.Location = New System.Drawing.Point(20, 144)
+        Me.lbltacacsportnum.Location = New System.Drawing.Point(12, 151)
         Me.lbltacacsportnum.Name = "lbltacacsportnum"
         Me.lbltacacsportnum.Text = "Port Number"
         '
         'txttacacsserveradd
         '
-        Me.txttacacsserveradd.Location = New System.Drawing.Point(250, 113)
+        Me.txttacacsserveradd.Location = New System.Drawing.Point(160, 36)
         Me.txttacacsserveradd.Name = "txttacacsserveradd"
         Me.txttacacsserveradd.Size = New System.Drawing.Size(180, 22)
         '
         'lbltacacsserverstatus
         '
         Me.lbltacacsserverstatus.AutoSize = True
-        Me.lbltacacsserverstatus.Location = New System.Drawing.Point(20, 116)
+        Me.lbltacacsserverstatus.Location = New System.Drawing.Point(12, 179)
         Me.lbltacacsserverstatus.Name = "lbltacacsserverstatus"
         Me.lbltacacsserverstatus.Text = "Server Status"
         '
         'lbltacacsservertimeout
         '
         Me.lbltacacsservertimeout.AutoSize = True
-        Me.lbltacacsservertimeout.Location = New System.Drawing.Point(20, 88)
+        Me.lbltacacsservertimeout.Location = New System.Drawing.Point(12, 207)
         Me.lbltacacsservertimeout.Name = "lbltacacsservertimeout"
         Me.lbltacacsservertimeout.Text = "Server Timeout"
         '
         'txttacacssharedsecret
         '
-        Me.txttacacssharedsecret.Location = New System.Drawing.Point(250, 57)
+        Me.txttacacssharedsecret.Location = New System.Drawing.Point(160, 92)
         Me.txttacacssharedsecret.Name = "txttacacssharedsecret"
         Me.txttacacssharedsecret.Size = New System.Drawing.Size(180, 22)
         '
         'lbltacacssharedsecret
         '
         Me.lbltacacssharedsecret.AutoSize = True
-        Me.lbltacacssharedsecret.Location = New System.Drawing.Point(20, 60)
+        Me.lbltacacssharedsecret.Location = New System.Drawing.Point(12, 95)
         Me.lbltacacssharedsecret.Name = "lbltacacssharedsecret"
         Me.lbltacacssharedsecret.Text = "Shared Secret"
         '
         'cbotacacssecretformat
         '
         Me.cbotacacssecretformat.Items.AddRange(New Object() {"ASCII", "Hex"})
-        Me.cbotacacssecretformat.Location = New System.Drawing.Point(250, 85)
+        Me.cbotacacssecretformat.Location = New System.Drawing.Point(160, 64)
         Me.cbotacacssecretformat.Name = "cbotacacssecretformat"
         Me.cbotacacssecretformat.Size = New System.Drawing.Size(180, 22)
         '
@@ -6010,9 +6010,8 @@ Partial Class frmwirelesssimulator
         '
         'frmwirelesssimulator
         '
-        Me.AutoScaleDimensions = New System.Drawing.SizeF(7.0!, 15.0!)
-        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
-        Me.ClientSize = New System.Drawing.Size(1000, 700)
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.None
+        Me.ClientSize = New System.Drawing.Size(1100, 700)
         Me.Controls.Add(Me.tblmain)
         Me.Font = New System.Drawing.Font("Times New Roman", 10.0!)
         Me.Name = "frmwirelesssimulator"

@@ -34,6 +34,7 @@ Public Class ControllerTests
                       frm.cbofastssidchange.Text, frm.cbowebauthproxyredmode.Text, frm.cbowebradiusauth.Text})
         Assert.Equal({"0", "0.0.0.0", "300", "300"}, {frm.txtwebauthproxyredport.Text, frm.txtapmulticastmode.Text, frm.txtuseridletimeout.Text, frm.txtarptimeout.Text})
         Assert.False(frm.dgcontrollerinterface.Visible)
+        Assert.Empty(Ui.Unreadable(frm))
         frm.Close()
     End Sub
 
@@ -76,6 +77,7 @@ Public Class ControllerTests
         Dim frm As frmwirelesssimulator = OpenInterfaces()
         Ui.ClickCell(frm.dgcontrollerinterface, 0, 0)
         Assert.True(frm.panelinterfaceedit.Visible)
+        Assert.Empty(Ui.Unreadable(frm))
 
         frm.txtinteditipadd.Text = "192.0.2.2"
         frm.txtinteditnetmask.Text = "255.255.255.0"

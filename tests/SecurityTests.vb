@@ -50,6 +50,7 @@ Public Class SecurityTests
 
         Ui.ClickCell(frm.dglocaleap, 0, 0)
         Assert.True(frm.paneleap1.Visible)
+        Assert.Empty(Ui.Unreadable(frm))
         Assert.Equal("eap1", frm.lbllocaleapprofilename1.Text)
         frm.chkleap.Checked = True
         frm.chkpeap.Checked = True
@@ -69,6 +70,7 @@ Public Class SecurityTests
         frm.butlocnetusernew.PerformClick()
         Assert.Equal("Local Net Users > New", frm.lbllocalnetusers.Text)
         Assert.Equal("MyWLAN", frm.cbonetwanprofile.Text)
+        Assert.Empty(Ui.Unreadable(frm))
         frm.txtnetusername.Text = "guest1"
         frm.txtnetpassword.Text = "pass1"
         frm.txtnetconfirmpassword.Text = "PASS1"

@@ -28,6 +28,7 @@ Public Class ServerTests
 
         frm.butradiusnew.PerformClick()
         Assert.Equal("RADIUS Authentication Servers > New", frm.lblradiusdescription.Text)
+        Assert.Empty(Ui.Unreadable(frm))
         frm.cboserverindex.SelectedItem = 3
         Assert.Empty(Apply(frm, "192.0.2.11", "key1", "KEY1"))
         Assert.Equal("3|ASCII|key1|1|1|1", TestDb.Scalar("select serv_index||'|'||sharedsecretformat||'|'||sharedscrettext||'|'||networkuser||'|'||management||'|'||AnsCor from tbl_radiusauthentication where server_address='192.0.2.11' and qid=9"))
@@ -69,6 +70,7 @@ Public Class ServerTests
         Dim frm As frmwirelesssimulator = OpenServers(False, "AAA", "RADIUS", "Accounting")
         Assert.Equal("RADIUS Accounting Servers", frm.lblradiusdescription.Text)
         Assert.Equal(0, frm.dgradiusacc.Rows.Count)
+        Assert.Empty(Ui.Unreadable(frm))
 
         frm.butradiusnew.PerformClick()
         Assert.Empty(Apply(frm, "192.0.2.20", "acct1", "acct1"))
@@ -92,6 +94,7 @@ Public Class ServerTests
 
         frm.butradiusnew.PerformClick()
         Assert.Equal("LDAP Servers > New", frm.lblradiusdescription.Text)
+        Assert.Empty(Ui.Unreadable(frm))
         frm.cbosharedsecretformat.SelectedItem = "Authenticated"
         frm.txtuserobjecttype.Text = "Person"
         Assert.Equal({"User  Base DN is mandatory,please specify it"}, Apply(frm, "192.0.2.30", "", "uid"))
@@ -149,6 +152,7 @@ Public Class ServerTests
     Public Sub Tacacs_refuses_bad_entries()
         Dim frm As frmwirelesssimulator = OpenServers(False, "AAA", "TACACS+", "Authentication")
         frm.buttacacsnew.PerformClick()
+        Assert.Empty(Ui.Unreadable(frm))
         Dim tries = {
             ("", "k1", "k1", "49", "5", "Please enter server ip address"),
             ("192.0.2.400", "k1", "k1", "49", "5", "Please enter valid ip address"),

@@ -93,6 +93,51 @@ Public Module Ui
         Next
     End Sub
 
+    ''' <summary>
+    ''' What keeps a person from using the page shown at the window's size: controls that overlap,
+    ''' controls that their containers cut off, and fields with no caption to their left on their row.
+    ''' </summary>
+    Public Function Unreadable(ByVal frm As frmwirelesssimulator) As List(Of String)
+        Dim leaves As New List(Of Control)
+        Dim walk As Action(Of Control) = Nothing
+        walk = Sub(parent)
+                   For Each c As Control In parent.Controls
+                       If Not c.Visible Then Continue For
+                       If TypeOf c Is Panel OrElse TypeOf c Is TabControl Then
+                           walk(c)
+                       ElseIf c.Width > 0 AndAlso c.Height > 0 Then
+                           leaves.Add(c)
+                       End If
+                   Next
+               End Sub
+        walk(Page(frm))
+        Dim place As Func(Of Control, Rectangle) = Function(c) c.Parent.RectangleToScreen(c.Bounds)
+        Dim problems As New List(Of String)
+        For Each c As Control In leaves
+            Dim seen As Rectangle = place(c)
+            Dim parent As Control = c.Parent
+            While parent IsNot Nothing
+                seen.Intersect(parent.RectangleToScreen(parent.ClientRectangle))
+                parent = parent.Parent
+            End While
+            If seen.Width * seen.Height < c.Width * c.Height * 9 \ 10 Then problems.Add("cut off: " & c.Name)
+            For Each other As Control In leaves.Skip(leaves.IndexOf(c) + 1)
+                Dim both As Rectangle = Rectangle.Intersect(place(c), place(other))
+                If both.Width > 3 AndAlso both.Height > 3 Then problems.Add("overlap: " & c.Name & ", " & other.Name)
+            Next
+            Dim box As CheckBox = TryCast(c, CheckBox)
+            Dim field As Boolean = (TypeOf c Is TextBox AndAlso Not CType(c, TextBox).Multiline) OrElse TypeOf c Is ComboBox OrElse
+                (box IsNot Nothing AndAlso {"", "Enabled", "Enable"}.Contains(box.Text))
+            Dim r As Rectangle = place(c)
+            If field AndAlso Not leaves.Any(Function(l) (TypeOf l Is Label OrElse TypeOf l Is CheckBox) AndAlso l.Text <> "" AndAlso
+                    place(l).Right <= r.Left + 4 AndAlso r.Left - place(l).Right < 420 AndAlso
+                    Math.Min(place(l).Bottom, r.Bottom) - Math.Max(place(l).Top, r.Top) >= Math.Min(r.Height, l.Height) \ 2) Then
+                problems.Add("no caption: " & c.Name)
+            End If
+        Next
+        Return problems
+    End Function
+
     ''' <summary>The content page now shown in the content host.</summary>
     Public Function Page(ByVal frm As frmwirelesssimulator) As Control
         Return frm.panelnav5.Controls.Cast(Of Control).First(Function(c) c.Visible)

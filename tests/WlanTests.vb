@@ -41,6 +41,7 @@ Public Class WlanTests
         frm.butgo.PerformClick()
         Assert.Same(frm.panelwlannew, Ui.Page(frm))
         Assert.Equal("2", frm.cbowlanid.Text)
+        Assert.Empty(Ui.Unreadable(frm))
 
         frm.txtwlanprofname.Text = "Guest"
         frm.txtwlanssid.Text = "GuestNet"
@@ -93,6 +94,14 @@ Public Class WlanTests
         frm.txtpskformat.Text = "wireless123"
         frm.txtwlanmaxallowedclients.Text = "25"
         frm.cboqos.SelectedItem = "Gold (video)"
+        For Each tab As Integer In {0, 2, 3, 1}
+            frm.tabwlan.SelectedIndex = tab
+            Assert.Empty(Ui.Unreadable(frm))
+        Next
+        For Each tab As Integer In {1, 2}
+            frm.tabwlansecurity.SelectedIndex = tab
+            Assert.Empty(Ui.Unreadable(frm))
+        Next
         Assert.Empty(Ui.Messages(Sub() frm.butwlansapply.PerformClick()))
 
         Assert.Equal("PSK|wireless123|25|Gold (video)|1|1",
