@@ -716,10 +716,12 @@ Partial Public Class frmwirelesssimulator
         End If
         ' Only the secret, status and timeout are written here. Index, address, format and port
         ' keep their stored values.
-        cmdtacacs = New OleDbCommand("update " & strtablename & " set sharedsecrettext=?,serverstatus=?,servertimeout=?", con)
+        cmdtacacs = New OleDbCommand("update " & strtablename & " set sharedsecrettext=?,serverstatus=?,servertimeout=? where serv_index=?", con)
         cmdtacacs.Parameters.AddWithValue("?", txttacacssharedsecret.Text)
         cmdtacacs.Parameters.AddWithValue("?", boolserverstatus)
         cmdtacacs.Parameters.AddWithValue("?", txttacacsservertimeout.Text)
+        ' Only the server being edited: dgtacacs_CellClick put its index into lbltacacsserverind.
+        cmdtacacs.Parameters.AddWithValue("?", CInt(lbltacacsserverind.Text))
         cmdtacacs.ExecuteNonQuery()
 
     End Sub

@@ -592,8 +592,8 @@ Partial Public Class frmwirelesssimulator
 
 
     ''' <summary>
-    ''' Loads the stored remote login settings into the controls. Only the first row of
-    ''' tbl_telnetssh is used; any further rows are ignored.
+    ''' Loads the stored remote login settings into the controls. Each Apply adds a row to
+    ''' tbl_telnetssh, so the rows are read in turn and the last one, the latest settings, stays shown.
     ''' </summary>
     Private Sub fetch_telnetssh()
         Dim cmdth As OleDbCommand
@@ -606,7 +606,7 @@ Partial Public Class frmwirelesssimulator
         cmdth = New OleDbCommand("select * from tbl_telnetssh", con)
         rdth = cmdth.ExecuteReader
         If rdth.HasRows Then
-            rdth.Read()
+            Do While rdth.Read()
             ' The field values are assigned straight to Text and Boolean without explicit
             ' conversion.
             txttelnetlogintime.Text = rdth("telnet_logintime")
@@ -628,6 +628,7 @@ Partial Public Class frmwirelesssimulator
             End If
             cboallowtelnetsesion.Text = stralwth1
             cboallowsshsession.Text = stralwth2
+            Loop
         Else
             txttelnetlogintime.Text = ""
             cbomaxtelnetsession.SelectedIndex = 5

@@ -35,6 +35,13 @@ Public Class ManagementTests
         Ui.ClickNode(frm, "Serial Port")
         Ui.ClickNode(frm, "Telnet-SSH")
         Assert.Equal({"10", "3", "Yes", "No"}, {frm.txttelnetlogintime.Text, frm.cbomaxtelnetsession.Text, frm.cboallowtelnetsesion.Text, frm.cboallowsshsession.Text})
+
+        frm.txttelnetlogintime.Text = "20"
+        frm.cboallowsshsession.SelectedItem = "Yes"
+        Assert.Empty(Ui.Messages(Sub() frm.buttelnetsshapply.PerformClick()))
+        Ui.ClickNode(frm, "Serial Port")
+        Ui.ClickNode(frm, "Telnet-SSH")
+        Assert.Equal({"20", "3", "Yes", "Yes"}, {frm.txttelnetlogintime.Text, frm.cbomaxtelnetsession.Text, frm.cboallowtelnetsesion.Text, frm.cboallowsshsession.Text})
         frm.Close()
     End Sub
 

@@ -134,8 +134,10 @@ Public Class ServerTests
         Assert.Equal("TACACS+ Accounting Servers > Edit", frm.lbltacacsdes.Text)
         frm.txttacacssharedsecret.Text = "newkey"
         frm.txttacacsconfirmsharedsecret.Text = "newkey"
+        frm.cbotacacsserverstatus.SelectedItem = "Disabled"
+        frm.txttacacsservertimeout.Text = "9"
         Assert.Empty(Ui.Messages(Sub() frm.buttacacsnew.PerformClick()))
-        Assert.Equal("newkey", TestDb.Scalar("select sharedsecrettext from tbl_tacacsaccounting where serv_index=2"))
+        Assert.Equal("tac1|1|5 newkey|0|9 tac3|1|5", TestDb.Scalar("select group_concat(sharedsecrettext||'|'||serverstatus||'|'||servertimeout, ' ') from tbl_tacacsaccounting"))
 
         Ui.ClickCell(frm.dgtacacs, 0, 0)
         frm.buttacacsback.PerformClick()
