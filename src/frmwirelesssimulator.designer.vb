@@ -3051,35 +3051,35 @@ Partial Class frmwirelesssimulator
         '
         'txtsecmaxdatabaseentries
         '
-        Me.txtsecmaxdatabaseentries.Location = New System.Drawing.Point(250, 57)
+        Me.txtsecmaxdatabaseentries.Location = New System.Drawing.Point(310, 50)
         Me.txtsecmaxdatabaseentries.Name = "txtsecmaxdatabaseentries"
-        Me.txtsecmaxdatabaseentries.Size = New System.Drawing.Size(180, 22)
+        Me.txtsecmaxdatabaseentries.Size = New System.Drawing.Size(60, 22)
         Me.txtsecmaxdatabaseentries.Text = "2048"
         '
         'lblnoofentries
         '
         Me.lblnoofentries.AutoSize = True
-        Me.lblnoofentries.Location = New System.Drawing.Point(20, 144)
+        Me.lblnoofentries.Location = New System.Drawing.Point(310, 190)
         Me.lblnoofentries.Name = "lblnoofentries"
         Me.lblnoofentries.Text = "0"
         '
         'lblseccurmax
         '
         Me.lblseccurmax.AutoSize = True
-        Me.lblseccurmax.Location = New System.Drawing.Point(20, 116)
+        Me.lblseccurmax.Location = New System.Drawing.Point(380, 53)
         Me.lblseccurmax.Name = "lblseccurmax"
         '
         'lblnumofentries
         '
         Me.lblnumofentries.AutoSize = True
-        Me.lblnumofentries.Location = New System.Drawing.Point(20, 88)
+        Me.lblnumofentries.Location = New System.Drawing.Point(20, 190)
         Me.lblnumofentries.Name = "lblnumofentries"
         Me.lblnumofentries.Text = "Number of entries, already used"
         '
         'lblsecmax
         '
         Me.lblsecmax.AutoSize = True
-        Me.lblsecmax.Location = New System.Drawing.Point(20, 60)
+        Me.lblsecmax.Location = New System.Drawing.Point(20, 53)
         Me.lblsecmax.Name = "lblsecmax"
         '
         'lblsecgeneral
@@ -3090,21 +3090,21 @@ Partial Class frmwirelesssimulator
         '
         'butqosreset
         '
-        Me.butqosreset.Location = New System.Drawing.Point(610, 12)
+        Me.butqosreset.Location = New System.Drawing.Point(750, 10)
         Me.butqosreset.Name = "butqosreset"
-        Me.butqosreset.Size = New System.Drawing.Size(90, 27)
+        Me.butqosreset.Size = New System.Drawing.Size(130, 27)
         Me.butqosreset.Text = "Reset to defaults"
         '
         'butqosapply
         '
-        Me.butqosapply.Location = New System.Drawing.Point(515, 12)
+        Me.butqosapply.Location = New System.Drawing.Point(655, 10)
         Me.butqosapply.Name = "butqosapply"
         Me.butqosapply.Size = New System.Drawing.Size(90, 27)
         Me.butqosapply.Text = "Apply"
         '
         'butqosback
         '
-        Me.butqosback.Location = New System.Drawing.Point(420, 12)
+        Me.butqosback.Location = New System.Drawing.Point(560, 10)
         Me.butqosback.Name = "butqosback"
         Me.butqosback.Size = New System.Drawing.Size(90, 27)
         Me.butqosback.Text = "< Back"
@@ -3112,41 +3112,41 @@ Partial Class frmwirelesssimulator
         'cboqosprotocol
         '
         Me.cboqosprotocol.Items.AddRange(New Object() {"None", "802.1p"})
-        Me.cboqosprotocol.Location = New System.Drawing.Point(250, 311)
+        Me.cboqosprotocol.Location = New System.Drawing.Point(145, 106)
         Me.cboqosprotocol.Name = "cboqosprotocol"
-        Me.cboqosprotocol.Size = New System.Drawing.Size(180, 22)
+        Me.cboqosprotocol.Size = New System.Drawing.Size(120, 22)
         '
         'txtqosprofdescription
         '
-        Me.txtqosprofdescription.Location = New System.Drawing.Point(250, 227)
+        Me.txtqosprofdescription.Location = New System.Drawing.Point(145, 78)
         Me.txtqosprofdescription.Name = "txtqosprofdescription"
-        Me.txtqosprofdescription.Size = New System.Drawing.Size(180, 22)
+        Me.txtqosprofdescription.Size = New System.Drawing.Size(250, 22)
         '
         'lblqosprotocol
         '
         Me.lblqosprotocol.AutoSize = True
-        Me.lblqosprotocol.Location = New System.Drawing.Point(20, 314)
+        Me.lblqosprotocol.Location = New System.Drawing.Point(20, 106)
         Me.lblqosprotocol.Name = "lblqosprotocol"
         Me.lblqosprotocol.Text = "Protocol Type"
         '
         'lblqosdescp
         '
         Me.lblqosdescp.AutoSize = True
-        Me.lblqosdescp.Location = New System.Drawing.Point(20, 286)
+        Me.lblqosdescp.Location = New System.Drawing.Point(20, 78)
         Me.lblqosdescp.Name = "lblqosdescp"
         Me.lblqosdescp.Text = "Description"
         '
         'lblqosprofilename
         '
         Me.lblqosprofilename.AutoSize = True
-        Me.lblqosprofilename.Location = New System.Drawing.Point(20, 258)
+        Me.lblqosprofilename.Location = New System.Drawing.Point(145, 50)
         Me.lblqosprofilename.Name = "lblqosprofilename"
         Me.lblqosprofilename.Text = ""
         '
         'lblqosprofname
         '
         Me.lblqosprofname.AutoSize = True
-        Me.lblqosprofname.Location = New System.Drawing.Point(20, 230)
+        Me.lblqosprofname.Location = New System.Drawing.Point(20, 50)
         Me.lblqosprofname.Name = "lblqosprofname"
         Me.lblqosprofname.Text = "QoS Profile Name"
         '
@@ -3162,39 +3162,39 @@ Partial Class frmwirelesssimulator
         Me.dgqosprofile.AllowUserToAddRows = False
         Me.dgqosprofile.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
         Me.dgqosprofile.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.DataGridViewTextBoxColumn11, Me.DataGridViewTextBoxColumn12})
-        Me.dgqosprofile.Location = New System.Drawing.Point(20, 60)
+        Me.dgqosprofile.Location = New System.Drawing.Point(20, 50)
         Me.dgqosprofile.Name = "dgqosprofile"
         Me.dgqosprofile.Size = New System.Drawing.Size(640, 150)
         '
         'lblwirelessglobalassignment
         '
         Me.lblwirelessglobalassignment.AutoSize = True
-        Me.lblwirelessglobalassignment.Location = New System.Drawing.Point(20, 426)
+        Me.lblwirelessglobalassignment.Location = New System.Drawing.Point(11, 180)
         Me.lblwirelessglobalassignment.Name = "lblwirelessglobalassignment"
         Me.lblwirelessglobalassignment.Text = "* global assignment"
         '
         'lblwirelessgn
         '
         Me.lblwirelessgn.AutoSize = True
-        Me.lblwirelessgn.Location = New System.Drawing.Point(20, 398)
+        Me.lblwirelessgn.Location = New System.Drawing.Point(11, 116)
         Me.lblwirelessgn.Name = "lblwirelessgn"
         '
         'lblwirelessan
         '
         Me.lblwirelessan.AutoSize = True
-        Me.lblwirelessan.Location = New System.Drawing.Point(20, 370)
+        Me.lblwirelessan.Location = New System.Drawing.Point(11, 116)
         Me.lblwirelessan.Name = "lblwirelessan"
         '
         'txtwirelesstimers
         '
-        Me.txtwirelesstimers.Location = New System.Drawing.Point(250, 57)
+        Me.txtwirelesstimers.Location = New System.Drawing.Point(315, 47)
         Me.txtwirelesstimers.Name = "txtwirelesstimers"
-        Me.txtwirelesstimers.Size = New System.Drawing.Size(180, 22)
+        Me.txtwirelesstimers.Size = New System.Drawing.Size(80, 22)
         '
         'lblwirelessentries
         '
         Me.lblwirelessentries.AutoSize = True
-        Me.lblwirelessentries.Location = New System.Drawing.Point(20, 342)
+        Me.lblwirelessentries.Location = New System.Drawing.Point(480, 50)
         Me.lblwirelessentries.Name = "lblwirelessentries"
         Me.lblwirelessentries.Text = "Entries 0 - 0 of 0"
         '
@@ -3203,35 +3203,36 @@ Partial Class frmwirelesssimulator
         Me.dgwirelssallaps.AllowUserToAddRows = False
         Me.dgwirelssallaps.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
         Me.dgwirelssallaps.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.DataGridViewTextBoxColumn4, Me.DataGridViewTextBoxColumn5, Me.DataGridViewTextBoxColumn6, Me.DataGridViewTextBoxColumn7, Me.DataGridViewTextBoxColumn8, Me.DataGridViewTextBoxColumn9, Me.DataGridViewTextBoxColumn10, Me.Column8, Me.Column9, Me.Column10, Me.Column11, Me.Column12})
-        Me.dgwirelssallaps.Location = New System.Drawing.Point(20, 172)
+        Me.dgwirelssallaps.Location = New System.Drawing.Point(20, 104)
         Me.dgwirelssallaps.Name = "dgwirelssallaps"
-        Me.dgwirelssallaps.Size = New System.Drawing.Size(640, 150)
+        Me.dgwirelssallaps.RowHeadersVisible = False
+        Me.dgwirelssallaps.Size = New System.Drawing.Size(1010, 150)
         '
         'lblwirelessnumofaps
         '
         Me.lblwirelessnumofaps.AutoSize = True
-        Me.lblwirelessnumofaps.Location = New System.Drawing.Point(20, 144)
+        Me.lblwirelessnumofaps.Location = New System.Drawing.Point(20, 78)
         Me.lblwirelessnumofaps.Name = "lblwirelessnumofaps"
         Me.lblwirelessnumofaps.Text = "Number of APs 0"
         '
         'lblwirelessclearfilter
         '
         Me.lblwirelessclearfilter.AutoSize = True
-        Me.lblwirelessclearfilter.Location = New System.Drawing.Point(20, 116)
+        Me.lblwirelessclearfilter.Location = New System.Drawing.Point(360, 50)
         Me.lblwirelessclearfilter.Name = "lblwirelessclearfilter"
         Me.lblwirelessclearfilter.Text = "[Clear Filter]"
         '
         'lblwirelesschangefilter
         '
         Me.lblwirelesschangefilter.AutoSize = True
-        Me.lblwirelesschangefilter.Location = New System.Drawing.Point(20, 88)
+        Me.lblwirelesschangefilter.Location = New System.Drawing.Point(250, 50)
         Me.lblwirelesschangefilter.Name = "lblwirelesschangefilter"
         Me.lblwirelesschangefilter.Text = "[Change Filter]"
         '
         'lblwirelesscurfilter
         '
         Me.lblwirelesscurfilter.AutoSize = True
-        Me.lblwirelesscurfilter.Location = New System.Drawing.Point(20, 60)
+        Me.lblwirelesscurfilter.Location = New System.Drawing.Point(20, 50)
         Me.lblwirelesscurfilter.Name = "lblwirelesscurfilter"
         '
         'lblwirelessallaps
@@ -3242,115 +3243,115 @@ Partial Class frmwirelesssimulator
         '
         'cbocommandtransfermode
         '
-        Me.cbocommandtransfermode.Location = New System.Drawing.Point(250, 452)
+        Me.cbocommandtransfermode.Location = New System.Drawing.Point(184, 104)
         Me.cbocommandtransfermode.Name = "cbocommandtransfermode"
-        Me.cbocommandtransfermode.Size = New System.Drawing.Size(180, 22)
+        Me.cbocommandtransfermode.Size = New System.Drawing.Size(120, 22)
         '
         'cbocommandfiletype
         '
-        Me.cbocommandfiletype.Location = New System.Drawing.Point(250, 424)
+        Me.cbocommandfiletype.Location = New System.Drawing.Point(184, 60)
         Me.cbocommandfiletype.Name = "cbocommandfiletype"
-        Me.cbocommandfiletype.Size = New System.Drawing.Size(180, 22)
+        Me.cbocommandfiletype.Size = New System.Drawing.Size(250, 22)
         '
         'txtcommandfilename
         '
-        Me.txtcommandfilename.Location = New System.Drawing.Point(250, 396)
+        Me.txtcommandfilename.Location = New System.Drawing.Point(184, 300)
         Me.txtcommandfilename.Name = "txtcommandfilename"
-        Me.txtcommandfilename.Size = New System.Drawing.Size(180, 22)
+        Me.txtcommandfilename.Size = New System.Drawing.Size(150, 22)
         '
         'txtcommandfilepath
         '
-        Me.txtcommandfilepath.Location = New System.Drawing.Point(250, 368)
+        Me.txtcommandfilepath.Location = New System.Drawing.Point(184, 270)
         Me.txtcommandfilepath.Name = "txtcommandfilepath"
-        Me.txtcommandfilepath.Size = New System.Drawing.Size(180, 22)
+        Me.txtcommandfilepath.Size = New System.Drawing.Size(150, 22)
         '
         'txtcommandtimeout
         '
-        Me.txtcommandtimeout.Location = New System.Drawing.Point(250, 340)
+        Me.txtcommandtimeout.Location = New System.Drawing.Point(184, 237)
         Me.txtcommandtimeout.Name = "txtcommandtimeout"
-        Me.txtcommandtimeout.Size = New System.Drawing.Size(180, 22)
+        Me.txtcommandtimeout.Size = New System.Drawing.Size(150, 22)
         '
         'txtcommandmaxretries
         '
-        Me.txtcommandmaxretries.Location = New System.Drawing.Point(250, 312)
+        Me.txtcommandmaxretries.Location = New System.Drawing.Point(184, 204)
         Me.txtcommandmaxretries.Name = "txtcommandmaxretries"
-        Me.txtcommandmaxretries.Size = New System.Drawing.Size(180, 22)
+        Me.txtcommandmaxretries.Size = New System.Drawing.Size(150, 22)
         '
         'txtcommandipaddress
         '
-        Me.txtcommandipaddress.Location = New System.Drawing.Point(250, 284)
+        Me.txtcommandipaddress.Location = New System.Drawing.Point(184, 172)
         Me.txtcommandipaddress.Name = "txtcommandipaddress"
-        Me.txtcommandipaddress.Size = New System.Drawing.Size(180, 22)
+        Me.txtcommandipaddress.Size = New System.Drawing.Size(150, 22)
         '
         'lblcommfilename
         '
         Me.lblcommfilename.AutoSize = True
-        Me.lblcommfilename.Location = New System.Drawing.Point(20, 256)
+        Me.lblcommfilename.Location = New System.Drawing.Point(37, 300)
         Me.lblcommfilename.Name = "lblcommfilename"
         Me.lblcommfilename.Text = "File Name"
         '
         'lblcommfilepath
         '
         Me.lblcommfilepath.AutoSize = True
-        Me.lblcommfilepath.Location = New System.Drawing.Point(20, 228)
+        Me.lblcommfilepath.Location = New System.Drawing.Point(37, 270)
         Me.lblcommfilepath.Name = "lblcommfilepath"
         Me.lblcommfilepath.Text = "File Path"
         '
         'lblcommtimeout
         '
         Me.lblcommtimeout.AutoSize = True
-        Me.lblcommtimeout.Location = New System.Drawing.Point(20, 200)
+        Me.lblcommtimeout.Location = New System.Drawing.Point(37, 239)
         Me.lblcommtimeout.Name = "lblcommtimeout"
         Me.lblcommtimeout.Text = "Timeout (seconds)"
         '
         'lblcommmaxretries
         '
         Me.lblcommmaxretries.AutoSize = True
-        Me.lblcommmaxretries.Location = New System.Drawing.Point(20, 172)
+        Me.lblcommmaxretries.Location = New System.Drawing.Point(37, 207)
         Me.lblcommmaxretries.Name = "lblcommmaxretries"
         '
         'lblcommipaddr
         '
         Me.lblcommipaddr.AutoSize = True
-        Me.lblcommipaddr.Location = New System.Drawing.Point(20, 144)
+        Me.lblcommipaddr.Location = New System.Drawing.Point(37, 175)
         Me.lblcommipaddr.Name = "lblcommipaddr"
         '
         'lblcommserverdetails
         '
         Me.lblcommserverdetails.AutoSize = True
-        Me.lblcommserverdetails.Location = New System.Drawing.Point(20, 116)
+        Me.lblcommserverdetails.Location = New System.Drawing.Point(37, 145)
         Me.lblcommserverdetails.Name = "lblcommserverdetails"
         '
         'lblcommtransmode
         '
         Me.lblcommtransmode.AutoSize = True
-        Me.lblcommtransmode.Location = New System.Drawing.Point(20, 88)
+        Me.lblcommtransmode.Location = New System.Drawing.Point(37, 107)
         Me.lblcommtransmode.Name = "lblcommtransmode"
         '
         'lblcommfiletype
         '
         Me.lblcommfiletype.AutoSize = True
-        Me.lblcommfiletype.Location = New System.Drawing.Point(20, 60)
+        Me.lblcommfiletype.Location = New System.Drawing.Point(37, 63)
         Me.lblcommfiletype.Name = "lblcommfiletype"
         '
         'lblcommandstext
         '
         Me.lblcommandstext.AutoSize = True
-        Me.lblcommandstext.Location = New System.Drawing.Point(20, 15)
+        Me.lblcommandstext.Location = New System.Drawing.Point(20, 25)
         Me.lblcommandstext.Name = "lblcommandstext"
         Me.lblcommandstext.Text = "Download File to Controller"
         '
         'butcommanddownload
         '
-        Me.butcommanddownload.Location = New System.Drawing.Point(515, 12)
+        Me.butcommanddownload.Location = New System.Drawing.Point(588, 21)
         Me.butcommanddownload.Name = "butcommanddownload"
-        Me.butcommanddownload.Size = New System.Drawing.Size(90, 27)
+        Me.butcommanddownload.Size = New System.Drawing.Size(86, 29)
         '
         'butcommandclear
         '
-        Me.butcommandclear.Location = New System.Drawing.Point(420, 12)
+        Me.butcommandclear.Location = New System.Drawing.Point(495, 21)
         Me.butcommandclear.Name = "butcommandclear"
-        Me.butcommandclear.Size = New System.Drawing.Size(90, 27)
+        Me.butcommandclear.Size = New System.Drawing.Size(86, 29)
         '
         'butradiusapply
         '
@@ -3473,6 +3474,7 @@ Partial Class frmwirelesssimulator
         Me.dgradiusserver.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.DataGridViewCheckBoxColumn1, Me.DataGridViewCheckBoxColumn2, Me.DataGridViewLinkColumn1, Me.DataGridViewTextBoxColumn13, Me.DataGridViewTextBoxColumn14, Me.DataGridViewTextBoxColumn15, Me.DataGridViewTextBoxColumn16})
         Me.dgradiusserver.Location = New System.Drawing.Point(26, 195)
         Me.dgradiusserver.Name = "dgradiusserver"
+        Me.dgradiusserver.RowHeadersVisible = False
         Me.dgradiusserver.Size = New System.Drawing.Size(540, 96)
         '
         'lblradiusdescription
@@ -3489,6 +3491,7 @@ Partial Class frmwirelesssimulator
         Me.dgldap.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.DataGridViewLinkColumn4, Me.DataGridViewTextBoxColumn21, Me.DataGridViewTextBoxColumn22, Me.DataGridViewTextBoxColumn23, Me.DataGridViewTextBoxColumn24})
         Me.dgldap.Location = New System.Drawing.Point(20, 53)
         Me.dgldap.Name = "dgldap"
+        Me.dgldap.RowHeadersVisible = False
         Me.dgldap.Size = New System.Drawing.Size(371, 132)
         '
         'dgradiusacc
@@ -3498,6 +3501,7 @@ Partial Class frmwirelesssimulator
         Me.dgradiusacc.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.DataGridViewCheckBoxColumn7, Me.DataGridViewLinkColumn5, Me.DataGridViewTextBoxColumn20, Me.DataGridViewTextBoxColumn25, Me.DataGridViewTextBoxColumn26, Me.DataGridViewTextBoxColumn27})
         Me.dgradiusacc.Location = New System.Drawing.Point(26, 109)
         Me.dgradiusacc.Name = "dgradiusacc"
+        Me.dgradiusacc.RowHeadersVisible = False
         Me.dgradiusacc.Size = New System.Drawing.Size(540, 96)
         '
         'lblserverind
@@ -4066,43 +4070,43 @@ Partial Class frmwirelesssimulator
         '
         'butwebauthapply
         '
-        Me.butwebauthapply.Location = New System.Drawing.Point(515, 12)
+        Me.butwebauthapply.Location = New System.Drawing.Point(655, 10)
         Me.butwebauthapply.Name = "butwebauthapply"
-        Me.butwebauthapply.Size = New System.Drawing.Size(90, 27)
+        Me.butwebauthapply.Size = New System.Drawing.Size(90, 29)
         Me.butwebauthapply.Text = "Apply"
         '
         'butwebauthpreview
         '
-        Me.butwebauthpreview.Location = New System.Drawing.Point(420, 12)
+        Me.butwebauthpreview.Location = New System.Drawing.Point(560, 10)
         Me.butwebauthpreview.Name = "butwebauthpreview"
-        Me.butwebauthpreview.Size = New System.Drawing.Size(90, 27)
+        Me.butwebauthpreview.Size = New System.Drawing.Size(90, 29)
         Me.butwebauthpreview.Text = "Preview"
         '
         'lblwebauthmessage1
         '
         Me.lblwebauthmessage1.AutoSize = True
-        Me.lblwebauthmessage1.Location = New System.Drawing.Point(20, 368)
+        Me.lblwebauthmessage1.Location = New System.Drawing.Point(200, 195)
         Me.lblwebauthmessage1.Name = "lblwebauthmessage1"
         Me.lblwebauthmessage1.Text = "Welcome to the wireless network"
         '
         'lblwebauthwelcome
         '
         Me.lblwebauthwelcome.AutoSize = True
-        Me.lblwebauthwelcome.Location = New System.Drawing.Point(20, 340)
+        Me.lblwebauthwelcome.Location = New System.Drawing.Point(200, 167)
         Me.lblwebauthwelcome.Name = "lblwebauthwelcome"
         Me.lblwebauthwelcome.Text = "Welcome"
         '
         'rdowebauthhide
         '
         Me.rdowebauthhide.AutoSize = True
-        Me.rdowebauthhide.Location = New System.Drawing.Point(250, 309)
+        Me.rdowebauthhide.Location = New System.Drawing.Point(320, 138)
         Me.rdowebauthhide.Name = "rdowebauthhide"
         Me.rdowebauthhide.Text = "Hide"
         '
         'rdowebauthshow
         '
         Me.rdowebauthshow.AutoSize = True
-        Me.rdowebauthshow.Location = New System.Drawing.Point(250, 281)
+        Me.rdowebauthshow.Location = New System.Drawing.Point(200, 138)
         Me.rdowebauthshow.Name = "rdowebauthshow"
         Me.rdowebauthshow.Checked = True
         Me.rdowebauthshow.Text = "Show"
@@ -4110,53 +4114,53 @@ Partial Class frmwirelesssimulator
         'lblwebauthmessage
         '
         Me.lblwebauthmessage.AutoSize = True
-        Me.lblwebauthmessage.Location = New System.Drawing.Point(20, 312)
+        Me.lblwebauthmessage.Location = New System.Drawing.Point(20, 195)
         Me.lblwebauthmessage.Name = "lblwebauthmessage"
         Me.lblwebauthmessage.Text = "Message"
         '
         'lblwebauthheadline
         '
         Me.lblwebauthheadline.AutoSize = True
-        Me.lblwebauthheadline.Location = New System.Drawing.Point(20, 284)
+        Me.lblwebauthheadline.Location = New System.Drawing.Point(20, 167)
         Me.lblwebauthheadline.Name = "lblwebauthheadline"
         Me.lblwebauthheadline.Text = "Headline"
         '
         'lblciscologo
         '
         Me.lblciscologo.AutoSize = True
-        Me.lblciscologo.Location = New System.Drawing.Point(20, 256)
+        Me.lblciscologo.Location = New System.Drawing.Point(20, 139)
         Me.lblciscologo.Name = "lblciscologo"
         Me.lblciscologo.Text = "Cisco Logo"
         '
         'lblloginsuccpagetype
         '
         Me.lblloginsuccpagetype.AutoSize = True
-        Me.lblloginsuccpagetype.Location = New System.Drawing.Point(20, 228)
+        Me.lblloginsuccpagetype.Location = New System.Drawing.Point(20, 111)
         Me.lblloginsuccpagetype.Name = "lblloginsuccpagetype"
         Me.lblloginsuccpagetype.Text = "Login Success Page Type"
         '
         'txtredirecturl
         '
-        Me.txtredirecturl.Location = New System.Drawing.Point(250, 197)
+        Me.txtredirecturl.Location = New System.Drawing.Point(200, 80)
         Me.txtredirecturl.Name = "txtredirecturl"
-        Me.txtredirecturl.Size = New System.Drawing.Size(180, 22)
+        Me.txtredirecturl.Size = New System.Drawing.Size(250, 22)
         '
         'lblredirecturl
         '
         Me.lblredirecturl.AutoSize = True
-        Me.lblredirecturl.Location = New System.Drawing.Point(20, 200)
+        Me.lblredirecturl.Location = New System.Drawing.Point(20, 83)
         Me.lblredirecturl.Name = "lblredirecturl"
         '
         'cbowebauthtype
         '
-        Me.cbowebauthtype.Location = New System.Drawing.Point(250, 169)
+        Me.cbowebauthtype.Location = New System.Drawing.Point(200, 52)
         Me.cbowebauthtype.Name = "cbowebauthtype"
-        Me.cbowebauthtype.Size = New System.Drawing.Size(180, 22)
+        Me.cbowebauthtype.Size = New System.Drawing.Size(250, 22)
         '
         'lblwebauthtype
         '
         Me.lblwebauthtype.AutoSize = True
-        Me.lblwebauthtype.Location = New System.Drawing.Point(20, 172)
+        Me.lblwebauthtype.Location = New System.Drawing.Point(20, 55)
         Me.lblwebauthtype.Name = "lblwebauthtype"
         '
         'lblwebloginpage
@@ -4168,35 +4172,35 @@ Partial Class frmwirelesssimulator
         'chksslcertificate
         '
         Me.chksslcertificate.AutoSize = True
-        Me.chksslcertificate.Location = New System.Drawing.Point(250, 144)
+        Me.chksslcertificate.Location = New System.Drawing.Point(18, 335)
         Me.chksslcertificate.Name = "chksslcertificate"
         Me.chksslcertificate.Text = "Download SSL Certificate"
         '
         'txtwebcertificatetext
         '
-        Me.txtwebcertificatetext.Location = New System.Drawing.Point(250, 116)
+        Me.txtwebcertificatetext.Location = New System.Drawing.Point(18, 85)
         Me.txtwebcertificatetext.Name = "txtwebcertificatetext"
-        Me.txtwebcertificatetext.Size = New System.Drawing.Size(180, 22)
+        Me.txtwebcertificatetext.Size = New System.Drawing.Size(514, 240)
         Me.txtwebcertificatetext.Multiline = True
         Me.txtwebcertificatetext.ReadOnly = True
         '
         'lblcontcertificate
         '
         Me.lblcontcertificate.AutoSize = True
-        Me.lblcontcertificate.Location = New System.Drawing.Point(20, 88)
+        Me.lblcontcertificate.Location = New System.Drawing.Point(18, 362)
         Me.lblcontcertificate.Name = "lblcontcertificate"
         Me.lblcontcertificate.Text = "Controller must be rebooted for the new certificate to take effect"
         '
         'txtfallbackinterval
         '
-        Me.txtfallbackinterval.Location = New System.Drawing.Point(250, 57)
+        Me.txtfallbackinterval.Location = New System.Drawing.Point(200, 111)
         Me.txtfallbackinterval.Name = "txtfallbackinterval"
-        Me.txtfallbackinterval.Size = New System.Drawing.Size(180, 22)
+        Me.txtfallbackinterval.Size = New System.Drawing.Size(80, 22)
         '
         'lblfallbackinterval
         '
         Me.lblfallbackinterval.AutoSize = True
-        Me.lblfallbackinterval.Location = New System.Drawing.Point(20, 60)
+        Me.lblfallbackinterval.Location = New System.Drawing.Point(20, 111)
         Me.lblfallbackinterval.Name = "lblfallbackinterval"
         Me.lblfallbackinterval.Text = "Interval in sec"
         '
@@ -4253,6 +4257,7 @@ Partial Class frmwirelesssimulator
         Me.dgtacacs.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.DataGridViewTextBoxColumn28, Me.DataGridViewTextBoxColumn29, Me.DataGridViewTextBoxColumn30, Me.DataGridViewTextBoxColumn31})
         Me.dgtacacs.Location = New System.Drawing.Point(35, 54)
         Me.dgtacacs.Name = "dgtacacs"
+        Me.dgtacacs.RowHeadersVisible = False
         Me.dgtacacs.Size = New System.Drawing.Size(451, 130)
         '
         'lbltacacsservindex
@@ -4377,14 +4382,14 @@ Partial Class frmwirelesssimulator
         '
         'butsecmacfilternew
         '
-        Me.butsecmacfilternew.Location = New System.Drawing.Point(610, 12)
+        Me.butsecmacfilternew.Location = New System.Drawing.Point(655, 10)
         Me.butsecmacfilternew.Name = "butsecmacfilternew"
         Me.butsecmacfilternew.Size = New System.Drawing.Size(90, 27)
         Me.butsecmacfilternew.Text = "New"
         '
         'butsecmacfilterapply
         '
-        Me.butsecmacfilterapply.Location = New System.Drawing.Point(515, 12)
+        Me.butsecmacfilterapply.Location = New System.Drawing.Point(560, 10)
         Me.butsecmacfilterapply.Name = "butsecmacfilterapply"
         Me.butsecmacfilterapply.Size = New System.Drawing.Size(90, 27)
         Me.butsecmacfilterapply.Text = "Apply"
@@ -4392,32 +4397,32 @@ Partial Class frmwirelesssimulator
         'lblsecmacfilter3
         '
         Me.lblsecmacfilter3.AutoSize = True
-        Me.lblsecmacfilter3.Location = New System.Drawing.Point(20, 342)
+        Me.lblsecmacfilter3.Location = New System.Drawing.Point(345, 62)
         Me.lblsecmacfilter3.Name = "lblsecmacfilter3"
         '
         'cbosecmacfilter2
         '
-        Me.cbosecmacfilter2.Location = New System.Drawing.Point(250, 314)
+        Me.cbosecmacfilter2.Location = New System.Drawing.Point(200, 87)
         Me.cbosecmacfilter2.Name = "cbosecmacfilter2"
-        Me.cbosecmacfilter2.Size = New System.Drawing.Size(180, 22)
+        Me.cbosecmacfilter2.Size = New System.Drawing.Size(140, 22)
         '
         'cbosecmacfilter1
         '
         Me.cbosecmacfilter1.Items.AddRange(New Object() {"Cisco ACS", "Free RADIUS", "Other"})
-        Me.cbosecmacfilter1.Location = New System.Drawing.Point(250, 339)
+        Me.cbosecmacfilter1.Location = New System.Drawing.Point(200, 59)
         Me.cbosecmacfilter1.Name = "cbosecmacfilter1"
-        Me.cbosecmacfilter1.Size = New System.Drawing.Size(180, 22)
+        Me.cbosecmacfilter1.Size = New System.Drawing.Size(140, 22)
         '
         'lblsecmacfilter2
         '
         Me.lblsecmacfilter2.AutoSize = True
-        Me.lblsecmacfilter2.Location = New System.Drawing.Point(20, 286)
+        Me.lblsecmacfilter2.Location = New System.Drawing.Point(20, 90)
         Me.lblsecmacfilter2.Name = "lblsecmacfilter2"
         '
         'lblsecmacfilter1
         '
         Me.lblsecmacfilter1.AutoSize = True
-        Me.lblsecmacfilter1.Location = New System.Drawing.Point(20, 258)
+        Me.lblsecmacfilter1.Location = New System.Drawing.Point(20, 62)
         Me.lblsecmacfilter1.Name = "lblsecmacfilter1"
         '
         'dgsecmacfilter
@@ -4425,14 +4430,14 @@ Partial Class frmwirelesssimulator
         Me.dgsecmacfilter.AllowUserToAddRows = False
         Me.dgsecmacfilter.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
         Me.dgsecmacfilter.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.DataGridViewTextBoxColumn32, Me.DataGridViewTextBoxColumn33, Me.DataGridViewTextBoxColumn34, Me.DataGridViewTextBoxColumn35, Me.DataGridViewTextBoxColumn36})
-        Me.dgsecmacfilter.Location = New System.Drawing.Point(20, 88)
+        Me.dgsecmacfilter.Location = New System.Drawing.Point(20, 150)
         Me.dgsecmacfilter.Name = "dgsecmacfilter"
-        Me.dgsecmacfilter.Size = New System.Drawing.Size(640, 150)
+        Me.dgsecmacfilter.Size = New System.Drawing.Size(560, 150)
         '
         'lblseclocalmacfilters
         '
         Me.lblseclocalmacfilters.AutoSize = True
-        Me.lblseclocalmacfilters.Location = New System.Drawing.Point(20, 60)
+        Me.lblseclocalmacfilters.Location = New System.Drawing.Point(20, 122)
         Me.lblseclocalmacfilters.Name = "lblseclocalmacfilters"
         '
         'lblsecmacfiltertext
@@ -4443,13 +4448,13 @@ Partial Class frmwirelesssimulator
         '
         'txtsecmacfiltersearch
         '
-        Me.txtsecmacfiltersearch.Location = New System.Drawing.Point(250, 283)
+        Me.txtsecmacfiltersearch.Location = New System.Drawing.Point(198, 55)
         Me.txtsecmacfiltersearch.Name = "txtsecmacfiltersearch"
-        Me.txtsecmacfiltersearch.Size = New System.Drawing.Size(180, 22)
+        Me.txtsecmacfiltersearch.Size = New System.Drawing.Size(150, 22)
         '
         'butsecmacfiltersearch
         '
-        Me.butsecmacfiltersearch.Location = New System.Drawing.Point(420, 12)
+        Me.butsecmacfiltersearch.Location = New System.Drawing.Point(360, 53)
         Me.butsecmacfiltersearch.Name = "butsecmacfiltersearch"
         Me.butsecmacfiltersearch.Size = New System.Drawing.Size(90, 27)
         Me.butsecmacfiltersearch.Text = "Search"
@@ -4457,116 +4462,116 @@ Partial Class frmwirelesssimulator
         'chksecmacfilter1
         '
         Me.chksecmacfilter1.AutoSize = True
-        Me.chksecmacfilter1.Location = New System.Drawing.Point(250, 255)
+        Me.chksecmacfilter1.Location = New System.Drawing.Point(200, 63)
         Me.chksecmacfilter1.Name = "chksecmacfilter1"
         Me.chksecmacfilter1.Text = ""
         '
         'butlocaleapgeneral1
         '
-        Me.butlocaleapgeneral1.Location = New System.Drawing.Point(420, 12)
+        Me.butlocaleapgeneral1.Location = New System.Drawing.Point(560, 10)
         Me.butlocaleapgeneral1.Name = "butlocaleapgeneral1"
         Me.butlocaleapgeneral1.Size = New System.Drawing.Size(90, 27)
         '
         'txteapgeneral9
         '
-        Me.txteapgeneral9.Location = New System.Drawing.Point(250, 592)
+        Me.txteapgeneral9.Location = New System.Drawing.Point(290, 282)
         Me.txteapgeneral9.Name = "txteapgeneral9"
-        Me.txteapgeneral9.Size = New System.Drawing.Size(180, 22)
+        Me.txteapgeneral9.Size = New System.Drawing.Size(150, 22)
         '
         'txteapgeneral8
         '
-        Me.txteapgeneral8.Location = New System.Drawing.Point(250, 564)
+        Me.txteapgeneral8.Location = New System.Drawing.Point(290, 254)
         Me.txteapgeneral8.Name = "txteapgeneral8"
-        Me.txteapgeneral8.Size = New System.Drawing.Size(180, 22)
+        Me.txteapgeneral8.Size = New System.Drawing.Size(150, 22)
         '
         'txteapgeneral6
         '
-        Me.txteapgeneral6.Location = New System.Drawing.Point(250, 536)
+        Me.txteapgeneral6.Location = New System.Drawing.Point(290, 198)
         Me.txteapgeneral6.Name = "txteapgeneral6"
-        Me.txteapgeneral6.Size = New System.Drawing.Size(180, 22)
+        Me.txteapgeneral6.Size = New System.Drawing.Size(150, 22)
         '
         'txteapgeneral5
         '
-        Me.txteapgeneral5.Location = New System.Drawing.Point(250, 508)
+        Me.txteapgeneral5.Location = New System.Drawing.Point(290, 170)
         Me.txteapgeneral5.Name = "txteapgeneral5"
-        Me.txteapgeneral5.Size = New System.Drawing.Size(180, 22)
+        Me.txteapgeneral5.Size = New System.Drawing.Size(150, 22)
         '
         'txteapgeneral4
         '
-        Me.txteapgeneral4.Location = New System.Drawing.Point(250, 480)
+        Me.txteapgeneral4.Location = New System.Drawing.Point(290, 142)
         Me.txteapgeneral4.Name = "txteapgeneral4"
-        Me.txteapgeneral4.Size = New System.Drawing.Size(180, 22)
+        Me.txteapgeneral4.Size = New System.Drawing.Size(150, 22)
         '
         'txteapgeneral3
         '
-        Me.txteapgeneral3.Location = New System.Drawing.Point(250, 452)
+        Me.txteapgeneral3.Location = New System.Drawing.Point(290, 106)
         Me.txteapgeneral3.Name = "txteapgeneral3"
-        Me.txteapgeneral3.Size = New System.Drawing.Size(180, 22)
+        Me.txteapgeneral3.Size = New System.Drawing.Size(150, 22)
         '
         'txteapgeneral2
         '
-        Me.txteapgeneral2.Location = New System.Drawing.Point(250, 424)
+        Me.txteapgeneral2.Location = New System.Drawing.Point(290, 78)
         Me.txteapgeneral2.Name = "txteapgeneral2"
-        Me.txteapgeneral2.Size = New System.Drawing.Size(180, 22)
+        Me.txteapgeneral2.Size = New System.Drawing.Size(150, 22)
         '
         'txteapgeneral1
         '
-        Me.txteapgeneral1.Location = New System.Drawing.Point(250, 396)
+        Me.txteapgeneral1.Location = New System.Drawing.Point(290, 50)
         Me.txteapgeneral1.Name = "txteapgeneral1"
-        Me.txteapgeneral1.Size = New System.Drawing.Size(180, 22)
+        Me.txteapgeneral1.Size = New System.Drawing.Size(150, 22)
         '
         'lbllocaleapgeneral10
         '
         Me.lbllocaleapgeneral10.AutoSize = True
-        Me.lbllocaleapgeneral10.Location = New System.Drawing.Point(20, 368)
+        Me.lbllocaleapgeneral10.Location = New System.Drawing.Point(20, 285)
         Me.lbllocaleapgeneral10.Name = "lbllocaleapgeneral10"
         '
         'lbllocaleapgeneral9
         '
         Me.lbllocaleapgeneral9.AutoSize = True
-        Me.lbllocaleapgeneral9.Location = New System.Drawing.Point(20, 340)
+        Me.lbllocaleapgeneral9.Location = New System.Drawing.Point(20, 257)
         Me.lbllocaleapgeneral9.Name = "lbllocaleapgeneral9"
         '
         'lbllocaleapgeneral8
         '
         Me.lbllocaleapgeneral8.AutoSize = True
-        Me.lbllocaleapgeneral8.Location = New System.Drawing.Point(20, 312)
+        Me.lbllocaleapgeneral8.Location = New System.Drawing.Point(20, 229)
         Me.lbllocaleapgeneral8.Name = "lbllocaleapgeneral8"
         '
         'lbllocaleapgeneral7
         '
         Me.lbllocaleapgeneral7.AutoSize = True
-        Me.lbllocaleapgeneral7.Location = New System.Drawing.Point(20, 284)
+        Me.lbllocaleapgeneral7.Location = New System.Drawing.Point(20, 201)
         Me.lbllocaleapgeneral7.Name = "lbllocaleapgeneral7"
         '
         'lbllocaleapgeneral6
         '
         Me.lbllocaleapgeneral6.AutoSize = True
-        Me.lbllocaleapgeneral6.Location = New System.Drawing.Point(20, 256)
+        Me.lbllocaleapgeneral6.Location = New System.Drawing.Point(20, 173)
         Me.lbllocaleapgeneral6.Name = "lbllocaleapgeneral6"
         '
         'lbllocaleapgeneral5
         '
         Me.lbllocaleapgeneral5.AutoSize = True
-        Me.lbllocaleapgeneral5.Location = New System.Drawing.Point(20, 228)
+        Me.lbllocaleapgeneral5.Location = New System.Drawing.Point(20, 145)
         Me.lbllocaleapgeneral5.Name = "lbllocaleapgeneral5"
         '
         'lbllocaleapgeneral4
         '
         Me.lbllocaleapgeneral4.AutoSize = True
-        Me.lbllocaleapgeneral4.Location = New System.Drawing.Point(20, 200)
+        Me.lbllocaleapgeneral4.Location = New System.Drawing.Point(20, 109)
         Me.lbllocaleapgeneral4.Name = "lbllocaleapgeneral4"
         '
         'lbllocaleapgeneral3
         '
         Me.lbllocaleapgeneral3.AutoSize = True
-        Me.lbllocaleapgeneral3.Location = New System.Drawing.Point(20, 172)
+        Me.lbllocaleapgeneral3.Location = New System.Drawing.Point(20, 81)
         Me.lbllocaleapgeneral3.Name = "lbllocaleapgeneral3"
         '
         'lbllocaleapgeneral2
         '
         Me.lbllocaleapgeneral2.AutoSize = True
-        Me.lbllocaleapgeneral2.Location = New System.Drawing.Point(20, 144)
+        Me.lbllocaleapgeneral2.Location = New System.Drawing.Point(20, 53)
         Me.lbllocaleapgeneral2.Name = "lbllocaleapgeneral2"
         '
         'lbllocaleapgeneral1
@@ -4577,53 +4582,53 @@ Partial Class frmwirelesssimulator
         '
         'cboeapgeneral1
         '
-        Me.cboeapgeneral1.Location = New System.Drawing.Point(250, 116)
+        Me.cboeapgeneral1.Location = New System.Drawing.Point(290, 226)
         Me.cboeapgeneral1.Name = "cboeapgeneral1"
-        Me.cboeapgeneral1.Size = New System.Drawing.Size(180, 22)
+        Me.cboeapgeneral1.Size = New System.Drawing.Size(150, 22)
         '
         'chkeapgeneral1
         '
         Me.chkeapgeneral1.AutoSize = True
-        Me.chkeapgeneral1.Location = New System.Drawing.Point(250, 88)
+        Me.chkeapgeneral1.Location = New System.Drawing.Point(290, 200)
         Me.chkeapgeneral1.Name = "chkeapgeneral1"
         Me.chkeapgeneral1.Text = ""
         '
         'lbllocaleapgeneral11
         '
         Me.lbllocaleapgeneral11.AutoSize = True
-        Me.lbllocaleapgeneral11.Location = New System.Drawing.Point(20, 60)
+        Me.lbllocaleapgeneral11.Location = New System.Drawing.Point(20, 310)
         Me.lbllocaleapgeneral11.Name = "lbllocaleapgeneral11"
         '
         'lblmonitortext4
         '
         Me.lblmonitortext4.AutoSize = True
-        Me.lblmonitortext4.Location = New System.Drawing.Point(20, 172)
+        Me.lblmonitortext4.Location = New System.Drawing.Point(300, 50)
         Me.lblmonitortext4.Name = "lblmonitortext4"
         Me.lblmonitortext4.Text = "[Change Filter]"
         '
         'lblmonitortext5
         '
         Me.lblmonitortext5.AutoSize = True
-        Me.lblmonitortext5.Location = New System.Drawing.Point(20, 144)
+        Me.lblmonitortext5.Location = New System.Drawing.Point(410, 50)
         Me.lblmonitortext5.Name = "lblmonitortext5"
         Me.lblmonitortext5.Text = "[Clear Filter]"
         '
         'lblmonitortext3
         '
         Me.lblmonitortext3.AutoSize = True
-        Me.lblmonitortext3.Location = New System.Drawing.Point(20, 116)
+        Me.lblmonitortext3.Location = New System.Drawing.Point(20, 120)
         Me.lblmonitortext3.Name = "lblmonitortext3"
         '
         'lblmonitortext2
         '
         Me.lblmonitortext2.AutoSize = True
-        Me.lblmonitortext2.Location = New System.Drawing.Point(20, 88)
+        Me.lblmonitortext2.Location = New System.Drawing.Point(20, 78)
         Me.lblmonitortext2.Name = "lblmonitortext2"
         '
         'lblmonitortext1
         '
         Me.lblmonitortext1.AutoSize = True
-        Me.lblmonitortext1.Location = New System.Drawing.Point(20, 60)
+        Me.lblmonitortext1.Location = New System.Drawing.Point(20, 50)
         Me.lblmonitortext1.Name = "lblmonitortext1"
         '
         'lblmonitortext
@@ -4634,13 +4639,13 @@ Partial Class frmwirelesssimulator
         '
         'butaddgroup
         '
-        Me.butaddgroup.Location = New System.Drawing.Point(420, 12)
+        Me.butaddgroup.Location = New System.Drawing.Point(560, 10)
         Me.butaddgroup.Name = "butaddgroup"
-        Me.butaddgroup.Size = New System.Drawing.Size(90, 27)
+        Me.butaddgroup.Size = New System.Drawing.Size(90, 29)
         '
         'buttelnetsshapply
         '
-        Me.buttelnetsshapply.Location = New System.Drawing.Point(515, 12)
+        Me.buttelnetsshapply.Location = New System.Drawing.Point(655, 10)
         Me.buttelnetsshapply.Name = "buttelnetsshapply"
         Me.buttelnetsshapply.Size = New System.Drawing.Size(90, 27)
         Me.buttelnetsshapply.Text = "Apply"
@@ -4648,51 +4653,51 @@ Partial Class frmwirelesssimulator
         'cboallowsshsession
         '
         Me.cboallowsshsession.Items.AddRange(New Object() {"Yes", "No"})
-        Me.cboallowsshsession.Location = New System.Drawing.Point(250, 253)
+        Me.cboallowsshsession.Location = New System.Drawing.Point(260, 134)
         Me.cboallowsshsession.Name = "cboallowsshsession"
-        Me.cboallowsshsession.Size = New System.Drawing.Size(180, 22)
+        Me.cboallowsshsession.Size = New System.Drawing.Size(150, 22)
         '
         'cboallowtelnetsesion
         '
         Me.cboallowtelnetsesion.Items.AddRange(New Object() {"Yes", "No"})
-        Me.cboallowtelnetsesion.Location = New System.Drawing.Point(250, 225)
+        Me.cboallowtelnetsesion.Location = New System.Drawing.Point(260, 106)
         Me.cboallowtelnetsesion.Name = "cboallowtelnetsesion"
-        Me.cboallowtelnetsesion.Size = New System.Drawing.Size(180, 22)
+        Me.cboallowtelnetsesion.Size = New System.Drawing.Size(150, 22)
         '
         'cbomaxtelnetsession
         '
-        Me.cbomaxtelnetsession.Location = New System.Drawing.Point(250, 197)
+        Me.cbomaxtelnetsession.Location = New System.Drawing.Point(260, 78)
         Me.cbomaxtelnetsession.Name = "cbomaxtelnetsession"
-        Me.cbomaxtelnetsession.Size = New System.Drawing.Size(180, 22)
+        Me.cbomaxtelnetsession.Size = New System.Drawing.Size(150, 22)
         '
         'lblallowsshsession
         '
         Me.lblallowsshsession.AutoSize = True
-        Me.lblallowsshsession.Location = New System.Drawing.Point(20, 256)
+        Me.lblallowsshsession.Location = New System.Drawing.Point(20, 137)
         Me.lblallowsshsession.Name = "lblallowsshsession"
         '
         'txttelnetlogintime
         '
-        Me.txttelnetlogintime.Location = New System.Drawing.Point(250, 169)
+        Me.txttelnetlogintime.Location = New System.Drawing.Point(260, 50)
         Me.txttelnetlogintime.Name = "txttelnetlogintime"
-        Me.txttelnetlogintime.Size = New System.Drawing.Size(180, 22)
+        Me.txttelnetlogintime.Size = New System.Drawing.Size(150, 22)
         '
         'lblallowtelnetsession
         '
         Me.lblallowtelnetsession.AutoSize = True
-        Me.lblallowtelnetsession.Location = New System.Drawing.Point(20, 228)
+        Me.lblallowtelnetsession.Location = New System.Drawing.Point(20, 109)
         Me.lblallowtelnetsession.Name = "lblallowtelnetsession"
         '
         'lblmaxtelnetsessions
         '
         Me.lblmaxtelnetsessions.AutoSize = True
-        Me.lblmaxtelnetsessions.Location = New System.Drawing.Point(20, 200)
+        Me.lblmaxtelnetsessions.Location = New System.Drawing.Point(20, 81)
         Me.lblmaxtelnetsessions.Name = "lblmaxtelnetsessions"
         '
         'lbltelnetlogintime
         '
         Me.lbltelnetlogintime.AutoSize = True
-        Me.lbltelnetlogintime.Location = New System.Drawing.Point(20, 172)
+        Me.lbltelnetlogintime.Location = New System.Drawing.Point(20, 53)
         Me.lbltelnetlogintime.Name = "lbltelnetlogintime"
         '
         'lblmanagementtelnetssh
@@ -4704,49 +4709,49 @@ Partial Class frmwirelesssimulator
         '
         'txtmulticast2
         '
-        Me.txtmulticast2.Location = New System.Drawing.Point(250, 144)
+        Me.txtmulticast2.Location = New System.Drawing.Point(260, 134)
         Me.txtmulticast2.Name = "txtmulticast2"
-        Me.txtmulticast2.Size = New System.Drawing.Size(180, 22)
+        Me.txtmulticast2.Size = New System.Drawing.Size(150, 22)
         '
         'txtmulticast1
         '
-        Me.txtmulticast1.Location = New System.Drawing.Point(250, 116)
+        Me.txtmulticast1.Location = New System.Drawing.Point(260, 106)
         Me.txtmulticast1.Name = "txtmulticast1"
-        Me.txtmulticast1.Size = New System.Drawing.Size(180, 22)
+        Me.txtmulticast1.Size = New System.Drawing.Size(150, 22)
         '
         'chkmulticast2
         '
         Me.chkmulticast2.AutoSize = True
-        Me.chkmulticast2.Location = New System.Drawing.Point(250, 88)
+        Me.chkmulticast2.Location = New System.Drawing.Point(260, 80)
         Me.chkmulticast2.Name = "chkmulticast2"
         Me.chkmulticast2.Text = "Enabled"
         '
         'chkmulticast1
         '
         Me.chkmulticast1.AutoSize = True
-        Me.chkmulticast1.Location = New System.Drawing.Point(250, 60)
+        Me.chkmulticast1.Location = New System.Drawing.Point(260, 52)
         Me.chkmulticast1.Name = "chkmulticast1"
         Me.chkmulticast1.Text = "Enabled"
         '
         'buttelnetsshnew
         '
-        Me.buttelnetsshnew.Location = New System.Drawing.Point(420, 12)
+        Me.buttelnetsshnew.Location = New System.Drawing.Point(560, 10)
         Me.buttelnetsshnew.Name = "buttelnetsshnew"
         Me.buttelnetsshnew.Size = New System.Drawing.Size(90, 27)
         Me.buttelnetsshnew.Text = "New"
         '
         'butcommsettimezone
         '
-        Me.butcommsettimezone.Location = New System.Drawing.Point(515, 12)
+        Me.butcommsettimezone.Location = New System.Drawing.Point(670, 10)
         Me.butcommsettimezone.Name = "butcommsettimezone"
-        Me.butcommsettimezone.Size = New System.Drawing.Size(90, 27)
+        Me.butcommsettimezone.Size = New System.Drawing.Size(110, 29)
         Me.butcommsettimezone.Text = "Set Timezone"
         '
         'butcommsetdatetime
         '
-        Me.butcommsetdatetime.Location = New System.Drawing.Point(420, 12)
+        Me.butcommsetdatetime.Location = New System.Drawing.Point(520, 10)
         Me.butcommsetdatetime.Name = "butcommsetdatetime"
-        Me.butcommsetdatetime.Size = New System.Drawing.Size(90, 27)
+        Me.butcommsetdatetime.Size = New System.Drawing.Size(140, 29)
         Me.butcommsetdatetime.Text = "Set Date and Time"
         '
         'lblcommsettime
@@ -4758,110 +4763,110 @@ Partial Class frmwirelesssimulator
         'lblcommcurtime1
         '
         Me.lblcommcurtime1.AutoSize = True
-        Me.lblcommcurtime1.Location = New System.Drawing.Point(20, 424)
+        Me.lblcommcurtime1.Location = New System.Drawing.Point(176, 47)
         Me.lblcommcurtime1.Name = "lblcommcurtime1"
         '
         'lblcommdeltamins
         '
         Me.lblcommdeltamins.AutoSize = True
-        Me.lblcommdeltamins.Location = New System.Drawing.Point(20, 396)
+        Me.lblcommdeltamins.Location = New System.Drawing.Point(285, 348)
         Me.lblcommdeltamins.Name = "lblcommdeltamins"
         Me.lblcommdeltamins.Text = "mins"
         '
         'txtcommdeltamins
         '
-        Me.txtcommdeltamins.Location = New System.Drawing.Point(250, 393)
+        Me.txtcommdeltamins.Location = New System.Drawing.Point(325, 345)
         Me.txtcommdeltamins.Name = "txtcommdeltamins"
-        Me.txtcommdeltamins.Size = New System.Drawing.Size(180, 22)
+        Me.txtcommdeltamins.Size = New System.Drawing.Size(50, 22)
         '
         'txtcommdeltahours
         '
-        Me.txtcommdeltahours.Location = New System.Drawing.Point(250, 365)
+        Me.txtcommdeltahours.Location = New System.Drawing.Point(220, 345)
         Me.txtcommdeltahours.Name = "txtcommdeltahours"
-        Me.txtcommdeltahours.Size = New System.Drawing.Size(180, 22)
+        Me.txtcommdeltahours.Size = New System.Drawing.Size(50, 22)
         '
         'lblcommdeltahours
         '
         Me.lblcommdeltahours.AutoSize = True
-        Me.lblcommdeltahours.Location = New System.Drawing.Point(20, 368)
+        Me.lblcommdeltahours.Location = New System.Drawing.Point(176, 348)
         Me.lblcommdeltahours.Name = "lblcommdeltahours"
         Me.lblcommdeltahours.Text = "hours"
         '
         'txtcommseconds
         '
-        Me.txtcommseconds.Location = New System.Drawing.Point(250, 281)
+        Me.txtcommseconds.Location = New System.Drawing.Point(176, 285)
         Me.txtcommseconds.Name = "txtcommseconds"
-        Me.txtcommseconds.Size = New System.Drawing.Size(180, 22)
+        Me.txtcommseconds.Size = New System.Drawing.Size(120, 22)
         '
         'txtcommminutes
         '
-        Me.txtcommminutes.Location = New System.Drawing.Point(250, 253)
+        Me.txtcommminutes.Location = New System.Drawing.Point(176, 257)
         Me.txtcommminutes.Name = "txtcommminutes"
-        Me.txtcommminutes.Size = New System.Drawing.Size(180, 22)
+        Me.txtcommminutes.Size = New System.Drawing.Size(120, 22)
         '
         'cbocommhour
         '
         Me.cbocommhour.Items.AddRange(New Object() {"0", "1", "2", "3", "4", "5", "6", "7", "8", "9", "10", "11", "12", "13", "14", "15", "16", "17", "18", "19", "20", "21", "22", "23"})
-        Me.cbocommhour.Location = New System.Drawing.Point(250, 225)
+        Me.cbocommhour.Location = New System.Drawing.Point(176, 229)
         Me.cbocommhour.Name = "cbocommhour"
-        Me.cbocommhour.Size = New System.Drawing.Size(180, 22)
+        Me.cbocommhour.Size = New System.Drawing.Size(120, 22)
         '
         'txtcommyear
         '
-        Me.txtcommyear.Location = New System.Drawing.Point(250, 169)
+        Me.txtcommyear.Location = New System.Drawing.Point(176, 169)
         Me.txtcommyear.Name = "txtcommyear"
-        Me.txtcommyear.Size = New System.Drawing.Size(180, 22)
+        Me.txtcommyear.Size = New System.Drawing.Size(120, 22)
         '
         'cbocommday
         '
         Me.cbocommday.Items.AddRange(New Object() {"1", "2", "3", "4", "5", "6", "7", "8", "9", "10", "11", "12", "13", "14", "15", "16", "17", "18", "19", "20", "21", "22", "23", "24", "25", "26", "27", "28", "29", "30", "31"})
-        Me.cbocommday.Location = New System.Drawing.Point(250, 141)
+        Me.cbocommday.Location = New System.Drawing.Point(176, 141)
         Me.cbocommday.Name = "cbocommday"
-        Me.cbocommday.Size = New System.Drawing.Size(180, 22)
+        Me.cbocommday.Size = New System.Drawing.Size(120, 22)
         '
         'cbocommmonth
         '
         Me.cbocommmonth.Items.AddRange(New Object() {"Jan", "Feb", "Mar", "Apr", "May", "Jun", "Jul", "Aug", "Sep", "Oct", "Nov", "Dec"})
-        Me.cbocommmonth.Location = New System.Drawing.Point(250, 113)
+        Me.cbocommmonth.Location = New System.Drawing.Point(176, 113)
         Me.cbocommmonth.Name = "cbocommmonth"
-        Me.cbocommmonth.Size = New System.Drawing.Size(180, 22)
+        Me.cbocommmonth.Size = New System.Drawing.Size(120, 22)
         '
         'lblcommdelta
         '
         Me.lblcommdelta.AutoSize = True
-        Me.lblcommdelta.Location = New System.Drawing.Point(20, 340)
+        Me.lblcommdelta.Location = New System.Drawing.Point(20, 348)
         Me.lblcommdelta.Name = "lblcommdelta"
         Me.lblcommdelta.Text = "Delta"
         '
         'lblcommtimezone
         '
         Me.lblcommtimezone.AutoSize = True
-        Me.lblcommtimezone.Location = New System.Drawing.Point(20, 312)
+        Me.lblcommtimezone.Location = New System.Drawing.Point(20, 320)
         Me.lblcommtimezone.Name = "lblcommtimezone"
         '
         'lblcommseconds
         '
         Me.lblcommseconds.AutoSize = True
-        Me.lblcommseconds.Location = New System.Drawing.Point(20, 284)
+        Me.lblcommseconds.Location = New System.Drawing.Point(20, 288)
         Me.lblcommseconds.Name = "lblcommseconds"
         Me.lblcommseconds.Text = "Seconds"
         '
         'lblcommminutes
         '
         Me.lblcommminutes.AutoSize = True
-        Me.lblcommminutes.Location = New System.Drawing.Point(20, 256)
+        Me.lblcommminutes.Location = New System.Drawing.Point(20, 260)
         Me.lblcommminutes.Name = "lblcommminutes"
         '
         'lblcommhour
         '
         Me.lblcommhour.AutoSize = True
-        Me.lblcommhour.Location = New System.Drawing.Point(20, 228)
+        Me.lblcommhour.Location = New System.Drawing.Point(20, 232)
         Me.lblcommhour.Name = "lblcommhour"
         '
         'lblcommtime
         '
         Me.lblcommtime.AutoSize = True
-        Me.lblcommtime.Location = New System.Drawing.Point(20, 200)
+        Me.lblcommtime.Location = New System.Drawing.Point(20, 204)
         Me.lblcommtime.Name = "lblcommtime"
         '
         'lblcommyear
@@ -4893,12 +4898,12 @@ Partial Class frmwirelesssimulator
         'lblcommcurtime
         '
         Me.lblcommcurtime.AutoSize = True
-        Me.lblcommcurtime.Location = New System.Drawing.Point(20, 60)
+        Me.lblcommcurtime.Location = New System.Drawing.Point(20, 47)
         Me.lblcommcurtime.Name = "lblcommcurtime"
         '
         'Button1
         '
-        Me.Button1.Location = New System.Drawing.Point(420, 12)
+        Me.Button1.Location = New System.Drawing.Point(560, 10)
         Me.Button1.Name = "Button1"
         Me.Button1.Size = New System.Drawing.Size(90, 27)
         Me.Button1.Text = "Apply"
@@ -4906,50 +4911,50 @@ Partial Class frmwirelesssimulator
         'lblmgmtparity
         '
         Me.lblmgmtparity.AutoSize = True
-        Me.lblmgmtparity.Location = New System.Drawing.Point(20, 200)
+        Me.lblmgmtparity.Location = New System.Drawing.Point(20, 193)
         Me.lblmgmtparity.Name = "lblmgmtparity"
         '
         'lblmgmtstopbits
         '
         Me.lblmgmtstopbits.AutoSize = True
-        Me.lblmgmtstopbits.Location = New System.Drawing.Point(20, 172)
+        Me.lblmgmtstopbits.Location = New System.Drawing.Point(20, 165)
         Me.lblmgmtstopbits.Name = "lblmgmtstopbits"
         '
         'lblflowcontrol
         '
         Me.lblflowcontrol.AutoSize = True
-        Me.lblflowcontrol.Location = New System.Drawing.Point(20, 144)
+        Me.lblflowcontrol.Location = New System.Drawing.Point(20, 137)
         Me.lblflowcontrol.Name = "lblflowcontrol"
         '
         'lblcharactersize
         '
         Me.lblcharactersize.AutoSize = True
-        Me.lblcharactersize.Location = New System.Drawing.Point(20, 116)
+        Me.lblcharactersize.Location = New System.Drawing.Point(20, 109)
         Me.lblcharactersize.Name = "lblcharactersize"
         '
         'cbobaudrate
         '
-        Me.cbobaudrate.Location = New System.Drawing.Point(250, 85)
+        Me.cbobaudrate.Location = New System.Drawing.Point(265, 78)
         Me.cbobaudrate.Name = "cbobaudrate"
-        Me.cbobaudrate.Size = New System.Drawing.Size(180, 22)
+        Me.cbobaudrate.Size = New System.Drawing.Size(100, 22)
         '
         'lblbaudrate
         '
         Me.lblbaudrate.AutoSize = True
-        Me.lblbaudrate.Location = New System.Drawing.Point(20, 88)
+        Me.lblbaudrate.Location = New System.Drawing.Point(20, 81)
         Me.lblbaudrate.Name = "lblbaudrate"
         Me.lblbaudrate.Text = "Baud Rate (bps)"
         '
         'txtserportlogintimeout
         '
-        Me.txtserportlogintimeout.Location = New System.Drawing.Point(250, 57)
+        Me.txtserportlogintimeout.Location = New System.Drawing.Point(265, 50)
         Me.txtserportlogintimeout.Name = "txtserportlogintimeout"
-        Me.txtserportlogintimeout.Size = New System.Drawing.Size(180, 22)
+        Me.txtserportlogintimeout.Size = New System.Drawing.Size(100, 22)
         '
         'lblserportlogintimeout
         '
         Me.lblserportlogintimeout.AutoSize = True
-        Me.lblserportlogintimeout.Location = New System.Drawing.Point(20, 60)
+        Me.lblserportlogintimeout.Location = New System.Drawing.Point(20, 53)
         Me.lblserportlogintimeout.Name = "lblserportlogintimeout"
         Me.lblserportlogintimeout.Text = "Serial Port Login Timeout (seconds)"
         '
@@ -4963,114 +4968,114 @@ Partial Class frmwirelesssimulator
         'chksyslogtraceinfo
         '
         Me.chksyslogtraceinfo.AutoSize = True
-        Me.chksyslogtraceinfo.Location = New System.Drawing.Point(250, 281)
+        Me.chksyslogtraceinfo.Location = New System.Drawing.Point(200, 291)
         Me.chksyslogtraceinfo.Name = "chksyslogtraceinfo"
         Me.chksyslogtraceinfo.Text = ""
         '
         'chksyslogfileinfo
         '
         Me.chksyslogfileinfo.AutoSize = True
-        Me.chksyslogfileinfo.Location = New System.Drawing.Point(250, 253)
+        Me.chksyslogfileinfo.Location = New System.Drawing.Point(200, 263)
         Me.chksyslogfileinfo.Name = "chksyslogfileinfo"
         Me.chksyslogfileinfo.Text = ""
         '
         'lblsyslogtraceinfo
         '
         Me.lblsyslogtraceinfo.AutoSize = True
-        Me.lblsyslogtraceinfo.Location = New System.Drawing.Point(20, 284)
+        Me.lblsyslogtraceinfo.Location = New System.Drawing.Point(20, 292)
         Me.lblsyslogtraceinfo.Name = "lblsyslogtraceinfo"
         Me.lblsyslogtraceinfo.Text = "Trace Info"
         '
         'lblsyslogfileinfo
         '
         Me.lblsyslogfileinfo.AutoSize = True
-        Me.lblsyslogfileinfo.Location = New System.Drawing.Point(20, 256)
+        Me.lblsyslogfileinfo.Location = New System.Drawing.Point(20, 264)
         Me.lblsyslogfileinfo.Name = "lblsyslogfileinfo"
         Me.lblsyslogfileinfo.Text = "File Info"
         '
         'lblconsoleloglevel
         '
         Me.lblconsoleloglevel.AutoSize = True
-        Me.lblconsoleloglevel.Location = New System.Drawing.Point(20, 228)
+        Me.lblconsoleloglevel.Location = New System.Drawing.Point(20, 236)
         Me.lblconsoleloglevel.Name = "lblconsoleloglevel"
         Me.lblconsoleloglevel.Text = "Console Log Level"
         '
         'lblmsgloginfo
         '
         Me.lblmsgloginfo.AutoSize = True
-        Me.lblmsgloginfo.Location = New System.Drawing.Point(20, 200)
+        Me.lblmsgloginfo.Location = New System.Drawing.Point(20, 183)
         Me.lblmsgloginfo.Name = "lblmsgloginfo"
         '
         'cboconsoleloglevel
         '
-        Me.cboconsoleloglevel.Location = New System.Drawing.Point(250, 225)
+        Me.cboconsoleloglevel.Location = New System.Drawing.Point(200, 233)
         Me.cboconsoleloglevel.Name = "cboconsoleloglevel"
-        Me.cboconsoleloglevel.Size = New System.Drawing.Size(180, 22)
+        Me.cboconsoleloglevel.Size = New System.Drawing.Size(150, 22)
         '
         'cbobufloglevel
         '
-        Me.cbobufloglevel.Location = New System.Drawing.Point(250, 169)
+        Me.cbobufloglevel.Location = New System.Drawing.Point(200, 205)
         Me.cbobufloglevel.Name = "cbobufloglevel"
-        Me.cbobufloglevel.Size = New System.Drawing.Size(180, 22)
+        Me.cbobufloglevel.Size = New System.Drawing.Size(150, 22)
         '
         'cbosyslogfacility
         '
-        Me.cbosyslogfacility.Location = New System.Drawing.Point(250, 141)
+        Me.cbosyslogfacility.Location = New System.Drawing.Point(200, 148)
         Me.cbosyslogfacility.Name = "cbosyslogfacility"
-        Me.cbosyslogfacility.Size = New System.Drawing.Size(180, 22)
+        Me.cbosyslogfacility.Size = New System.Drawing.Size(150, 22)
         '
         'cbosysloglevel
         '
-        Me.cbosysloglevel.Location = New System.Drawing.Point(250, 113)
+        Me.cbosysloglevel.Location = New System.Drawing.Point(200, 120)
         Me.cbosysloglevel.Name = "cbosysloglevel"
-        Me.cbosysloglevel.Size = New System.Drawing.Size(180, 22)
+        Me.cbosysloglevel.Size = New System.Drawing.Size(150, 22)
         '
         'lblbufloglevel
         '
         Me.lblbufloglevel.AutoSize = True
-        Me.lblbufloglevel.Location = New System.Drawing.Point(20, 172)
+        Me.lblbufloglevel.Location = New System.Drawing.Point(20, 208)
         Me.lblbufloglevel.Name = "lblbufloglevel"
         '
         'lblsyslogfacility
         '
         Me.lblsyslogfacility.AutoSize = True
-        Me.lblsyslogfacility.Location = New System.Drawing.Point(20, 144)
+        Me.lblsyslogfacility.Location = New System.Drawing.Point(20, 151)
         Me.lblsyslogfacility.Name = "lblsyslogfacility"
         '
         'lblsysloglevel
         '
         Me.lblsysloglevel.AutoSize = True
-        Me.lblsysloglevel.Location = New System.Drawing.Point(20, 116)
+        Me.lblsysloglevel.Location = New System.Drawing.Point(20, 123)
         Me.lblsysloglevel.Name = "lblsysloglevel"
         '
         'lblsyslogserver
         '
         Me.lblsyslogserver.AutoSize = True
-        Me.lblsyslogserver.Location = New System.Drawing.Point(20, 88)
+        Me.lblsyslogserver.Location = New System.Drawing.Point(20, 80)
         Me.lblsyslogserver.Name = "lblsyslogserver"
         '
         'butsyslogapply
         '
-        Me.butsyslogapply.Location = New System.Drawing.Point(515, 12)
+        Me.butsyslogapply.Location = New System.Drawing.Point(655, 10)
         Me.butsyslogapply.Name = "butsyslogapply"
         Me.butsyslogapply.Size = New System.Drawing.Size(90, 27)
         '
         'butsyslogadd
         '
-        Me.butsyslogadd.Location = New System.Drawing.Point(420, 12)
+        Me.butsyslogadd.Location = New System.Drawing.Point(560, 10)
         Me.butsyslogadd.Name = "butsyslogadd"
         Me.butsyslogadd.Size = New System.Drawing.Size(90, 27)
         '
         'txtsyslogserveripaddress
         '
-        Me.txtsyslogserveripaddress.Location = New System.Drawing.Point(250, 57)
+        Me.txtsyslogserveripaddress.Location = New System.Drawing.Point(200, 50)
         Me.txtsyslogserveripaddress.Name = "txtsyslogserveripaddress"
-        Me.txtsyslogserveripaddress.Size = New System.Drawing.Size(180, 22)
+        Me.txtsyslogserveripaddress.Size = New System.Drawing.Size(150, 22)
         '
         'lblsyslogserveripaddress
         '
         Me.lblsyslogserveripaddress.AutoSize = True
-        Me.lblsyslogserveripaddress.Location = New System.Drawing.Point(20, 60)
+        Me.lblsyslogserveripaddress.Location = New System.Drawing.Point(20, 53)
         Me.lblsyslogserveripaddress.Name = "lblsyslogserveripaddress"
         '
         'lblsysloginfo
@@ -5082,51 +5087,51 @@ Partial Class frmwirelesssimulator
         'cbosnmpv3mode
         '
         Me.cbosnmpv3mode.Items.AddRange(New Object() {"Enable", "Disable"})
-        Me.cbosnmpv3mode.Location = New System.Drawing.Point(250, 365)
+        Me.cbosnmpv3mode.Location = New System.Drawing.Point(253, 307)
         Me.cbosnmpv3mode.Name = "cbosnmpv3mode"
-        Me.cbosnmpv3mode.Size = New System.Drawing.Size(180, 22)
+        Me.cbosnmpv3mode.Size = New System.Drawing.Size(100, 22)
         '
         'cbosnmpv2cmode
         '
         Me.cbosnmpv2cmode.Items.AddRange(New Object() {"Enable", "Disable"})
-        Me.cbosnmpv2cmode.Location = New System.Drawing.Point(250, 337)
+        Me.cbosnmpv2cmode.Location = New System.Drawing.Point(253, 279)
         Me.cbosnmpv2cmode.Name = "cbosnmpv2cmode"
-        Me.cbosnmpv2cmode.Size = New System.Drawing.Size(180, 22)
+        Me.cbosnmpv2cmode.Size = New System.Drawing.Size(100, 22)
         '
         'cbosnmpv1mode
         '
         Me.cbosnmpv1mode.Items.AddRange(New Object() {"Enable", "Disable"})
-        Me.cbosnmpv1mode.Location = New System.Drawing.Point(250, 309)
+        Me.cbosnmpv1mode.Location = New System.Drawing.Point(253, 251)
         Me.cbosnmpv1mode.Name = "cbosnmpv1mode"
-        Me.cbosnmpv1mode.Size = New System.Drawing.Size(180, 22)
+        Me.cbosnmpv1mode.Size = New System.Drawing.Size(100, 22)
         '
         'txtsnmptrapportnum
         '
-        Me.txtsnmptrapportnum.Location = New System.Drawing.Point(250, 281)
+        Me.txtsnmptrapportnum.Location = New System.Drawing.Point(253, 223)
         Me.txtsnmptrapportnum.Name = "txtsnmptrapportnum"
-        Me.txtsnmptrapportnum.Size = New System.Drawing.Size(180, 22)
+        Me.txtsnmptrapportnum.Size = New System.Drawing.Size(100, 22)
         '
         'txtsnmpcontact
         '
-        Me.txtsnmpcontact.Location = New System.Drawing.Point(250, 169)
+        Me.txtsnmpcontact.Location = New System.Drawing.Point(253, 113)
         Me.txtsnmpcontact.Name = "txtsnmpcontact"
-        Me.txtsnmpcontact.Size = New System.Drawing.Size(180, 22)
+        Me.txtsnmpcontact.Size = New System.Drawing.Size(206, 22)
         '
         'txtsnmplocation
         '
-        Me.txtsnmplocation.Location = New System.Drawing.Point(250, 141)
+        Me.txtsnmplocation.Location = New System.Drawing.Point(253, 85)
         Me.txtsnmplocation.Name = "txtsnmplocation"
-        Me.txtsnmplocation.Size = New System.Drawing.Size(180, 22)
+        Me.txtsnmplocation.Size = New System.Drawing.Size(206, 22)
         '
         'txtsnmpname
         '
-        Me.txtsnmpname.Location = New System.Drawing.Point(250, 113)
+        Me.txtsnmpname.Location = New System.Drawing.Point(253, 57)
         Me.txtsnmpname.Name = "txtsnmpname"
-        Me.txtsnmpname.Size = New System.Drawing.Size(180, 22)
+        Me.txtsnmpname.Size = New System.Drawing.Size(206, 22)
         '
         'butsnmpapply
         '
-        Me.butsnmpapply.Location = New System.Drawing.Point(420, 12)
+        Me.butsnmpapply.Location = New System.Drawing.Point(560, 10)
         Me.butsnmpapply.Name = "butsnmpapply"
         Me.butsnmpapply.Size = New System.Drawing.Size(90, 27)
         Me.butsnmpapply.Text = "Apply"
@@ -5134,67 +5139,67 @@ Partial Class frmwirelesssimulator
         'lblsnmpv3mode
         '
         Me.lblsnmpv3mode.AutoSize = True
-        Me.lblsnmpv3mode.Location = New System.Drawing.Point(20, 368)
+        Me.lblsnmpv3mode.Location = New System.Drawing.Point(20, 310)
         Me.lblsnmpv3mode.Name = "lblsnmpv3mode"
         Me.lblsnmpv3mode.Text = "SNMP v3 Mode"
         '
         'lblsnmpv2cmode
         '
         Me.lblsnmpv2cmode.AutoSize = True
-        Me.lblsnmpv2cmode.Location = New System.Drawing.Point(20, 340)
+        Me.lblsnmpv2cmode.Location = New System.Drawing.Point(20, 282)
         Me.lblsnmpv2cmode.Name = "lblsnmpv2cmode"
         Me.lblsnmpv2cmode.Text = "SNMP v2c Mode"
         '
         'lblsnmpv1mode
         '
         Me.lblsnmpv1mode.AutoSize = True
-        Me.lblsnmpv1mode.Location = New System.Drawing.Point(20, 312)
+        Me.lblsnmpv1mode.Location = New System.Drawing.Point(20, 254)
         Me.lblsnmpv1mode.Name = "lblsnmpv1mode"
         Me.lblsnmpv1mode.Text = "SNMP v1 Mode"
         '
         'lblsnmptrapportnum
         '
         Me.lblsnmptrapportnum.AutoSize = True
-        Me.lblsnmptrapportnum.Location = New System.Drawing.Point(20, 284)
+        Me.lblsnmptrapportnum.Location = New System.Drawing.Point(20, 226)
         Me.lblsnmptrapportnum.Name = "lblsnmptrapportnum"
         Me.lblsnmptrapportnum.Text = "Trap Port Number"
         '
         'lblsnmpportnum
         '
         Me.lblsnmpportnum.AutoSize = True
-        Me.lblsnmpportnum.Location = New System.Drawing.Point(20, 256)
+        Me.lblsnmpportnum.Location = New System.Drawing.Point(20, 198)
         Me.lblsnmpportnum.Name = "lblsnmpportnum"
         Me.lblsnmpportnum.Text = "Port Number   161"
         '
         'lblsnmpsysobjectid
         '
         Me.lblsnmpsysobjectid.AutoSize = True
-        Me.lblsnmpsysobjectid.Location = New System.Drawing.Point(20, 228)
+        Me.lblsnmpsysobjectid.Location = New System.Drawing.Point(20, 170)
         Me.lblsnmpsysobjectid.Name = "lblsnmpsysobjectid"
         Me.lblsnmpsysobjectid.Text = "System Object ID"
         '
         'lblsnmpsysdescription
         '
         Me.lblsnmpsysdescription.AutoSize = True
-        Me.lblsnmpsysdescription.Location = New System.Drawing.Point(20, 200)
+        Me.lblsnmpsysdescription.Location = New System.Drawing.Point(20, 142)
         Me.lblsnmpsysdescription.Name = "lblsnmpsysdescription"
         '
         'lblsnmpcontact
         '
         Me.lblsnmpcontact.AutoSize = True
-        Me.lblsnmpcontact.Location = New System.Drawing.Point(20, 172)
+        Me.lblsnmpcontact.Location = New System.Drawing.Point(20, 116)
         Me.lblsnmpcontact.Name = "lblsnmpcontact"
         '
         'lblsnmploc
         '
         Me.lblsnmploc.AutoSize = True
-        Me.lblsnmploc.Location = New System.Drawing.Point(20, 144)
+        Me.lblsnmploc.Location = New System.Drawing.Point(20, 88)
         Me.lblsnmploc.Name = "lblsnmploc"
         '
         'lblsnmpname
         '
         Me.lblsnmpname.AutoSize = True
-        Me.lblsnmpname.Location = New System.Drawing.Point(20, 116)
+        Me.lblsnmpname.Location = New System.Drawing.Point(20, 60)
         Me.lblsnmpname.Name = "lblsnmpname"
         '
         'lblsnmpsyssummary
@@ -5206,100 +5211,100 @@ Partial Class frmwirelesssimulator
         'lblcontkeepaliveinterval
         '
         Me.lblcontkeepaliveinterval.AutoSize = True
-        Me.lblcontkeepaliveinterval.Location = New System.Drawing.Point(20, 88)
+        Me.lblcontkeepaliveinterval.Location = New System.Drawing.Point(290, 87)
         Me.lblcontkeepaliveinterval.Name = "lblcontkeepaliveinterval"
         Me.lblcontkeepaliveinterval.Text = "seconds"
         '
         'chkmulticastmessaging
         '
         Me.chkmulticastmessaging.AutoSize = True
-        Me.chkmulticastmessaging.Location = New System.Drawing.Point(250, 60)
+        Me.chkmulticastmessaging.Location = New System.Drawing.Point(253, 59)
         Me.chkmulticastmessaging.Name = "chkmulticastmessaging"
         Me.chkmulticastmessaging.Text = "Enabled"
         '
         'butmediastreamgeneral
         '
-        Me.butmediastreamgeneral.Location = New System.Drawing.Point(420, 12)
+        Me.butmediastreamgeneral.Location = New System.Drawing.Point(560, 10)
         Me.butmediastreamgeneral.Name = "butmediastreamgeneral"
         Me.butmediastreamgeneral.Size = New System.Drawing.Size(90, 27)
         '
         'txtsessionannnote
         '
-        Me.txtsessionannnote.Location = New System.Drawing.Point(250, 225)
+        Me.txtsessionannnote.Location = New System.Drawing.Point(220, 282)
         Me.txtsessionannnote.Name = "txtsessionannnote"
-        Me.txtsessionannnote.Size = New System.Drawing.Size(180, 22)
+        Me.txtsessionannnote.Size = New System.Drawing.Size(200, 22)
         '
         'txtsessionannphone
         '
-        Me.txtsessionannphone.Location = New System.Drawing.Point(250, 197)
+        Me.txtsessionannphone.Location = New System.Drawing.Point(220, 254)
         Me.txtsessionannphone.Name = "txtsessionannphone"
-        Me.txtsessionannphone.Size = New System.Drawing.Size(180, 22)
+        Me.txtsessionannphone.Size = New System.Drawing.Size(200, 22)
         '
         'txtsessionannemail
         '
-        Me.txtsessionannemail.Location = New System.Drawing.Point(250, 169)
+        Me.txtsessionannemail.Location = New System.Drawing.Point(220, 226)
         Me.txtsessionannemail.Name = "txtsessionannemail"
-        Me.txtsessionannemail.Size = New System.Drawing.Size(180, 22)
+        Me.txtsessionannemail.Size = New System.Drawing.Size(200, 22)
         '
         'txtsessionannurl
         '
-        Me.txtsessionannurl.Location = New System.Drawing.Point(250, 141)
+        Me.txtsessionannurl.Location = New System.Drawing.Point(220, 198)
         Me.txtsessionannurl.Name = "txtsessionannurl"
-        Me.txtsessionannurl.Size = New System.Drawing.Size(180, 22)
+        Me.txtsessionannurl.Size = New System.Drawing.Size(200, 22)
         '
         'lblsessionannnote
         '
         Me.lblsessionannnote.AutoSize = True
-        Me.lblsessionannnote.Location = New System.Drawing.Point(20, 228)
+        Me.lblsessionannnote.Location = New System.Drawing.Point(20, 285)
         Me.lblsessionannnote.Name = "lblsessionannnote"
         '
         'lblsessionannphone
         '
         Me.lblsessionannphone.AutoSize = True
-        Me.lblsessionannphone.Location = New System.Drawing.Point(20, 200)
+        Me.lblsessionannphone.Location = New System.Drawing.Point(20, 257)
         Me.lblsessionannphone.Name = "lblsessionannphone"
         '
         'lblsessionannemail
         '
         Me.lblsessionannemail.AutoSize = True
-        Me.lblsessionannemail.Location = New System.Drawing.Point(20, 172)
+        Me.lblsessionannemail.Location = New System.Drawing.Point(20, 229)
         Me.lblsessionannemail.Name = "lblsessionannemail"
         '
         'lblsessionannurl
         '
         Me.lblsessionannurl.AutoSize = True
-        Me.lblsessionannurl.Location = New System.Drawing.Point(20, 144)
+        Me.lblsessionannurl.Location = New System.Drawing.Point(20, 201)
         Me.lblsessionannurl.Name = "lblsessionannurl"
         '
         'chksessionannstate
         '
         Me.chksessionannstate.AutoSize = True
-        Me.chksessionannstate.Location = New System.Drawing.Point(250, 113)
+        Me.chksessionannstate.Location = New System.Drawing.Point(220, 172)
         Me.chksessionannstate.Name = "chksessionannstate"
         '
         'lblsessionannstate
         '
         Me.lblsessionannstate.AutoSize = True
-        Me.lblsessionannstate.Location = New System.Drawing.Point(20, 116)
+        Me.lblsessionannstate.Location = New System.Drawing.Point(20, 173)
         Me.lblsessionannstate.Name = "lblsessionannstate"
         '
         'lblsessionmessage
         '
         Me.lblsessionmessage.AutoSize = True
-        Me.lblsessionmessage.Location = New System.Drawing.Point(20, 88)
+        Me.lblsessionmessage.Location = New System.Drawing.Point(20, 128)
         Me.lblsessionmessage.Name = "lblsessionmessage"
         '
         'chkmulticastdirectfeature
         '
         Me.chkmulticastdirectfeature.AutoSize = True
-        Me.chkmulticastdirectfeature.Location = New System.Drawing.Point(250, 57)
+        Me.chkmulticastdirectfeature.Location = New System.Drawing.Point(220, 52)
         Me.chkmulticastdirectfeature.Name = "chkmulticastdirectfeature"
         Me.chkmulticastdirectfeature.Text = "Enabled"
         '
         'lblmulticastdirectfeature
         '
         Me.lblmulticastdirectfeature.AutoSize = True
-        Me.lblmulticastdirectfeature.Location = New System.Drawing.Point(20, 60)
+        Me.lblmulticastdirectfeature.Location = New System.Drawing.Point(20, 53)
         Me.lblmulticastdirectfeature.Name = "lblmulticastdirectfeature"
         '
         'lblmediastreamgeneral
@@ -5311,74 +5316,74 @@ Partial Class frmwirelesssimulator
         'lblpriorityorder1
         '
         Me.lblpriorityorder1.AutoSize = True
-        Me.lblpriorityorder1.Location = New System.Drawing.Point(20, 144)
+        Me.lblpriorityorder1.Location = New System.Drawing.Point(20, 215)
         Me.lblpriorityorder1.Name = "lblpriorityorder1"
         '
         'butpriorityorderapply
         '
-        Me.butpriorityorderapply.Location = New System.Drawing.Point(800, 12)
+        Me.butpriorityorderapply.Location = New System.Drawing.Point(560, 10)
         Me.butpriorityorderapply.Name = "butpriorityorderapply"
         Me.butpriorityorderapply.Size = New System.Drawing.Size(90, 27)
         Me.butpriorityorderapply.Text = "Apply"
         '
         'butpriorityorder4
         '
-        Me.butpriorityorder4.Location = New System.Drawing.Point(705, 12)
+        Me.butpriorityorder4.Location = New System.Drawing.Point(425, 150)
         Me.butpriorityorder4.Name = "butpriorityorder4"
-        Me.butpriorityorder4.Size = New System.Drawing.Size(90, 27)
+        Me.butpriorityorder4.Size = New System.Drawing.Size(70, 27)
         Me.butpriorityorder4.Text = "Down"
         '
         'butpriorityorder3
         '
-        Me.butpriorityorder3.Location = New System.Drawing.Point(610, 12)
+        Me.butpriorityorder3.Location = New System.Drawing.Point(425, 115)
         Me.butpriorityorder3.Name = "butpriorityorder3"
-        Me.butpriorityorder3.Size = New System.Drawing.Size(90, 27)
+        Me.butpriorityorder3.Size = New System.Drawing.Size(70, 27)
         Me.butpriorityorder3.Text = "Up"
         '
         'butpriorityorder2
         '
-        Me.butpriorityorder2.Location = New System.Drawing.Point(515, 12)
+        Me.butpriorityorder2.Location = New System.Drawing.Point(185, 150)
         Me.butpriorityorder2.Name = "butpriorityorder2"
-        Me.butpriorityorder2.Size = New System.Drawing.Size(90, 27)
+        Me.butpriorityorder2.Size = New System.Drawing.Size(60, 27)
         Me.butpriorityorder2.Text = "<"
         '
         'butpriorityorder1
         '
-        Me.butpriorityorder1.Location = New System.Drawing.Point(420, 12)
+        Me.butpriorityorder1.Location = New System.Drawing.Point(185, 115)
         Me.butpriorityorder1.Name = "butpriorityorder1"
-        Me.butpriorityorder1.Size = New System.Drawing.Size(90, 27)
+        Me.butpriorityorder1.Size = New System.Drawing.Size(60, 27)
         Me.butpriorityorder1.Text = ">"
         '
         'lstpriorityorder2
         '
-        Me.lstpriorityorder2.Location = New System.Drawing.Point(250, 57)
+        Me.lstpriorityorder2.Location = New System.Drawing.Point(260, 100)
         Me.lstpriorityorder2.Name = "lstpriorityorder2"
-        Me.lstpriorityorder2.Size = New System.Drawing.Size(150, 120)
+        Me.lstpriorityorder2.Size = New System.Drawing.Size(150, 100)
         '
         'lstpriorityorder1
         '
-        Me.lstpriorityorder1.Location = New System.Drawing.Point(250, 141)
+        Me.lstpriorityorder1.Location = New System.Drawing.Point(20, 100)
         Me.lstpriorityorder1.Name = "lstpriorityorder1"
-        Me.lstpriorityorder1.Size = New System.Drawing.Size(150, 120)
+        Me.lstpriorityorder1.Size = New System.Drawing.Size(150, 100)
         '
         'blpriorityorderauthentication1
         '
         Me.blpriorityorderauthentication1.AutoSize = True
-        Me.blpriorityorderauthentication1.Location = New System.Drawing.Point(20, 116)
+        Me.blpriorityorderauthentication1.Location = New System.Drawing.Point(260, 80)
         Me.blpriorityorderauthentication1.Name = "blpriorityorderauthentication1"
         Me.blpriorityorderauthentication1.Text = "Order Used for Authentication"
         '
         'lblpriorityordernotused
         '
         Me.lblpriorityordernotused.AutoSize = True
-        Me.lblpriorityordernotused.Location = New System.Drawing.Point(20, 88)
+        Me.lblpriorityordernotused.Location = New System.Drawing.Point(20, 80)
         Me.lblpriorityordernotused.Name = "lblpriorityordernotused"
         Me.lblpriorityordernotused.Text = "Not Used"
         '
         'lblpriorityorderauthentication
         '
         Me.lblpriorityorderauthentication.AutoSize = True
-        Me.lblpriorityorderauthentication.Location = New System.Drawing.Point(20, 60)
+        Me.lblpriorityorderauthentication.Location = New System.Drawing.Point(20, 50)
         Me.lblpriorityorderauthentication.Name = "lblpriorityorderauthentication"
         '
         'lblpriorityorder
@@ -5390,123 +5395,123 @@ Partial Class frmwirelesssimulator
         'lblappolicies11
         '
         Me.lblappolicies11.AutoSize = True
-        Me.lblappolicies11.Location = New System.Drawing.Point(20, 340)
+        Me.lblappolicies11.Location = New System.Drawing.Point(32, 402)
         Me.lblappolicies11.Name = "lblappolicies11"
         '
         'butappolicysearch
         '
-        Me.butappolicysearch.Location = New System.Drawing.Point(610, 12)
+        Me.butappolicysearch.Location = New System.Drawing.Point(310, 356)
         Me.butappolicysearch.Name = "butappolicysearch"
         Me.butappolicysearch.Size = New System.Drawing.Size(90, 27)
         Me.butappolicysearch.Text = "Search"
         '
         'txtappolicy1
         '
-        Me.txtappolicy1.Location = New System.Drawing.Point(250, 197)
+        Me.txtappolicy1.Location = New System.Drawing.Point(150, 358)
         Me.txtappolicy1.Name = "txtappolicy1"
-        Me.txtappolicy1.Size = New System.Drawing.Size(180, 22)
+        Me.txtappolicy1.Size = New System.Drawing.Size(150, 22)
         '
         'lblappolicies10
         '
         Me.lblappolicies10.AutoSize = True
-        Me.lblappolicies10.Location = New System.Drawing.Point(20, 312)
+        Me.lblappolicies10.Location = New System.Drawing.Point(31, 361)
         Me.lblappolicies10.Name = "lblappolicies10"
         '
         'lblappolicies9
         '
         Me.lblappolicies9.AutoSize = True
-        Me.lblappolicies9.Location = New System.Drawing.Point(20, 284)
+        Me.lblappolicies9.Location = New System.Drawing.Point(31, 313)
         Me.lblappolicies9.Name = "lblappolicies9"
         '
         'lblappolicies8
         '
         Me.lblappolicies8.AutoSize = True
-        Me.lblappolicies8.Location = New System.Drawing.Point(20, 256)
+        Me.lblappolicies8.Location = New System.Drawing.Point(20, 235)
         Me.lblappolicies8.Name = "lblappolicies8"
         Me.lblappolicies8.Text = ""
         '
         'chkappolicies5
         '
         Me.chkappolicies5.AutoSize = True
-        Me.chkappolicies5.Location = New System.Drawing.Point(250, 169)
+        Me.chkappolicies5.Location = New System.Drawing.Point(310, 207)
         Me.chkappolicies5.Name = "chkappolicies5"
         Me.chkappolicies5.Text = ""
         '
         'chkappolicies4
         '
         Me.chkappolicies4.AutoSize = True
-        Me.chkappolicies4.Location = New System.Drawing.Point(250, 141)
+        Me.chkappolicies4.Location = New System.Drawing.Point(310, 179)
         Me.chkappolicies4.Name = "chkappolicies4"
         Me.chkappolicies4.Text = ""
         '
         'chkappolicies3
         '
         Me.chkappolicies3.AutoSize = True
-        Me.chkappolicies3.Location = New System.Drawing.Point(250, 113)
+        Me.chkappolicies3.Location = New System.Drawing.Point(310, 151)
         Me.chkappolicies3.Name = "chkappolicies3"
         Me.chkappolicies3.Text = ""
         '
         'chkappolicies2
         '
         Me.chkappolicies2.AutoSize = True
-        Me.chkappolicies2.Location = New System.Drawing.Point(250, 85)
+        Me.chkappolicies2.Location = New System.Drawing.Point(310, 123)
         Me.chkappolicies2.Name = "chkappolicies2"
         Me.chkappolicies2.Text = ""
         '
         'chkappolicies1
         '
         Me.chkappolicies1.AutoSize = True
-        Me.chkappolicies1.Location = New System.Drawing.Point(250, 57)
+        Me.chkappolicies1.Location = New System.Drawing.Point(310, 95)
         Me.chkappolicies1.Name = "chkappolicies1"
         Me.chkappolicies1.Text = ""
         '
         'lblappolicies7
         '
         Me.lblappolicies7.AutoSize = True
-        Me.lblappolicies7.Location = New System.Drawing.Point(20, 228)
+        Me.lblappolicies7.Location = New System.Drawing.Point(20, 207)
         Me.lblappolicies7.Name = "lblappolicies7"
         '
         'lblappolicies6
         '
         Me.lblappolicies6.AutoSize = True
-        Me.lblappolicies6.Location = New System.Drawing.Point(20, 200)
+        Me.lblappolicies6.Location = New System.Drawing.Point(20, 179)
         Me.lblappolicies6.Name = "lblappolicies6"
         '
         'lblappolicies5
         '
         Me.lblappolicies5.AutoSize = True
-        Me.lblappolicies5.Location = New System.Drawing.Point(20, 172)
+        Me.lblappolicies5.Location = New System.Drawing.Point(20, 151)
         Me.lblappolicies5.Name = "lblappolicies5"
         '
         'lblappolicies4
         '
         Me.lblappolicies4.AutoSize = True
-        Me.lblappolicies4.Location = New System.Drawing.Point(20, 144)
+        Me.lblappolicies4.Location = New System.Drawing.Point(20, 123)
         Me.lblappolicies4.Name = "lblappolicies4"
         '
         'lblappolicies3
         '
         Me.lblappolicies3.AutoSize = True
-        Me.lblappolicies3.Location = New System.Drawing.Point(20, 116)
+        Me.lblappolicies3.Location = New System.Drawing.Point(20, 95)
         Me.lblappolicies3.Name = "lblappolicies3"
         '
         'lblappolicies2
         '
         Me.lblappolicies2.AutoSize = True
-        Me.lblappolicies2.Location = New System.Drawing.Point(20, 88)
+        Me.lblappolicies2.Location = New System.Drawing.Point(20, 48)
         Me.lblappolicies2.Name = "lblappolicies2"
         '
         'butappolicyadd
         '
-        Me.butappolicyadd.Location = New System.Drawing.Point(515, 12)
+        Me.butappolicyadd.Location = New System.Drawing.Point(665, 10)
         Me.butappolicyadd.Name = "butappolicyadd"
-        Me.butappolicyadd.Size = New System.Drawing.Size(90, 27)
+        Me.butappolicyadd.Size = New System.Drawing.Size(90, 29)
         '
         'butappolicyapply
         '
-        Me.butappolicyapply.Location = New System.Drawing.Point(420, 12)
+        Me.butappolicyapply.Location = New System.Drawing.Point(560, 10)
         Me.butappolicyapply.Name = "butappolicyapply"
-        Me.butappolicyapply.Size = New System.Drawing.Size(90, 27)
+        Me.butappolicyapply.Size = New System.Drawing.Size(100, 29)
         '
         'lblappolicies1
         '
@@ -5517,7 +5522,7 @@ Partial Class frmwirelesssimulator
         'lblappolicies12
         '
         Me.lblappolicies12.AutoSize = True
-        Me.lblappolicies12.Location = New System.Drawing.Point(20, 60)
+        Me.lblappolicies12.Location = New System.Drawing.Point(20, 450)
         Me.lblappolicies12.Name = "lblappolicies12"
         '
         'tblcontent
@@ -5655,36 +5660,42 @@ Partial Class frmwirelesssimulator
         '
         Me.Column2.HeaderText = "WLAN ID"
         Me.Column2.Name = "Column2"
+        Me.Column2.Width = 70
         Me.Column2.ReadOnly = True
         '
         'Column3
         '
         Me.Column3.HeaderText = "Type"
         Me.Column3.Name = "Column3"
+        Me.Column3.Width = 70
         Me.Column3.ReadOnly = True
         '
         'Column4
         '
         Me.Column4.HeaderText = "Profile Name"
         Me.Column4.Name = "Column4"
+        Me.Column4.Width = 140
         Me.Column4.ReadOnly = True
         '
         'Column5
         '
         Me.Column5.HeaderText = "WLAN SSID"
         Me.Column5.Name = "Column5"
+        Me.Column5.Width = 140
         Me.Column5.ReadOnly = True
         '
         'Column6
         '
         Me.Column6.HeaderText = "Admin Status"
         Me.Column6.Name = "Column6"
+        Me.Column6.Width = 100
         Me.Column6.ReadOnly = True
         '
         'Column7
         '
         Me.Column7.HeaderText = "Security Policies"
         Me.Column7.Name = "Column7"
+        Me.Column7.Width = 220
         Me.Column7.ReadOnly = True
         '
         'Column1
@@ -5715,267 +5726,312 @@ Partial Class frmwirelesssimulator
         '
         Me.DataGridViewTextBoxColumn11.HeaderText = "Profile Name"
         Me.DataGridViewTextBoxColumn11.Name = "DataGridViewTextBoxColumn11"
+        Me.DataGridViewTextBoxColumn11.Width = 150
         Me.DataGridViewTextBoxColumn11.ReadOnly = True
         '
         'DataGridViewTextBoxColumn12
         '
         Me.DataGridViewTextBoxColumn12.HeaderText = "Description"
         Me.DataGridViewTextBoxColumn12.Name = "DataGridViewTextBoxColumn12"
+        Me.DataGridViewTextBoxColumn12.Width = 400
         Me.DataGridViewTextBoxColumn12.ReadOnly = True
         '
         'DataGridViewTextBoxColumn4
         '
         Me.DataGridViewTextBoxColumn4.HeaderText = "AP Name"
         Me.DataGridViewTextBoxColumn4.Name = "DataGridViewTextBoxColumn4"
+        Me.DataGridViewTextBoxColumn4.Width = 70
         Me.DataGridViewTextBoxColumn4.ReadOnly = True
         '
         'DataGridViewTextBoxColumn5
         '
         Me.DataGridViewTextBoxColumn5.HeaderText = "AP Model"
         Me.DataGridViewTextBoxColumn5.Name = "DataGridViewTextBoxColumn5"
+        Me.DataGridViewTextBoxColumn5.Width = 70
         Me.DataGridViewTextBoxColumn5.ReadOnly = True
         '
         'DataGridViewTextBoxColumn6
         '
         Me.DataGridViewTextBoxColumn6.HeaderText = "AP MAC"
         Me.DataGridViewTextBoxColumn6.Name = "DataGridViewTextBoxColumn6"
+        Me.DataGridViewTextBoxColumn6.Width = 70
         Me.DataGridViewTextBoxColumn6.ReadOnly = True
         '
         'DataGridViewTextBoxColumn7
         '
         Me.DataGridViewTextBoxColumn7.HeaderText = "AP Up Time"
         Me.DataGridViewTextBoxColumn7.Name = "DataGridViewTextBoxColumn7"
+        Me.DataGridViewTextBoxColumn7.Width = 75
         Me.DataGridViewTextBoxColumn7.ReadOnly = True
         '
         'DataGridViewTextBoxColumn8
         '
         Me.DataGridViewTextBoxColumn8.HeaderText = "Admin Status"
         Me.DataGridViewTextBoxColumn8.Name = "DataGridViewTextBoxColumn8"
+        Me.DataGridViewTextBoxColumn8.Width = 80
         Me.DataGridViewTextBoxColumn8.ReadOnly = True
         '
         'DataGridViewTextBoxColumn9
         '
         Me.DataGridViewTextBoxColumn9.HeaderText = "Operational Status"
         Me.DataGridViewTextBoxColumn9.Name = "DataGridViewTextBoxColumn9"
+        Me.DataGridViewTextBoxColumn9.Width = 110
         Me.DataGridViewTextBoxColumn9.ReadOnly = True
         '
         'DataGridViewTextBoxColumn10
         '
         Me.DataGridViewTextBoxColumn10.HeaderText = "Port"
         Me.DataGridViewTextBoxColumn10.Name = "DataGridViewTextBoxColumn10"
+        Me.DataGridViewTextBoxColumn10.Width = 40
         Me.DataGridViewTextBoxColumn10.ReadOnly = True
         '
         'Column8
         '
         Me.Column8.HeaderText = "AP Mode"
         Me.Column8.Name = "Column8"
+        Me.Column8.Width = 60
         Me.Column8.ReadOnly = True
         '
         'Column9
         '
         Me.Column9.HeaderText = "Certificate Type"
         Me.Column9.Name = "Column9"
+        Me.Column9.Width = 100
         Me.Column9.ReadOnly = True
         '
         'Column10
         '
         Me.Column10.HeaderText = "OEAP Mode"
         Me.Column10.Name = "Column10"
+        Me.Column10.Width = 75
         Me.Column10.ReadOnly = True
         '
         'Column11
         '
         Me.Column11.HeaderText = "Primary Controller"
         Me.Column11.Name = "Column11"
+        Me.Column11.Width = 110
         Me.Column11.ReadOnly = True
         '
         'Column12
         '
         Me.Column12.HeaderText = "Secondary Controller"
         Me.Column12.Name = "Column12"
+        Me.Column12.Width = 125
         Me.Column12.ReadOnly = True
         '
         'DataGridViewCheckBoxColumn1
         '
         Me.DataGridViewCheckBoxColumn1.HeaderText = "Network User"
         Me.DataGridViewCheckBoxColumn1.Name = "DataGridViewCheckBoxColumn1"
+        Me.DataGridViewCheckBoxColumn1.Width = 80
         '
         'DataGridViewCheckBoxColumn2
         '
         Me.DataGridViewCheckBoxColumn2.HeaderText = "Management"
         Me.DataGridViewCheckBoxColumn2.Name = "DataGridViewCheckBoxColumn2"
+        Me.DataGridViewCheckBoxColumn2.Width = 80
         '
         'DataGridViewLinkColumn1
         '
         Me.DataGridViewLinkColumn1.HeaderText = "Server Index"
         Me.DataGridViewLinkColumn1.Name = "DataGridViewLinkColumn1"
+        Me.DataGridViewLinkColumn1.Width = 75
         Me.DataGridViewLinkColumn1.ReadOnly = True
         '
         'DataGridViewTextBoxColumn13
         '
         Me.DataGridViewTextBoxColumn13.HeaderText = "Server Address"
         Me.DataGridViewTextBoxColumn13.Name = "DataGridViewTextBoxColumn13"
+        Me.DataGridViewTextBoxColumn13.Width = 100
         Me.DataGridViewTextBoxColumn13.ReadOnly = True
         '
         'DataGridViewTextBoxColumn14
         '
         Me.DataGridViewTextBoxColumn14.HeaderText = "Port"
         Me.DataGridViewTextBoxColumn14.Name = "DataGridViewTextBoxColumn14"
+        Me.DataGridViewTextBoxColumn14.Width = 40
         Me.DataGridViewTextBoxColumn14.ReadOnly = True
         '
         'DataGridViewTextBoxColumn15
         '
         Me.DataGridViewTextBoxColumn15.HeaderText = "IPSec"
         Me.DataGridViewTextBoxColumn15.Name = "DataGridViewTextBoxColumn15"
+        Me.DataGridViewTextBoxColumn15.Width = 50
         Me.DataGridViewTextBoxColumn15.ReadOnly = True
         '
         'DataGridViewTextBoxColumn16
         '
         Me.DataGridViewTextBoxColumn16.HeaderText = "Admin Status"
         Me.DataGridViewTextBoxColumn16.Name = "DataGridViewTextBoxColumn16"
+        Me.DataGridViewTextBoxColumn16.Width = 80
         Me.DataGridViewTextBoxColumn16.ReadOnly = True
         '
         'DataGridViewLinkColumn4
         '
         Me.DataGridViewLinkColumn4.HeaderText = "Server Index"
         Me.DataGridViewLinkColumn4.Name = "DataGridViewLinkColumn4"
+        Me.DataGridViewLinkColumn4.Width = 75
         Me.DataGridViewLinkColumn4.ReadOnly = True
         '
         'DataGridViewTextBoxColumn21
         '
         Me.DataGridViewTextBoxColumn21.HeaderText = "Server Address"
         Me.DataGridViewTextBoxColumn21.Name = "DataGridViewTextBoxColumn21"
+        Me.DataGridViewTextBoxColumn21.Width = 95
         Me.DataGridViewTextBoxColumn21.ReadOnly = True
         '
         'DataGridViewTextBoxColumn22
         '
         Me.DataGridViewTextBoxColumn22.HeaderText = "Simple Bind"
         Me.DataGridViewTextBoxColumn22.Name = "DataGridViewTextBoxColumn22"
+        Me.DataGridViewTextBoxColumn22.Width = 72
         Me.DataGridViewTextBoxColumn22.ReadOnly = True
         '
         'DataGridViewTextBoxColumn23
         '
         Me.DataGridViewTextBoxColumn23.HeaderText = "Port"
         Me.DataGridViewTextBoxColumn23.Name = "DataGridViewTextBoxColumn23"
+        Me.DataGridViewTextBoxColumn23.Width = 35
         Me.DataGridViewTextBoxColumn23.ReadOnly = True
         '
         'DataGridViewTextBoxColumn24
         '
         Me.DataGridViewTextBoxColumn24.HeaderText = "Server State"
         Me.DataGridViewTextBoxColumn24.Name = "DataGridViewTextBoxColumn24"
+        Me.DataGridViewTextBoxColumn24.Width = 72
         Me.DataGridViewTextBoxColumn24.ReadOnly = True
         '
         'DataGridViewCheckBoxColumn7
         '
         Me.DataGridViewCheckBoxColumn7.HeaderText = "Network User"
         Me.DataGridViewCheckBoxColumn7.Name = "DataGridViewCheckBoxColumn7"
+        Me.DataGridViewCheckBoxColumn7.Width = 80
         '
         'DataGridViewLinkColumn5
         '
         Me.DataGridViewLinkColumn5.HeaderText = "Server Index"
         Me.DataGridViewLinkColumn5.Name = "DataGridViewLinkColumn5"
+        Me.DataGridViewLinkColumn5.Width = 75
         Me.DataGridViewLinkColumn5.ReadOnly = True
         '
         'DataGridViewTextBoxColumn20
         '
         Me.DataGridViewTextBoxColumn20.HeaderText = "Server Address"
         Me.DataGridViewTextBoxColumn20.Name = "DataGridViewTextBoxColumn20"
+        Me.DataGridViewTextBoxColumn20.Width = 110
         Me.DataGridViewTextBoxColumn20.ReadOnly = True
         '
         'DataGridViewTextBoxColumn25
         '
         Me.DataGridViewTextBoxColumn25.HeaderText = "Port"
         Me.DataGridViewTextBoxColumn25.Name = "DataGridViewTextBoxColumn25"
+        Me.DataGridViewTextBoxColumn25.Width = 45
         Me.DataGridViewTextBoxColumn25.ReadOnly = True
         '
         'DataGridViewTextBoxColumn26
         '
         Me.DataGridViewTextBoxColumn26.HeaderText = "IPSec"
         Me.DataGridViewTextBoxColumn26.Name = "DataGridViewTextBoxColumn26"
+        Me.DataGridViewTextBoxColumn26.Width = 55
         Me.DataGridViewTextBoxColumn26.ReadOnly = True
         '
         'DataGridViewTextBoxColumn27
         '
         Me.DataGridViewTextBoxColumn27.HeaderText = "Admin Status"
         Me.DataGridViewTextBoxColumn27.Name = "DataGridViewTextBoxColumn27"
+        Me.DataGridViewTextBoxColumn27.Width = 80
         Me.DataGridViewTextBoxColumn27.ReadOnly = True
         '
         'DataGridViewLinkColumn2
         '
         Me.DataGridViewLinkColumn2.HeaderText = "Profile Name"
         Me.DataGridViewLinkColumn2.Name = "DataGridViewLinkColumn2"
+        Me.DataGridViewLinkColumn2.Width = 150
         Me.DataGridViewLinkColumn2.ReadOnly = True
         '
         'DataGridViewCheckBoxColumn3
         '
         Me.DataGridViewCheckBoxColumn3.HeaderText = "LEAP"
         Me.DataGridViewCheckBoxColumn3.Name = "DataGridViewCheckBoxColumn3"
+        Me.DataGridViewCheckBoxColumn3.Width = 70
         Me.DataGridViewCheckBoxColumn3.ReadOnly = True
         '
         'DataGridViewCheckBoxColumn4
         '
         Me.DataGridViewCheckBoxColumn4.HeaderText = "EAP-FAST"
         Me.DataGridViewCheckBoxColumn4.Name = "DataGridViewCheckBoxColumn4"
+        Me.DataGridViewCheckBoxColumn4.Width = 80
         Me.DataGridViewCheckBoxColumn4.ReadOnly = True
         '
         'DataGridViewCheckBoxColumn5
         '
         Me.DataGridViewCheckBoxColumn5.HeaderText = "EAP-TLS"
         Me.DataGridViewCheckBoxColumn5.Name = "DataGridViewCheckBoxColumn5"
+        Me.DataGridViewCheckBoxColumn5.Width = 80
         Me.DataGridViewCheckBoxColumn5.ReadOnly = True
         '
         'DataGridViewCheckBoxColumn6
         '
         Me.DataGridViewCheckBoxColumn6.HeaderText = "PEAP"
         Me.DataGridViewCheckBoxColumn6.Name = "DataGridViewCheckBoxColumn6"
+        Me.DataGridViewCheckBoxColumn6.Width = 70
         Me.DataGridViewCheckBoxColumn6.ReadOnly = True
         '
         'DataGridViewLinkColumn3
         '
         Me.DataGridViewLinkColumn3.HeaderText = "User Name"
         Me.DataGridViewLinkColumn3.Name = "DataGridViewLinkColumn3"
+        Me.DataGridViewLinkColumn3.Width = 120
         Me.DataGridViewLinkColumn3.ReadOnly = True
         '
         'DataGridViewTextBoxColumn17
         '
         Me.DataGridViewTextBoxColumn17.HeaderText = "WLAN Profile"
         Me.DataGridViewTextBoxColumn17.Name = "DataGridViewTextBoxColumn17"
+        Me.DataGridViewTextBoxColumn17.Width = 120
         Me.DataGridViewTextBoxColumn17.ReadOnly = True
         '
         'DataGridViewTextBoxColumn18
         '
         Me.DataGridViewTextBoxColumn18.HeaderText = "Guest User"
         Me.DataGridViewTextBoxColumn18.Name = "DataGridViewTextBoxColumn18"
+        Me.DataGridViewTextBoxColumn18.Width = 80
         Me.DataGridViewTextBoxColumn18.ReadOnly = True
         '
         'DataGridViewTextBoxColumn19
         '
         Me.DataGridViewTextBoxColumn19.HeaderText = "Description"
         Me.DataGridViewTextBoxColumn19.Name = "DataGridViewTextBoxColumn19"
+        Me.DataGridViewTextBoxColumn19.Width = 180
         Me.DataGridViewTextBoxColumn19.ReadOnly = True
         '
         'DataGridViewTextBoxColumn28
         '
         Me.DataGridViewTextBoxColumn28.HeaderText = "Server Index"
         Me.DataGridViewTextBoxColumn28.Name = "DataGridViewTextBoxColumn28"
+        Me.DataGridViewTextBoxColumn28.Width = 75
         Me.DataGridViewTextBoxColumn28.ReadOnly = True
         '
         'DataGridViewTextBoxColumn29
         '
         Me.DataGridViewTextBoxColumn29.HeaderText = "Server Address"
         Me.DataGridViewTextBoxColumn29.Name = "DataGridViewTextBoxColumn29"
+        Me.DataGridViewTextBoxColumn29.Width = 130
         Me.DataGridViewTextBoxColumn29.ReadOnly = True
         '
         'DataGridViewTextBoxColumn30
         '
         Me.DataGridViewTextBoxColumn30.HeaderText = "Port"
         Me.DataGridViewTextBoxColumn30.Name = "DataGridViewTextBoxColumn30"
+        Me.DataGridViewTextBoxColumn30.Width = 50
         Me.DataGridViewTextBoxColumn30.ReadOnly = True
         '
         'DataGridViewTextBoxColumn31
         '
         Me.DataGridViewTextBoxColumn31.HeaderText = "Admin Status"
         Me.DataGridViewTextBoxColumn31.Name = "DataGridViewTextBoxColumn31"
+        Me.DataGridViewTextBoxColumn31.Width = 90
         Me.DataGridViewTextBoxColumn31.ReadOnly = True
         '
         'DataGridViewTextBoxColumn32
@@ -6011,7 +6067,7 @@ Partial Class frmwirelesssimulator
         'frmwirelesssimulator
         '
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.None
-        Me.ClientSize = New System.Drawing.Size(1100, 700)
+        Me.ClientSize = New System.Drawing.Size(1300, 740)
         Me.Controls.Add(Me.tblmain)
         Me.Font = New System.Drawing.Font("Times New Roman", 10.0!)
         Me.Name = "frmwirelesssimulator"

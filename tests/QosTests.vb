@@ -78,9 +78,11 @@ Public Class QosTests
         Ui.ClickNode(frm, "Media Stream", "General")
         Assert.Same(frm.panelmediastream, Ui.Page(frm))
         Assert.Equal("Media Stream > General", frm.lblmediastreamgeneral.Text)
+        Assert.Empty(Ui.Unreadable(frm))
         Ui.ClickNode(frm, "Country")
         Assert.Same(frm.panelmediastream, Ui.Page(frm))
         Assert.Equal("Country", frm.lblmediastreamgeneral.Text)
+        Assert.Empty(Ui.Unreadable(frm))
         frm.Close()
     End Sub
 

@@ -17,6 +17,7 @@ Public Class SecurityTests
         Ui.ClickNode(frm, "AAA", "General")
         Assert.Equal("General", frm.lblsecgeneral.Text)
         Assert.True(frm.txtsecmaxdatabaseentries.Visible)
+        Assert.Empty(Ui.Unreadable(frm))
 
         frm.butmanagement.PerformClick()
         Assert.Same(frm.panelsecurity, Ui.Page(frm))
@@ -24,6 +25,7 @@ Public Class SecurityTests
         Ui.ClickNode(frm, "Summary")
         Assert.Equal("Summary", frm.lblsecgeneral.Text)
         Assert.False(frm.txtsecmaxdatabaseentries.Visible)
+        Assert.Empty(Ui.Unreadable(frm))
         frm.Close()
     End Sub
 

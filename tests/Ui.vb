@@ -81,7 +81,7 @@ Public Module Ui
 
     ''' <summary>
     ''' Opens each page by its menu button and tree path, and checks that the page is shown with
-    ''' its title label holding the expected text.
+    ''' its title label holding the expected text, and that a person can read and use it.
     ''' </summary>
     Public Sub ShowsPages(ByVal frm As frmwirelesssimulator, ByVal pages As (String(), String, String)())
         For Each p In pages
@@ -90,6 +90,7 @@ Public Module Ui
             Dim title As Control = frm.Controls.Find(p.Item2, True)(0)
             Assert.True(title.Visible AndAlso Page(frm).Contains(title), String.Join(" > ", p.Item1))
             Assert.Equal(p.Item3, title.Text)
+            Assert.Equal(String.Join(" > ", p.Item1) & ":", String.Join(" > ", p.Item1) & ":" & String.Join(", ", Unreadable(frm)))
         Next
     End Sub
 
