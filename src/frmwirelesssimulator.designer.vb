@@ -6067,7 +6067,7 @@ Partial Class frmwirelesssimulator
         'frmwirelesssimulator
         '
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.None
-        Me.ClientSize = New System.Drawing.Size(1300, 740)
+        Me.ClientSize = New System.Drawing.Size(1300, 780)
         Me.Controls.Add(Me.tblmain)
         Me.Font = New System.Drawing.Font("Times New Roman", 10.0!)
         Me.Name = "frmwirelesssimulator"
