@@ -221,7 +221,9 @@ Partial Public Class frmwirelesssimulator
             cboserverindex.Visible = True
         End If
 
-        txtserveripadd.ReadOnly = False
+        ' An edit keeps the stored address: update_radiusserver_authenticationdetails does not
+        ' write it.
+        txtserveripadd.ReadOnly = (lblradiusdescription.Text = "RADIUS Authentication Servers > Edit")
         lbluserobjecttype.Visible = False
         txtuserobjecttype.Visible = False
         lblsupportedrfc.Visible = True
@@ -422,6 +424,7 @@ Partial Public Class frmwirelesssimulator
             End If
 
         End If
+        dr.Close()
 
     End Sub
     Private Sub dgwlans_CellContentClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgwlans.CellContentClick

@@ -394,9 +394,10 @@ Partial Public Class frmwirelesssimulator
         panelradiusauthentication.Height = panelradius.Height
         panelradiusauthentication.AutoScroll = True
 
-        lblserverind.Visible = False
-        cboserverindex.Visible = True
-        txtserveripadd.ReadOnly = False
+        ' An edit shows the fixed index and keeps the stored address, as dgldap_CellClick set them.
+        lblserverind.Visible = (lblradiusdescription.Text = "LDAP Servers > Edit")
+        cboserverindex.Visible = Not (lblradiusdescription.Text = "LDAP Servers > Edit")
+        txtserveripadd.ReadOnly = (lblradiusdescription.Text = "LDAP Servers > Edit")
         fillradiusserverindex_combo()
         set_radiuscombodefvalues()
         lblsupportedrfc.Visible = False

@@ -437,10 +437,10 @@ Partial Public Class frmwirelesssimulator
 
     Private Sub proctoinvisible_clearrebootcontrols()
         Dim sdatetime As String
-        ' "hh" is a 12-hour hour with no AM/PM marker, so 14:05 and 02:05 print alike. "ddd" and
+        ' "HH" is the 24-hour hour, so 14:05 and 02:05 print apart. "ddd" and
         ' "MMM" follow the current culture's names. The value is taken once when the view opens
         ' and is not refreshed.
-        sdatetime = Date.Now.ToString("ddd MMM dd hh:mm yyyy")
+        sdatetime = Date.Now.ToString("ddd MMM dd HH:mm yyyy")
         lblcommfiletype.Visible = True
         lblcommfiletype.BorderStyle = BorderStyle.None
         lblcommfiletype.Text = "Scheduled Reset Information" + vbCrLf + "-------------------------------------------------------------"
@@ -497,8 +497,8 @@ Partial Public Class frmwirelesssimulator
 
         lblcommcurtime1.Visible = True
         Dim sdatetime As String
-        ' Same format as the reboot-cancel page: 12-hour clock, no AM/PM marker, captured once.
-        sdatetime = Date.Now.ToString("ddd MMM dd hh:mm yyyy")
+        ' Same format as the reboot-cancel page: 24-hour clock, captured once.
+        sdatetime = Date.Now.ToString("ddd MMM dd HH:mm yyyy")
         lblcommcurtime1.Text = sdatetime
         lblcommcurtime1.Left = 176
         lblcommcurtime1.Top = 47
@@ -658,7 +658,7 @@ Partial Public Class frmwirelesssimulator
         Dim sdatetime As String
         ' Taken once. The first two entries carry this timestamp, and the third keeps its own
         ' fixed stamp.
-        sdatetime = Date.Now.ToString("ddd MMM dd hh:mm yyyy")
+        sdatetime = Date.Now.ToString("ddd MMM dd HH:mm yyyy")
         lblcommfiletype.Visible = True
         ' The only view that frames this label. The others set None, so each view must set the
         ' border itself or it keeps the last view's border.

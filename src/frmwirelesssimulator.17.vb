@@ -129,11 +129,13 @@ Partial Public Class frmwirelesssimulator
         End If
     End Sub
     ''' <summary>
-    ''' Only Backspace is marked handled in this handler. Other typed characters are left unhandled
-    ''' and reach the box.
+    ''' Every typed character is marked handled, as in the other lists, so only list items reach
+    ''' the box.
     ''' </summary>
     Private Sub cbosysloglevel_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles cbosysloglevel.KeyPress
         If e.KeyChar = Chr(Keys.Back) Then
+            e.Handled = True
+        Else
             e.Handled = True
         End If
     End Sub

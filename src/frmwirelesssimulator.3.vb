@@ -180,8 +180,8 @@ Partial Public Class frmwirelesssimulator
     ''' Sets up the arrow images shared by every menu tree.
     ''' </summary>
     Private Sub adding_imageto_treeview()
-        ' Each call builds a fresh ImageList and replaces the tree's list. This runs on every menu
-        ' switch.
+        ' Each call builds a fresh ImageList and replaces the tree's list, then releases the list
+        ' it replaced. This runs on every menu switch.
         Dim ilist As New ImageList()
 
         '/ Add image to the image list
@@ -192,7 +192,9 @@ Partial Public Class frmwirelesssimulator
         ' the menu is not built.
         ilist.Images.Add(Image.FromFile(Path.Combine(My.Application.Info.DirectoryPath, "img_rightarrow.jpg")))
         ilist.Images.Add(Image.FromFile(Path.Combine(My.Application.Info.DirectoryPath, "img_downarrow.jpg")))
+        Dim oldlist As ImageList = treDevices.ImageList
         treDevices.ImageList = ilist
+        If oldlist IsNot Nothing Then oldlist.Dispose()
 
         ' Nodes that set no index of their own use index 0, the blank image.
         treDevices.ImageIndex = 0
@@ -595,6 +597,7 @@ Partial Public Class frmwirelesssimulator
             display_layer3secdetails(strtmpprofname)
 
         ElseIf rdwlandet.HasRows = False Then
+            rdwlandet.Close()
             display_wlan_details1()
         End If
 

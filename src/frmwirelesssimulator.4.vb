@@ -12,7 +12,7 @@ Partial Public Class frmwirelesssimulator
         panelsecurity.Dock = DockStyle.Fill
         txtsecmaxdatabaseentries.Visible = False
         lblsecmax.Visible = True
-        lblnumofentries.Visible = True
+        lblnumofentries.Visible = False
         lblnoofentries.Visible = False
         lblseccurmax.Visible = False
         lblsecgeneral.Text = "Summary"

@@ -287,7 +287,7 @@ Partial Public Class frmwirelesssimulator
         ' hidden here because that summary is read-only.
         txtsecmaxdatabaseentries.Visible = False
         lblsecmax.Visible = True
-        lblnumofentries.Visible = True
+        lblnumofentries.Visible = False
         lblnoofentries.Visible = False
         lblseccurmax.Visible = False
         lblsecgeneral.Text = "Summary"

@@ -252,13 +252,12 @@ Partial Public Class frmwirelesssimulator
             MsgBox("Atleast one wpa policy must be selected")
             Exit Sub
         End If
-        If System.Text.RegularExpressions.Regex.IsMatch(txtwlanmaxallowedclients.Text, "[ ^ 0-9]") = False Then
+        If System.Text.RegularExpressions.Regex.IsMatch(txtwlanmaxallowedclients.Text, "^[0-9]+$") = False Then
             MsgBox("Maximum allowed clients should be numeric")
             Exit Sub
         End If
         Dim tmpmaxallowedclients As Integer
-        ' Only the upper bound of 200 is checked, so 0 is accepted. Assigning Val's Double to an
-        ' Integer rounds it, e.g. 200.4 becomes 200 and passes.
+        ' Only the upper bound of 200 is checked, so 0 is accepted.
         tmpmaxallowedclients = Val(txtwlanmaxallowedclients.Text)
         If tmpmaxallowedclients > 200 Then
             MsgBox("Maximum allowed clients should be upto 200 only")
@@ -272,14 +271,14 @@ Partial Public Class frmwirelesssimulator
         ' The 300 to 86400 second range is enforced only when the timeout box is checked. When it
         ' is unchecked, the text is still saved through Val.
         If chkwlanensessiontimeout.Checked = True Then
-            If txtwlanensessiontimeout.Text = 0 Then
+            If Val(txtwlanensessiontimeout.Text) = 0 Then
                 MsgBox("Session Timeout(secs): 0: is an ivalid value. Valid range is between 300 - 86400")
                 Exit Sub
-            ElseIf txtwlanensessiontimeout.Text < 300 Then
+            ElseIf Val(txtwlanensessiontimeout.Text) < 300 Then
                 MsgBox("Session Timeout(secs): is an ivalid value. Valid range is between 300 - 86400")
                 Exit Sub
 
-            ElseIf txtwlanensessiontimeout.Text > 86400 Then
+            ElseIf Val(txtwlanensessiontimeout.Text) > 86400 Then
                 MsgBox("Session Timeout(secs): is an ivalid value. Valid range is between 300 - 86400")
                 Exit Sub
             Else
@@ -395,16 +394,16 @@ Partial Public Class frmwirelesssimulator
             Exit Function
         End If
         If chkwlanensessiontimeout.Checked = True Then
-            If txtwlanensessiontimeout.Text = 0 Then
+            If Val(txtwlanensessiontimeout.Text) = 0 Then
                 MsgBox("Session Timeout(secs): 0: is an ivalid value. Valid range is between 300 - 86400")
                 tmpretval = False
                 Exit Function
-            ElseIf txtwlanensessiontimeout.Text < 300 Then
+            ElseIf Val(txtwlanensessiontimeout.Text) < 300 Then
                 MsgBox("Session Timeout(secs): is an ivalid value. Valid range is between 300 - 86400")
                 tmpretval = False
                 Exit Function
 
-            ElseIf txtwlanensessiontimeout.Text > 86400 Then
+            ElseIf Val(txtwlanensessiontimeout.Text) > 86400 Then
                 MsgBox("Session Timeout(secs): is an ivalid value. Valid range is between 300 - 86400")
                 tmpretval = False
                 Exit Function
@@ -576,8 +575,10 @@ Partial Public Class frmwirelesssimulator
         tmpquery.Parameters.AddWithValue("?", gcurqid)
         tmpreader = tmpquery.ExecuteReader
         If tmpreader.HasRows = True Then
+            tmpreader.Close()
             Return True
         Else
+            tmpreader.Close()
             Return False
         End If
 

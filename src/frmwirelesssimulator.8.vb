@@ -150,8 +150,9 @@ Partial Public Class frmwirelesssimulator
 
         ElseIf objdr.HasRows = False Then
             ' When no AnsCor=No row exists for this profile, the AnsCor=yes row is loaded instead,
-            ' so the form shows that row's settings. This call opens its own reader while the
-            ' empty one here is still open; that one is closed only after the call returns.
+            ' so the form shows that row's settings. The empty reader is closed before that call
+            ' opens its own on the same connection.
+            objdr.Close()
             procto_fetch_wlandetails1(strprofname)
         End If
         objdr.Close()
@@ -297,6 +298,7 @@ Partial Public Class frmwirelesssimulator
             txtwlanensessiontimeout.Text = objdr("sessiontimeout")
 
         End If
+        objdr.Close()
 
     End Sub
 

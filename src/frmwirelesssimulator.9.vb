@@ -262,7 +262,9 @@ Partial Public Class frmwirelesssimulator
                 validate_radius_server_controls = False
                 Exit Function
             End If
-            If IsAlphaNum1(txtsharedsecret.Text) = False Then
+            ' A distinguished name such as "ou=People,dc=example,dc=com" joins its parts with "="
+            ' and ",", so those two are allowed beside letters and digits.
+            If IsAlphaNum1(Replace(Replace(txtsharedsecret.Text, "=", ""), ",", "")) = False Then
                 MsgBox("User Base DN is alphanumeric")
                 validate_radius_server_controls = False
                 Exit Function
@@ -280,10 +282,8 @@ Partial Public Class frmwirelesssimulator
 
         End If
 
-        ' The pattern is a character class holding a space, a caret and the digits, and IsMatch is
-        ' true when any one character of the text falls in it. So "30" and "3x" pass while "" and
-        ' "abc" fail, and Val later stores "3x" as 3.
-        If System.Text.RegularExpressions.Regex.IsMatch(txtservertimeout.Text, "[ ^ 0-9]") = False Then
+        ' The whole text must be digits, so "", "3x" and "abc" fail before Val stores the number.
+        If System.Text.RegularExpressions.Regex.IsMatch(txtservertimeout.Text, "^[0-9]+$") = False Then
             MsgBox("Server timeout invalid value,please specify a number")
             validate_radius_server_controls = False
             Exit Function

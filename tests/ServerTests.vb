@@ -99,8 +99,8 @@ Public Class ServerTests
         frm.txtuserobjecttype.Text = "Person"
         Assert.Equal({"User  Base DN is mandatory,please specify it"}, Apply(frm, "192.0.2.30", "", "uid"))
         Assert.Equal({"User attribute is mandatory,please specify it"}, Apply(frm, "192.0.2.30", "dcexample", ""))
-        Assert.Empty(Apply(frm, "192.0.2.30", "dcexample", "uid"))
-        Assert.Equal("1|Authenticated|dcexample|uid|Person", TestDb.Scalar("select serv_index||'|'||simple_bind||'|'||user_basedn||'|'||user_attribute||'|'||user_object_type from tbl_ldap where server_address='192.0.2.30'"))
+        Assert.Empty(Apply(frm, "192.0.2.30", "dc=example,dc=com", "uid"))
+        Assert.Equal("1|Authenticated|dc=example,dc=com|uid|Person", TestDb.Scalar("select serv_index||'|'||simple_bind||'|'||user_basedn||'|'||user_attribute||'|'||user_object_type from tbl_ldap where server_address='192.0.2.30'"))
         Assert.Equal({"192.0.2.30"}, Ui.Column(frm.dgldap, 1))
 
         Ui.ClickCell(frm.dgldap, 0, 0)

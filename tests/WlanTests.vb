@@ -63,6 +63,7 @@ Public Class WlanTests
             ("mywlan", "Net", "1", False, "", "WLAN Profile Name already in use"),
             ("Guest", "Net", "", False, "", "Please select wlan id"),
             ("Guest", "Net", "1", True, "0", "Session Timeout(secs): 0: is an ivalid value. Valid range is between 300 - 86400"),
+            ("Guest", "Net", "1", True, "", "Session Timeout(secs): 0: is an ivalid value. Valid range is between 300 - 86400"),
             ("Guest", "Net", "1", True, "299", "Session Timeout(secs): is an ivalid value. Valid range is between 300 - 86400"),
             ("Guest", "Net", "1", True, "86401", "Session Timeout(secs): is an ivalid value. Valid range is between 300 - 86400")}
         For Each t In tries
@@ -127,6 +128,10 @@ Public Class WlanTests
             frm.txtwlanmaxallowedclients.Text = t.Item4
             Assert.Equal({t.Item5}, Ui.Messages(Sub() frm.butwlansapply.PerformClick()))
         Next
+        frm.txtwlanmaxallowedclients.Text = "0"
+        frm.chkwlanensessiontimeout.Checked = True
+        frm.txtwlanensessiontimeout.Text = ""
+        Assert.Equal({"Session Timeout(secs): 0: is an ivalid value. Valid range is between 300 - 86400"}, Ui.Messages(Sub() frm.butwlansapply.PerformClick()))
         Assert.Equal("802.1x|0|0", TestDb.Scalar("select authkeymgmt||'|'||maxallowclient||'|'||AnsCor from tbl_wlans where qid=3"))
         Assert.Equal("UA", TestDb.Scalar("select userans from tbl_wirelesscontroller_qusans where qid=3"))
         frm.Close()
