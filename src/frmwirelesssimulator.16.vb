@@ -437,9 +437,8 @@ Partial Public Class frmwirelesssimulator
 
     Private Sub proctoinvisible_clearrebootcontrols()
         Dim sdatetime As String
-        ' "HH" is the 24-hour hour, so 14:05 and 02:05 print apart. "ddd" and
-        ' "MMM" follow the current culture's names. The value is taken once when the view opens
-        ' and is not refreshed.
+        ' "HH" is the 24-hour hour, so 14:05 and 02:05 print apart. "ddd" and "MMM" follow the
+        ' current culture's names. The value is taken once when the view opens and is not refreshed.
         sdatetime = Date.Now.ToString("ddd MMM dd HH:mm yyyy")
         lblcommfiletype.Visible = True
         lblcommfiletype.BorderStyle = BorderStyle.None
