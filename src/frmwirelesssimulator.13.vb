@@ -31,8 +31,7 @@ Partial Public Class frmwirelesssimulator
         End If
         ' Only the shared secret is checked here; the confirm box must then match it, ignoring
         ' case.
-        Dim bln_alphanum As Boolean = IsAlphaNum1(txttacacssharedsecret.Text)
-        If bln_alphanum = False Then
+        If IsAlphaNum1(txttacacssharedsecret.Text) = False Then
             MsgBox("Shared secret is alphanumeric")
             validate_tacacsdetails = False
             Exit Function

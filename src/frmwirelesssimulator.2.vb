@@ -7,15 +7,15 @@ Partial Public Class frmwirelesssimulator
     Inherits System.Windows.Forms.Form
 
     ''' <summary>
-    ''' Message 5 is WM_SIZE. Its WParam is 0 for restore, 1 for minimize and 2 for maximize, so the
-    ''' inner panels are only refitted when the window gets a real client area again.
+    ''' On WM_SIZE the inner panels are refitted on maximize and restore, when the window gets a real
+    ''' client area again, and not on minimize.
     ''' </summary>
     Protected Overrides Sub WndProc(ByRef m As System.Windows.Forms.Message)
-        If (m.Msg = 5) Then
+        If (m.Msg = WM_SIZE) Then
             ' A minimized window has no usable client area, so nothing is resized here.
-            If (m.WParam.ToInt64() = 1) Then
+            If (m.WParam.ToInt64() = SIZE_MINIMIZED) Then
                 'do nothing
-            ElseIf (m.WParam.ToInt64() = 2) Then
+            ElseIf (m.WParam.ToInt64() = SIZE_MAXIMIZED) Then
                 ' The edit panel and WLAN tab are sized by hand to their containers on maximize
                 ' and restore, because they do not follow those containers by themselves.
                 panelinterfaceedit.Width = panelcontroller.Width
@@ -26,7 +26,7 @@ Partial Public Class frmwirelesssimulator
 
                 panelwlansadvanced.Dock = DockStyle.Fill
 
-            ElseIf (m.WParam.ToInt64() = 0) Then
+            ElseIf (m.WParam.ToInt64() = SC_RESTORE) Then
                 panelinterfaceedit.Width = panelcontroller.Width
                 panelinterfaceedit.Height = panelcontroller.Height
 
@@ -77,7 +77,6 @@ Partial Public Class frmwirelesssimulator
     End Sub
 
     Private Sub frmwirelesssimulator_FormClosing(sender As System.Object, e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
-        Dim blncancel As Boolean = e.Cancel
         Select Case e.CloseReason
             Case CloseReason.UserClosing
                 ' A user close is refused while any of the three flags is still True. The shared
@@ -86,11 +85,9 @@ Partial Public Class frmwirelesssimulator
                 If blnisfrunning = False And blnflashcardopen = False And blnrevcoransopen = False Then
                     con.Close()
                     con.Dispose()
-                    blncancel = False
                 Else
                     MsgBox("Close all the open windows")
-                    blncancel = True
-                    e.Cancel = blncancel
+                    e.Cancel = True
                 End If
             Case Else
 

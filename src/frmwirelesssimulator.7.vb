@@ -363,21 +363,17 @@ Partial Public Class frmwirelesssimulator
     ''' default value, False, so every early exit reports failure.
     ''' </summary>
     Private Function validate_wlanprofile() As Boolean
-        Dim tmpretval As Boolean = True
         Dim tmpprofname As String = ""
         If txtwlanprofname.Text = "" Then
             MsgBox("Profile Name: Attribute is mandatory.Please specify it" & vbNewLine & "Make the necessory correction and try again")
-            tmpretval = False
             Exit Function
         End If
         If IsAlphaNum1(txtwlanprofname.Text) = False Then
             MsgBox("profile name is alphanumeric")
-            tmpretval = False
             Exit Function
         End If
         If IsAlphaNum1(txtwlanssid.Text) = False Then
             MsgBox("Shared secret is alphanumeric")
-            tmpretval = False
             Exit Function
         End If
         ' Only the duplicate check uses the trimmed name.
@@ -385,27 +381,22 @@ Partial Public Class frmwirelesssimulator
         tmpprofname = Trim(tmpprofname)
         If Me.check_wlanprofname_exists(tmpprofname) = True Then
             MsgBox("WLAN Profile Name already in use")
-            tmpretval = False
             Exit Function
         End If
         If cbowlanid.Text = "" Then
             MsgBox("Please select wlan id")
-            tmpretval = False
             Exit Function
         End If
         If chkwlanensessiontimeout.Checked = True Then
             If Val(txtwlanensessiontimeout.Text) = 0 Then
                 MsgBox("Session Timeout(secs): 0: is an ivalid value. Valid range is between 300 - 86400")
-                tmpretval = False
                 Exit Function
             ElseIf Val(txtwlanensessiontimeout.Text) < 300 Then
                 MsgBox("Session Timeout(secs): is an ivalid value. Valid range is between 300 - 86400")
-                tmpretval = False
                 Exit Function
 
             ElseIf Val(txtwlanensessiontimeout.Text) > 86400 Then
                 MsgBox("Session Timeout(secs): is an ivalid value. Valid range is between 300 - 86400")
-                tmpretval = False
                 Exit Function
             Else
 
@@ -416,7 +407,7 @@ Partial Public Class frmwirelesssimulator
 
         End If
 
-        Return tmpretval
+        Return True
     End Function
 
     ''' <summary>

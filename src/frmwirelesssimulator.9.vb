@@ -241,7 +241,7 @@ Partial Public Class frmwirelesssimulator
             ' "aBC1".
             strsharedsecret = UCase(strsharedsecret)
             strconfirmsharedsecret = UCase(strconfirmsharedsecret)
-            If CStr(strsharedsecret) <> CStr(strconfirmsharedsecret) Then
+            If strsharedsecret <> strconfirmsharedsecret Then
                 MsgBox("Shared secret doesn't match with confirm shared secret")
                 validate_radius_server_controls = False
                 Exit Function
