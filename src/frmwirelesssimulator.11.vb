@@ -90,7 +90,7 @@ Partial Public Class frmwirelesssimulator
         End If
     End Sub
 
-    Private Sub cbolayer2security_SelectedIndexChanged1(sender As Object, e As EventArgs) Handles cbolayer2security.SelectedIndexChanged
+    Private Sub cbolayer2security_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cbolayer2security.SelectedIndexChanged
         ' Only "None" and "WPA+WPA2" change visibility. An empty text or any other value leaves
         ' the WPA controls as they are.
         If cbolayer2security.Text <> "" Then
@@ -338,7 +338,7 @@ Partial Public Class frmwirelesssimulator
                 txteapprofname.Focus()
                 Exit Sub
             End If
-            If IsAlphaNum1(txteapprofname.Text) = False Then
+            If IsAlphaNum(txteapprofname.Text) = False Then
                 MsgBox("profile name is alphanumeric")
                 Exit Sub
             End If
@@ -737,7 +737,7 @@ Partial Public Class frmwirelesssimulator
     Private Sub butlocnetuserapply_Click(sender As Object, e As EventArgs) Handles butlocnetuserapply.Click
 
         ' The empty-name check runs only for a new user. In Edit mode the name goes straight to
-        ' the IsAlphaNum1 check.
+        ' the IsAlphaNum check.
         If lbllocalnetusers.Text = "Local Net Users > New" Then
             If txtnetusername.Text = "" Then
                 MsgBox("Please enter user name")
@@ -745,7 +745,7 @@ Partial Public Class frmwirelesssimulator
                 Exit Sub
             End If
         End If
-        If IsAlphaNum1(txtnetusername.Text) = False Then
+        If IsAlphaNum(txtnetusername.Text) = False Then
             MsgBox("User name is alphanumeric")
             Exit Sub
         End If
@@ -754,7 +754,7 @@ Partial Public Class frmwirelesssimulator
             txtnetpassword.Focus()
             Exit Sub
         End If
-        If IsAlphaNum1(txtnetpassword.Text) = False Then
+        If IsAlphaNum(txtnetpassword.Text) = False Then
             MsgBox("Password is alphanumeric")
             txtnetpassword.Focus()
             Exit Sub

@@ -31,7 +31,7 @@ Partial Public Class frmwirelesssimulator
         End If
         ' Only the shared secret is checked here; the confirm box must then match it, ignoring
         ' case.
-        If IsAlphaNum1(txttacacssharedsecret.Text) = False Then
+        If IsAlphaNum(txttacacssharedsecret.Text) = False Then
             MsgBox("Shared secret is alphanumeric")
             validate_tacacsdetails = False
             Exit Function
@@ -71,7 +71,7 @@ Partial Public Class frmwirelesssimulator
         Dim rdr As OleDbDataReader
         Dim introwsize, inttacacsservindex As Integer
         Dim strtacacsserveripadd As String
-        Dim blnDnaStatusOnInterface As Boolean
+        Dim blntacacsserverstatus As Boolean
         Dim strtblname As String = ""
         ' strradiustext must be "tauth", "tacc" or "tauthor"; it alone picks the table that is
         ' read.
@@ -92,15 +92,15 @@ Partial Public Class frmwirelesssimulator
             dgtacacs.Rows.Add()
             inttacacsservindex = rdr.Item("serv_index")
             strtacacsserveripadd = rdr.Item("server_address")
-            blnDnaStatusOnInterface = rdr.Item("serverstatus")
+            blntacacsserverstatus = rdr.Item("serverstatus")
             Dim inttacacsportnum As Integer = rdr.Item("portnum")
             ' Cell 0 holds serv_index, which dgtacacs_CellClick reads back as the key for editing.
             dgtacacs.Rows(introwsize).Cells(0).Value = inttacacsservindex
             dgtacacs.Rows(introwsize).Cells(1).Value = strtacacsserveripadd
             dgtacacs.Rows(introwsize).Cells(2).Value = CStr(inttacacsportnum)
-            If blnDnaStatusOnInterface = True Then
+            If blntacacsserverstatus = True Then
                 dgtacacs.Rows(introwsize).Cells(3).Value = "Enabled"
-            ElseIf blnDnaStatusOnInterface = False Then
+            ElseIf blntacacsserverstatus = False Then
                 dgtacacs.Rows(introwsize).Cells(3).Value = "Disabled"
             End If
             introwsize = introwsize + 1
@@ -185,7 +185,7 @@ Partial Public Class frmwirelesssimulator
                     cbotacacsservindex.Visible = False
                     lbltacacsserverind.Visible = True
                     dgtacacs.Visible = False
-                    procto_fetch_tacacsserveraccdetails(intfindex)
+                    procto_fetch_tacacsserverdetails(intfindex)
                 End If
             End If
         End If
@@ -195,7 +195,7 @@ Partial Public Class frmwirelesssimulator
     ''' Loads one stored server into the edit fields, keyed by serv_index in the table picked by
     ''' strradiustext.
     ''' </summary>
-    Private Sub procto_fetch_tacacsserveraccdetails(ByVal intservind As Integer)
+    Private Sub procto_fetch_tacacsserverdetails(ByVal intservind As Integer)
         Dim strtblname As String = ""
         If strradiustext = "tauth" Then
             strtblname = "tbl_tacacsauthentication"
@@ -205,20 +205,20 @@ Partial Public Class frmwirelesssimulator
             strtblname = "tbl_tacacsauthorization"
         End If
         ' The index is an Integer turned into text, so only digits go into the where clause.
-        Dim assocmd As OleDbCommand = New OleDbCommand("select * from " & strtblname & " where serv_index=" & CStr(intservind), con)
-        Dim dtrassoc As OleDbDataReader = assocmd.ExecuteReader
+        Dim cmdtacacs As OleDbCommand = New OleDbCommand("select * from " & strtblname & " where serv_index=" & CStr(intservind), con)
+        Dim drtacacs As OleDbDataReader = cmdtacacs.ExecuteReader
         ' If no row matches, the text boxes keep whatever they held before.
-        If dtrassoc.HasRows = True Then
-            dtrassoc.Read()
-            txttacacsserveradd.Text = dtrassoc.Item("server_address")
-            cbotacacssecretformat.Text = dtrassoc.Item("sharedsecretformat")
-            txttacacssharedsecret.Text = dtrassoc.Item("sharedsecrettext")
+        If drtacacs.HasRows = True Then
+            drtacacs.Read()
+            txttacacsserveradd.Text = drtacacs.Item("server_address")
+            cbotacacssecretformat.Text = drtacacs.Item("sharedsecretformat")
+            txttacacssharedsecret.Text = drtacacs.Item("sharedsecrettext")
             ' The confirm box gets the stored secret too, so the match check in
             ' validate_tacacsdetails passes unless the user edits one of the two boxes.
-            txttacacsconfirmsharedsecret.Text = dtrassoc.Item("sharedsecrettext")
-            txttacacsportnum.Text = dtrassoc.Item("portnum")
-            txttacacsservertimeout.Text = dtrassoc.Item("servertimeout")
-            Dim blnstatus As Boolean = dtrassoc.Item("serverstatus")
+            txttacacsconfirmsharedsecret.Text = drtacacs.Item("sharedsecrettext")
+            txttacacsportnum.Text = drtacacs.Item("portnum")
+            txttacacsservertimeout.Text = drtacacs.Item("servertimeout")
+            Dim blnstatus As Boolean = drtacacs.Item("serverstatus")
             If blnstatus = True Then
                 cbotacacsserverstatus.Text = "Enabled"
             Else
@@ -228,7 +228,7 @@ Partial Public Class frmwirelesssimulator
 
 
         ' Closed so the shared connection can run the next command.
-        dtrassoc.Close()
+        drtacacs.Close()
     End Sub
 
 

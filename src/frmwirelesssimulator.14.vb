@@ -509,7 +509,7 @@ Partial Public Class frmwirelesssimulator
 #End Region
 
 #Region "Manage Procedures"
-    Private Sub proctoenable_telentsshcontrols()
+    Private Sub proctoenable_telnetsshcontrols()
         lblmanagementtelnetssh.Text = "Telnet-SSH Configuration"
         procto_vis_inviscontrols()
 
@@ -553,7 +553,7 @@ Partial Public Class frmwirelesssimulator
 
     End Sub
 
-    Private Sub proctoenable_muticast()
+    Private Sub proctoenable_multicast()
         lblmanagementtelnetssh.Text = "Multicast"
         procto_vis_inviscontrols()
 

@@ -720,7 +720,7 @@ Partial Public Class frmwirelesssimulator
     ''' Reuses the set-time panel's labels to show sample resource figures. All input controls on
     ''' that panel are hidden.
     ''' </summary>
-    Private Sub proctoenable_sysetmresourceinformation()
+    Private Sub proctoenable_systemresourceinformation()
         Call procto_vis_inviscontrols()
 
         panelcommsettime.Visible = True

@@ -100,7 +100,7 @@ Partial Public Class frmwirelesssimulator
     ''' settings. Only the wlans path also uses fieldtype. If no row or an unknown table name comes
     ''' back, nothing is saved.
     ''' </summary>
-    Private Sub save_wireles_simulator_ans()
+    Private Sub save_wireless_simulator_ans()
         Dim strtblname As String = ""
         Dim strfieldtype As String = ""
         Dim cmd As New OleDbCommand("select * from tbl_wirelesscontroller_qusans where qid=?", con)

@@ -32,7 +32,7 @@ Partial Public Class frmwirelesssimulator
     Private Sub butsaveandexit_Click(sender As Object, e As EventArgs) Handles butsaveandexit.Click
         '/ Save the answer and exit
         If gblnuserres = False Then
-            save_wireles_simulator_ans()
+            save_wireless_simulator_ans()
         End If
         Me.Close()
     End Sub
@@ -339,7 +339,7 @@ Partial Public Class frmwirelesssimulator
         add_listtomonitor_treview()
     End Sub
     ''' <summary>
-    ''' Runs the same steps as proctodosplay_wlans, so a change to one belongs in the other.
+    ''' Runs the same steps as proctodisplay_wlans, so a change to one belongs in the other.
     ''' </summary>
     Private Sub butwlans_Click(sender As Object, e As EventArgs) Handles butwlans.Click
         lbldisplay.Text = "WLANs"
@@ -382,7 +382,7 @@ Partial Public Class frmwirelesssimulator
     ''' <summary>
     ''' Runs the same steps as butwlans_Click and can be called without the button event.
     ''' </summary>
-    Private Sub proctodosplay_wlans()
+    Private Sub proctodisplay_wlans()
         lbldisplay.Text = "WLANs"
         procto_vis_inviscontrols()
 
@@ -784,7 +784,7 @@ Partial Public Class frmwirelesssimulator
         procto_sel_defcombotext_forcontroller()
         '/ Refreshing listview
         treDevices.Nodes.Clear()
-        add_contollerlistto_treeview()
+        add_controllerlistto_treeview()
     End Sub
     ''' <summary>
     ''' Each combo here must hold at least one item. SelectedIndex = 0 on an empty combo throws
@@ -846,7 +846,7 @@ Partial Public Class frmwirelesssimulator
     ''' <summary>
     ''' Builds the Controller menu. Only the parents with children get the arrow image.
     ''' </summary>
-    Private Sub add_contollerlistto_treeview()
+    Private Sub add_controllerlistto_treeview()
         '/ Add image to treeview
         adding_imageto_treeview()
 

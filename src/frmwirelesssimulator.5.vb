@@ -38,7 +38,7 @@ Partial Public Class frmwirelesssimulator
         If strtext = "Summary" And lbldisplay.Text = "Monitor" Then
             procto_displaymonitorsummary()
         ElseIf strtext = "WLANs" And parenttext = "WLANs" Then
-            proctodosplay_wlans()
+            proctodisplay_wlans()
         ElseIf strtext = "Interfaces" Then
             procto_enable_controller_controls()
             display_controller_interface_details()
@@ -137,7 +137,7 @@ Partial Public Class frmwirelesssimulator
         ElseIf strtext = "User Sessions" Then
             proctoenable_usersessions()
         ElseIf strtext = "Telnet-SSH" Then
-            proctoenable_telentsshcontrols()
+            proctoenable_telnetsshcontrols()
         ElseIf parenttext = "802.11a/n" And strtext = "Interference Devices" Then
             proctoenable_interferencedevices("a")
         ElseIf parenttext = "802.11a/n" And strtext = "Air Quality Report" Then
@@ -169,7 +169,7 @@ Partial Public Class frmwirelesssimulator
         ElseIf parenttext = "Statistics" And strtext = "Radius Servers" Then
             proctoenable_radiusservers()
         ElseIf strtext = "Multicast" And lbldisplay.Text = "Controller" Then
-            proctoenable_muticast()
+            proctoenable_multicast()
         ElseIf parenttext = "CDP" And strtext = "Controller Configuration" Then
             proctoenable_controllercdpconfig()
         ElseIf parenttext = "Internal DHCP server" And strtext = "DHCP Scope" Then
@@ -233,7 +233,7 @@ Partial Public Class frmwirelesssimulator
         ElseIf strtext = "Serial Port" Then
             proctoenable_serialportconfig()
         ElseIf parenttext = "Tech Support" And strtext = "System Resource Information" Then
-            proctoenable_sysetmresourceinformation()
+            proctoenable_systemresourceinformation()
         ElseIf parenttext = "Tech Support" And strtext = "Controller Crash" Then
             proctoenable_controllercrash()
         ElseIf strtext = "SNMP v3 Users" And parenttext = "SNMP" Then

@@ -368,11 +368,11 @@ Partial Public Class frmwirelesssimulator
             MsgBox("Profile Name: Attribute is mandatory.Please specify it" & vbNewLine & "Make the necessory correction and try again")
             Exit Function
         End If
-        If IsAlphaNum1(txtwlanprofname.Text) = False Then
+        If IsAlphaNum(txtwlanprofname.Text) = False Then
             MsgBox("profile name is alphanumeric")
             Exit Function
         End If
-        If IsAlphaNum1(txtwlanssid.Text) = False Then
+        If IsAlphaNum(txtwlanssid.Text) = False Then
             MsgBox("Shared secret is alphanumeric")
             Exit Function
         End If
@@ -538,7 +538,7 @@ Partial Public Class frmwirelesssimulator
 
         ' The tree is cleared before it is rebuilt, so nodes are not added twice.
         treDevices.Nodes.Clear()
-        add_contollerlistto_treeview()
+        add_controllerlistto_treeview()
     End Sub
 
     Private Sub save_controller_interface_details()

@@ -63,11 +63,11 @@ Partial Public Class frmwirelesssimulator
     End Sub
     Private Sub insert_radiusserver_details()
         Dim cmdinsert As OleDb.OleDbCommand
-        Dim isauth357 As Boolean
+        Dim blnkeywrap As Boolean
         If chkkeywrap1.Checked = True Then
-            isauth357 = True
+            blnkeywrap = True
         Else
-            isauth357 = False
+            blnkeywrap = False
         End If
         Dim blnstatus As Boolean
         ' Only the exact text "Enabled" gives True; any other text, including empty, stores False.
@@ -106,7 +106,7 @@ Partial Public Class frmwirelesssimulator
         ' Boolean becomes True or False, and Val reads only the leading number, so a port of "18x"
         ' is stored as 18 and an empty box as 0. userstatus and AnsCor are always stored True, and
         ' qid ties the row to gcurqid.
-        cmdinsert = New OleDb.OleDbCommand("insert into tbl_radiusauthentication(serv_index,server_address,sharedsecretformat,sharedscrettext, keywrap,portnum,serverstatus,supportrfc,servertimeout,networkuser,Management,ipsec,qid,userstatus,AnsCor) values (?,?,?,?," & isauth357 & "," & Val(txtportnum.Text) & "," & blnstatus & "," & blnradiusrfc357 & "," & Val(txtservertimeout.Text) & "," & blnnetworkuser & "," & blnmgmtuser & "," & blnipsec & "," & gcurqid & "," & (True) & "," & True & ")", con)
+        cmdinsert = New OleDb.OleDbCommand("insert into tbl_radiusauthentication(serv_index,server_address,sharedsecretformat,sharedscrettext, keywrap,portnum,serverstatus,supportrfc,servertimeout,networkuser,Management,ipsec,qid,userstatus,AnsCor) values (?,?,?,?," & blnkeywrap & "," & Val(txtportnum.Text) & "," & blnstatus & "," & blnradiusrfc357 & "," & Val(txtservertimeout.Text) & "," & blnnetworkuser & "," & blnmgmtuser & "," & blnipsec & "," & gcurqid & "," & (True) & "," & True & ")", con)
         ' New servers take their index from the combo box, while edits use lblserverind.
         cmdinsert.Parameters.AddWithValue("@serv_index", Val(cboserverindex.Text))
         cmdinsert.Parameters.AddWithValue("@server_address", txtserveripadd.Text)
@@ -129,11 +129,11 @@ Partial Public Class frmwirelesssimulator
     Private Sub update_radiusserver_authenticationdetails()
         Dim blnstatus As Boolean
         Dim blnrfcsupport As Boolean
-        Dim isauth357 As Boolean
+        Dim blnkeywrap As Boolean
         If chkkeywrap1.Checked = True Then
-            isauth357 = True
+            blnkeywrap = True
         Else
-            isauth357 = False
+            blnkeywrap = False
         End If
         If cboserverstatus.Text = "Enabled" Then
             blnstatus = True
@@ -166,7 +166,7 @@ Partial Public Class frmwirelesssimulator
         ' Only the format, the secret and serv_index are bound, in that order, and the rest is
         ' spliced in as text. The row is found by the index in lblserverind together with the
         ' current gcurqid, and server_address is left unchanged.
-        Dim cmdupdate As New OleDb.OleDbCommand("update tbl_radiusauthentication set sharedsecretformat=?,sharedscrettext=?,keywrap=" & isauth357 & ",serverstatus=" & blnstatus & ",supportrfc=" & blnrfcsupport & ",servertimeout=" & Val(txtservertimeout.Text) & ",networkuser=" & blnnetworkuser & ",Management=" & blnmgmtuser & ",ipsec=" & blnipsec & " where serv_index=? and qid=" & gcurqid, con)
+        Dim cmdupdate As New OleDb.OleDbCommand("update tbl_radiusauthentication set sharedsecretformat=?,sharedscrettext=?,keywrap=" & blnkeywrap & ",serverstatus=" & blnstatus & ",supportrfc=" & blnrfcsupport & ",servertimeout=" & Val(txtservertimeout.Text) & ",networkuser=" & blnnetworkuser & ",Management=" & blnmgmtuser & ",ipsec=" & blnipsec & " where serv_index=? and qid=" & gcurqid, con)
         cmdupdate.Parameters.AddWithValue("@sharedsecretformat", cbosharedsecretformat.Text)
         cmdupdate.Parameters.AddWithValue("@sharedscrettext", txtsharedsecret.Text)
         cmdupdate.Parameters.AddWithValue("@serv_index", Val(lblserverind.Text))
@@ -230,7 +230,7 @@ Partial Public Class frmwirelesssimulator
                 validate_radius_server_controls = False
                 Exit Function
             End If
-            If IsAlphaNum1(txtsharedsecret.Text) = False Then
+            If IsAlphaNum(txtsharedsecret.Text) = False Then
                 MsgBox("Shared secret is alphanumeric")
                 validate_radius_server_controls = False
                 Exit Function
@@ -264,17 +264,17 @@ Partial Public Class frmwirelesssimulator
             End If
             ' A distinguished name such as "ou=People,dc=example,dc=com" joins its parts with "="
             ' and ",", so those two are allowed beside letters and digits.
-            If IsAlphaNum1(Replace(Replace(txtsharedsecret.Text, "=", ""), ",", "")) = False Then
+            If IsAlphaNum(Replace(Replace(txtsharedsecret.Text, "=", ""), ",", "")) = False Then
                 MsgBox("User Base DN is alphanumeric")
                 validate_radius_server_controls = False
                 Exit Function
             End If
-            If IsAlphaNum1(txtconfirmsharedsecret.Text) = False Then
+            If IsAlphaNum(txtconfirmsharedsecret.Text) = False Then
                 MsgBox("User Attribute is alphanumeric")
                 validate_radius_server_controls = False
                 Exit Function
             End If
-            If IsAlphaNum1(txtuserobjecttype.Text) = False Then
+            If IsAlphaNum(txtuserobjecttype.Text) = False Then
                 MsgBox("User Object type is alphanumeric")
                 validate_radius_server_controls = False
                 Exit Function
@@ -328,7 +328,7 @@ Partial Public Class frmwirelesssimulator
 
     End Function
 
-    Private Function IsAlphaNum1(ByVal sString As String) As Boolean
+    Private Function IsAlphaNum(ByVal sString As String) As Boolean
         ' The pattern matches any text containing at least one character outside 0-9, A-Z and a-z,
         ' so spaces, hyphens and underscores fail. An empty string has no such character and
         ' returns True, which is why callers test for empty first.
@@ -434,11 +434,11 @@ Partial Public Class frmwirelesssimulator
     Private Sub update_ldap_details()
         Dim blnstatus As Boolean
         Dim blnrfcsupport As Boolean
-        Dim isauth357 As Boolean
+        Dim blnkeywrap As Boolean
         If chkkeywrap1.Checked = True Then
-            isauth357 = True
+            blnkeywrap = True
         Else
-            isauth357 = False
+            blnkeywrap = False
         End If
         If cboserverstatus.Text = "Enabled" Then
             blnstatus = True

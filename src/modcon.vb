@@ -31,14 +31,14 @@ Public Module modcon
         End Try
     End Sub
     Public Function CheckValidate(ByVal strFindin As String) As Boolean
-        Dim objRagularExp As Regex
+        Dim objRegularExp As Regex
         Dim blnReturnValue As Boolean
 
         ' 用来判断IP的正则表达式
-        objRagularExp = New Regex("^(([01]?\d\d?|2[0-4]\d|25[0-5])\.){3}([01]?\d\d?|25[0-5]|2[0-4]\d)$")
+        objRegularExp = New Regex("^(([01]?\d\d?|2[0-4]\d|25[0-5])\.){3}([01]?\d\d?|25[0-5]|2[0-4]\d)$")
         blnReturnValue = True
 
-        If objRagularExp.IsMatch(strFindin) Then
+        If objRegularExp.IsMatch(strFindin) Then
         Else
             blnReturnValue = False
         End If
