@@ -26,13 +26,13 @@ Partial Public Class frmwirelesssimulator
                     txtnetusername.BackColor = Color.Snow
                     ' This reset comes before the fetch, which never sets the issuer.
                     cboeapcertissuer.SelectedIndex = 0
-                    fetch_localnetuserdetails1(strusername)
+                    fetch_localnetuserdetails_foredit(strusername)
                 End If
             End If
         End If
     End Sub
 
-    Private Sub fetch_localnetuserdetails1(ByVal strusername As String)
+    Private Sub fetch_localnetuserdetails_foredit(ByVal strusername As String)
         ' The user name goes in as a parameter. The row must belong to the current qid and have
         ' userstatus set.
         Dim cmdstudet As OleDbCommand = New OleDbCommand("select * from tbl_localnetusers where qid=" & gcurqid & " and localnetusername=? and userstatus=yes", con)

@@ -511,7 +511,7 @@ Partial Public Class frmwirelesssimulator
 
     ''' <summary>
     ''' Fills the WLAN grid from tbl_wlans for the current question. Rows with AnsCor = No are shown
-    ''' when any exist. Only when none do does display_wlan_details1 show the AnsCor = yes rows
+    ''' when any exist. Only when none do does display_wlan_details_anscor show the AnsCor = yes rows
     ''' instead.
     ''' </summary>
     Private Sub display_wlan_details()
@@ -598,7 +598,7 @@ Partial Public Class frmwirelesssimulator
 
         ElseIf rdwlandet.HasRows = False Then
             rdwlandet.Close()
-            display_wlan_details1()
+            display_wlan_details_anscor()
         End If
 
 
@@ -687,7 +687,7 @@ Partial Public Class frmwirelesssimulator
     ''' Works like display_wlan_details but for AnsCor = yes rows, and without a HasRows check. With
     ''' no rows, the grid stays empty and the layer-3 lookup runs with an empty profile name.
     ''' </summary>
-    Private Sub display_wlan_details1()
+    Private Sub display_wlan_details_anscor()
         Dim cmdwlanget As OleDbCommand
         Dim rdwlandet As OleDbDataReader
         Dim inttmpcount As Integer

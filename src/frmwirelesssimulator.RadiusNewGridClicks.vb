@@ -442,7 +442,7 @@ Partial Public Class frmwirelesssimulator
                     strprofilename = CStr(dgwlans.Rows(index).Cells(2).Value)
                     strssid = CStr(dgwlans.Rows(index).Cells(3).Value)
                     strprofiletype = CStr(dgwlans.Rows(index).Cells(4).Value)
-                    strtemptext = "e"
+                    strwlanmode = "e"
                     lblwlanprofname.Text = strprofilename
                     lblwlantype1.Text = "WLAN"
                     lblwlannew.Text = "WLANs  > Edit " & strprofilename

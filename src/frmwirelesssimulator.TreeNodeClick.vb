@@ -350,7 +350,7 @@ Partial Public Class frmwirelesssimulator
         txteapprofname.Visible = False
         panellocaleap.Dock = DockStyle.Fill
         panellocaleap.Location = New Point(3, 3)
-        fetch_localeapdetails1()
+        fetch_localeapprofiles()
     End Sub
 
     Private Sub proctofetch_localnetusers()

@@ -465,7 +465,7 @@ Partial Public Class frmwirelesssimulator
             cbowlantype.SelectedIndex = 0
             ' "n" tells butwlansapply_Click to validate and insert a new WLAN. After that it
             ' becomes "e", and later applies update instead.
-            strtemptext = "n"
+            strwlanmode = "n"
 
         ElseIf cbowlans.Text = "Disable Selected" Then
             If dgwlans.Rows.Count = 0 Then
@@ -623,7 +623,7 @@ Partial Public Class frmwirelesssimulator
         Dim blnreturn As Boolean
         ' Only "n" and "e" save anything. Any other value still switches the page to the tabs
         ' below.
-        If strtemptext = "n" Then
+        If strwlanmode = "n" Then
             If gblnuserres = False Then
                 ' Validation and saving both run only when gblnuserres is False. A failed
                 ' validation leaves the entry fields in place.
@@ -647,8 +647,8 @@ Partial Public Class frmwirelesssimulator
             lblssid.Text = str1
             ' A newly created WLAN is shown as not enabled.
             chkwlanstatus.Checked = False
-            strtemptext = "e"
-        ElseIf strtemptext = "e" Then
+            strwlanmode = "e"
+        ElseIf strwlanmode = "e" Then
             If gblnuserres = False Then
                 update_wlans_details()
             End If

@@ -153,7 +153,7 @@ Partial Public Class frmwirelesssimulator
             ' so the form shows that row's settings. The empty reader is closed before that call
             ' opens its own on the same connection.
             objdr.Close()
-            procto_fetch_wlandetails1(strprofname)
+            procto_fetch_wlandetails_anscor(strprofname)
         End If
         objdr.Close()
 
@@ -169,7 +169,7 @@ Partial Public Class frmwirelesssimulator
         Loop
         objdr.Close()
     End Sub
-    Private Sub procto_fetch_wlandetails1(ByVal strprofname As String)
+    Private Sub procto_fetch_wlandetails_anscor(ByVal strprofname As String)
         Dim objcmd As OleDbCommand
         Dim objdr As OleDbDataReader
 

@@ -325,7 +325,7 @@ Partial Public Class frmwirelesssimulator
             lbllocaleap.Text = "Local EAP Profiles"
             ' The grid is reloaded on Back so profiles added or changed while in the entry view
             ' appear.
-            fetch_localeapdetails1()
+            fetch_localeapprofiles()
         End If
     End Sub
 
@@ -549,7 +549,7 @@ Partial Public Class frmwirelesssimulator
         ' allows only one open reader at a time.
         drd.Close()
     End Sub
-    Private Sub fetch_localeapdetails1()
+    Private Sub fetch_localeapprofiles()
         Dim cmd As OleDbCommand
         Dim drd As OleDbDataReader
         Dim bleap As Boolean

@@ -75,7 +75,7 @@ Partial Public Class frmwirelesssimulator
     ''' These strings start as Nothing, not as text. Calling an instance member such as Length or
     ''' Trim on one before it is assigned throws NullReferenceException.
     ''' </summary>
-    Dim strtemptext As String
+    Dim strwlanmode As String
     Dim strradiustext As String
 
     ''' <summary>
