@@ -596,38 +596,38 @@ Partial Public Class frmwirelesssimulator
     ''' tbl_telnetssh, so the rows are read in turn and the last one, the latest settings, stays shown.
     ''' </summary>
     Private Sub fetch_telnetssh()
-        Dim cmdth As OleDbCommand
-        Dim rdth As OleDbDataReader
-        Dim bolth1 As Boolean
-        Dim bolth2 As Boolean
-        Dim stralwth1 As String
-        Dim stralwth2 As String
-        stralwth2 = ""
-        cmdth = New OleDbCommand("select * from tbl_telnetssh", con)
-        rdth = cmdth.ExecuteReader
-        If rdth.HasRows Then
-            Do While rdth.Read()
+        Dim cmdtelnetssh As OleDbCommand
+        Dim rdtelnetssh As OleDbDataReader
+        Dim blnallowtelnet As Boolean
+        Dim blnallowssh As Boolean
+        Dim strallowtelnet As String
+        Dim strallowssh As String
+        strallowssh = ""
+        cmdtelnetssh = New OleDbCommand("select * from tbl_telnetssh", con)
+        rdtelnetssh = cmdtelnetssh.ExecuteReader
+        If rdtelnetssh.HasRows Then
+            Do While rdtelnetssh.Read()
             ' The field values are assigned straight to Text and Boolean without explicit
             ' conversion.
-            txttelnetlogintime.Text = rdth("telnet_logintime")
+            txttelnetlogintime.Text = rdtelnetssh("telnet_logintime")
             ' Setting Text lets the combo pick the matching entry among the "0" to "5" items added
             ' by the caller. That is why the items must already exist before this method runs.
-            cbomaxtelnetsession.Text = rdth("max_telnetsession")
-            bolth1 = rdth("allow_newtelnetsession")
-            bolth2 = rdth("allow_newsshsession")
+            cbomaxtelnetsession.Text = rdtelnetssh("max_telnetsession")
+            blnallowtelnet = rdtelnetssh("allow_newtelnetsession")
+            blnallowssh = rdtelnetssh("allow_newsshsession")
             ' The stored flags are shown as "Yes" or "No" text in the two allow combos.
-            If bolth1 = True Then
-                stralwth1 = "Yes"
+            If blnallowtelnet = True Then
+                strallowtelnet = "Yes"
             Else
-                stralwth1 = "No"
+                strallowtelnet = "No"
             End If
-            If bolth2 = True Then
-                stralwth2 = "Yes"
+            If blnallowssh = True Then
+                strallowssh = "Yes"
             Else
-                stralwth2 = "No"
+                strallowssh = "No"
             End If
-            cboallowtelnetsesion.Text = stralwth1
-            cboallowsshsession.Text = stralwth2
+            cboallowtelnetsesion.Text = strallowtelnet
+            cboallowsshsession.Text = strallowssh
             Loop
         Else
             txttelnetlogintime.Text = ""
@@ -637,7 +637,7 @@ Partial Public Class frmwirelesssimulator
         End If
         ' The reader holds the shared connection con until it is closed. Leaving it open would
         ' block the next command run on that connection.
-        rdth.Close()
+        rdtelnetssh.Close()
     End Sub
 
 

@@ -334,10 +334,10 @@ Partial Public Class frmwirelesssimulator
         Dim cmdadvanced As OleDbCommand
         Dim rdradvanced As OleDbDataReader
         Dim i As Integer
-        Dim str1, str2, str3 As String
-        str1 = ""
-        str2 = ""
-        str3 = ""
+        Dim strqosname, strqosdescription, strqosprotocol As String
+        strqosname = ""
+        strqosdescription = ""
+        strqosprotocol = ""
 
         procto_vis_inviscontrols()
         lblqosprofileedit.Text = "QoS Profiles"
@@ -366,17 +366,17 @@ Partial Public Class frmwirelesssimulator
             dgqosprofile.Rows.Add()
             ' Columns are read by position: 1 is the name, 2 the description and 3 the protocol.
             ' Changing the table's column order changes what is shown.
-            str1 = rdradvanced.Item(1)
-            str2 = rdradvanced.Item(2)
-            str3 = rdradvanced.Item(3)
-            If str3 = "NA" Then
-                str3 = "None"
+            strqosname = rdradvanced.Item(1)
+            strqosdescription = rdradvanced.Item(2)
+            strqosprotocol = rdradvanced.Item(3)
+            If strqosprotocol = "NA" Then
+                strqosprotocol = "None"
             End If
-            dgqosprofile.Rows(i).Cells(0).Value = str1
-            dgqosprofile.Rows(i).Cells(1).Value = str2
+            dgqosprofile.Rows(i).Cells(0).Value = strqosname
+            dgqosprofile.Rows(i).Cells(1).Value = strqosdescription
             ' The protocol is kept in the description cell's Tag, not shown as a column. The text
             ' NA is stored as None.
-            dgqosprofile.Rows(i).Cells(1).Tag = str3
+            dgqosprofile.Rows(i).Cells(1).Tag = strqosprotocol
             i = i + 1
         Loop
         rdradvanced.Close()
@@ -441,9 +441,9 @@ Partial Public Class frmwirelesssimulator
         Dim blnstatus As Boolean
         Dim cmd As OleDbCommand
         Dim idx As Integer
-        Dim tempstr1 As String
+        Dim strprofname As String
         Dim strarray As String = ""
-        Dim tempstr2 As String = ""
+        Dim strssid As String = ""
         Dim blncor As Boolean = True
 
         If cbowlans.Text = "Create New" Then
@@ -523,14 +523,14 @@ Partial Public Class frmwirelesssimulator
             If MsgBox("Are you sure want to enable selected wlan?", MsgBoxStyle.OkCancel, "Confirmation") = MsgBoxResult.Ok Then
                 dgwlans.Rows(i).Cells(4).Value = "Enabled"
 
-                tempstr1 = dgwlans.Rows(i).Cells(2).Value
-                tempstr2 = dgwlans.Rows(i).Cells(3).Value
-                tempstr1 = Trim(tempstr1)
-                tempstr2 = Trim(tempstr2)
+                strprofname = dgwlans.Rows(i).Cells(2).Value
+                strssid = dgwlans.Rows(i).Cells(3).Value
+                strprofname = Trim(strprofname)
+                strssid = Trim(strssid)
                 blnstatus = True
                 ' The answer string joins the trimmed columns 2 and 3 with the status, for example
                 ' "lab#net1#True". The remove branch ends with "remove" instead.
-                strarray = tempstr1 & "#" & tempstr2 & "#" & blnstatus
+                strarray = strprofname & "#" & strssid & "#" & blnstatus
 
                 If gblnuserres = False Then
                     update_userans(strarray)
@@ -561,11 +561,11 @@ Partial Public Class frmwirelesssimulator
             If MsgBox("Are you sure want to remove selected wlan?", MsgBoxStyle.OkCancel, "Confirmation") = MsgBoxResult.Ok Then
                 dgwlans.Rows(i).Cells(4).Value = "Enabled"
                 blnstatus = True
-                tempstr1 = dgwlans.Rows(i).Cells(2).Value
-                tempstr2 = dgwlans.Rows(i).Cells(3).Value
-                tempstr1 = Trim(tempstr1)
-                tempstr2 = Trim(tempstr2)
-                strarray = tempstr1 & "#" & tempstr2 & "#" & "remove"
+                strprofname = dgwlans.Rows(i).Cells(2).Value
+                strssid = dgwlans.Rows(i).Cells(3).Value
+                strprofname = Trim(strprofname)
+                strssid = Trim(strssid)
+                strarray = strprofname & "#" & strssid & "#" & "remove"
 
                 'procedure to update answers start
                 If gblnuserres = False Then
@@ -573,7 +573,7 @@ Partial Public Class frmwirelesssimulator
                     update_userans(strarray)
                     'procedure to update answers end
                     cmd = New OleDbCommand("delete * from tbl_wlans where wlanprofname=? and qid=" & gcurqid, con)
-                    cmd.Parameters.AddWithValue("?", tempstr1)
+                    cmd.Parameters.AddWithValue("?", strprofname)
                     cmd.ExecuteNonQuery()
                     ' The grid row is removed last because the row index and its cells are read
                     ' above. When gblnuserres is True the row stays and nothing is deleted.
@@ -637,14 +637,14 @@ Partial Public Class frmwirelesssimulator
             lblwlantype1.Text = "WLAN"
 
             ' A blank SSID falls back to the profile name for display.
-            Dim str1 As String = txtwlanssid.Text
-            If str1 = "" Then
-                str1 = txtwlanprofname.Text
+            Dim strssid As String = txtwlanssid.Text
+            If strssid = "" Then
+                strssid = txtwlanprofname.Text
             End If
 
             lblwlannew.Text = "WLANs  > Edit " & txtwlanprofname.Text
 
-            lblssid.Text = str1
+            lblssid.Text = strssid
             ' A newly created WLAN is shown as not enabled.
             chkwlanstatus.Checked = False
             strwlanmode = "e"

@@ -11,11 +11,11 @@ Partial Public Class frmwirelesssimulator
         Dim objcmd As OleDbCommand
         Dim objdr As OleDbDataReader
 
-        Dim bln1 As Boolean
-        Dim bln2 As Boolean
-        Dim bln3 As Boolean
-        Dim bln4 As Boolean
-        Dim bln5 As Boolean
+        Dim blnmcastvlanfeature As Boolean
+        Dim blnbroadcastssid As Boolean
+        Dim blnwpapolicy As Boolean
+        Dim blnwpa2policy As Boolean
+        Dim blnmacfiltering As Boolean
         Dim strwpa2encrp As String = ""
         Dim strprofilename As String
         Dim strtempmacfilterstatus As String
@@ -33,15 +33,15 @@ Partial Public Class frmwirelesssimulator
         If objdr.HasRows = True Then
             objdr.Read()
             cboradiopolicy.Text = objdr("radiopolicy")
-            bln1 = objdr("mcastvlanfeature")
-            If bln1 = True Then
+            blnmcastvlanfeature = objdr("mcastvlanfeature")
+            If blnmcastvlanfeature = True Then
                 chkvlanfeature.Checked = True
 
             Else
                 chkvlanfeature.Checked = False
             End If
-            bln2 = objdr("broadcastssid")
-            If bln2 = True Then
+            blnbroadcastssid = objdr("broadcastssid")
+            If blnbroadcastssid = True Then
                 chkbroadcastssid.Checked = True
             Else
                 chkbroadcastssid.Checked = False
@@ -55,20 +55,20 @@ Partial Public Class frmwirelesssimulator
                 procto_visible_wpalayer2seccontrols()
             End If
 
-            bln5 = objdr("macfiltering")
-            If bln5 = True Then
+            blnmacfiltering = objdr("macfiltering")
+            If blnmacfiltering = True Then
                 chkmacfiltering.Checked = True
             Else
                 chkmacfiltering.Checked = False
             End If
-            bln3 = objdr("wpapolicy")
-            If bln3 = True Then
+            blnwpapolicy = objdr("wpapolicy")
+            If blnwpapolicy = True Then
                 chkwpapolicy.Checked = True
             Else
                 chkwpapolicy.Checked = False
             End If
-            bln4 = objdr("wpa2policy")
-            If bln4 = True Then
+            blnwpa2policy = objdr("wpa2policy")
+            If blnwpa2policy = True Then
                 chkwpa2policy.Checked = True
             Else
                 chkwpa2policy.Checked = False
@@ -173,11 +173,11 @@ Partial Public Class frmwirelesssimulator
         Dim objcmd As OleDbCommand
         Dim objdr As OleDbDataReader
 
-        Dim bln1 As Boolean
-        Dim bln2 As Boolean
-        Dim bln3 As Boolean
-        Dim bln4 As Boolean
-        Dim bln5 As Boolean
+        Dim blnmcastvlanfeature As Boolean
+        Dim blnbroadcastssid As Boolean
+        Dim blnwpapolicy As Boolean
+        Dim blnwpa2policy As Boolean
+        Dim blnmacfiltering As Boolean
         Dim strwpa2encrp As String = ""
         Dim strprofilename As String
         Dim strtempmacfilterstatus As String
@@ -189,15 +189,15 @@ Partial Public Class frmwirelesssimulator
         If objdr.HasRows = True Then
             objdr.Read()
             cboradiopolicy.Text = objdr("radiopolicy")
-            bln1 = objdr("mcastvlanfeature")
-            If bln1 = True Then
+            blnmcastvlanfeature = objdr("mcastvlanfeature")
+            If blnmcastvlanfeature = True Then
                 chkvlanfeature.Checked = True
 
             Else
                 chkvlanfeature.Checked = False
             End If
-            bln2 = objdr("broadcastssid")
-            If bln2 = True Then
+            blnbroadcastssid = objdr("broadcastssid")
+            If blnbroadcastssid = True Then
                 chkbroadcastssid.Checked = True
             Else
                 chkbroadcastssid.Checked = False
@@ -211,20 +211,20 @@ Partial Public Class frmwirelesssimulator
                 procto_visible_wpalayer2seccontrols()
             End If
 
-            bln5 = objdr("macfiltering")
-            If bln5 = True Then
+            blnmacfiltering = objdr("macfiltering")
+            If blnmacfiltering = True Then
                 chkmacfiltering.Checked = True
             Else
                 chkmacfiltering.Checked = False
             End If
-            bln3 = objdr("wpapolicy")
-            If bln3 = True Then
+            blnwpapolicy = objdr("wpapolicy")
+            If blnwpapolicy = True Then
                 chkwpapolicy.Checked = True
             Else
                 chkwpapolicy.Checked = False
             End If
-            bln4 = objdr("wpa2policy")
-            If bln4 = True Then
+            blnwpa2policy = objdr("wpa2policy")
+            If blnwpa2policy = True Then
                 chkwpa2policy.Checked = True
             Else
                 chkwpa2policy.Checked = False
@@ -772,13 +772,13 @@ Partial Public Class frmwirelesssimulator
         Dim objdr As OleDbDataReader
         Dim strnwuser As String
         Dim blnmngt As Boolean
-        Dim strsti As String = ""
-        Dim int1 As Integer
+        Dim strstatus As String = ""
+        Dim intservindex As Integer
         Dim strsa As String
         Dim intport As Integer
         Dim stripsec As String
-        Dim bln1 As Boolean
-        Dim bln2 As Boolean
+        Dim blnipsec As Boolean
+        Dim blnnetworkuser As Boolean
         objcmd = New OleDbCommand("select * from tbl_radiusauthentication where qid=" & gcurqid & " and userstatus=yes", con)
         objdr = objcmd.ExecuteReader
         dgradiusserver.Rows.Clear()
@@ -788,13 +788,13 @@ Partial Public Class frmwirelesssimulator
         ' Rows.Add.
         Do While objdr.Read = True
             dgradiusserver.Rows.Add()
-            int1 = objdr("serv_index")
-            bln1 = objdr("ipsec")
-            bln2 = objdr("networkuser")
+            intservindex = objdr("serv_index")
+            blnipsec = objdr("ipsec")
+            blnnetworkuser = objdr("networkuser")
             blnmngt = objdr("management")
             strsa = objdr("server_address")
 
-            If (bln2 = True) Then
+            If (blnnetworkuser = True) Then
                 dgradiusserver.Rows(i).Cells(0).Value = True
 
             Else
@@ -807,18 +807,18 @@ Partial Public Class frmwirelesssimulator
                 dgradiusserver.Rows(i).Cells(1).Value = False
 
             End If
-            dgradiusserver.Rows(i).Cells(2).Value = int1
+            dgradiusserver.Rows(i).Cells(2).Value = intservindex
 
             dgradiusserver.Rows(i).Cells(3).Value = strsa
             ' The port is always shown as 1812. It is not read from the table.
             dgradiusserver.Rows(i).Cells(4).Value = "1812"
-            If (bln1 = True) Then
+            If (blnipsec = True) Then
 
-                strsti = "Enabled"
-                dgradiusserver.Rows(i).Cells(5).Value = strsti
+                strstatus = "Enabled"
+                dgradiusserver.Rows(i).Cells(5).Value = strstatus
             Else
-                strsti = "Disabled"
-                dgradiusserver.Rows(i).Cells(5).Value = strsti
+                strstatus = "Disabled"
+                dgradiusserver.Rows(i).Cells(5).Value = strstatus
             End If
             ' Column 6 is always "Enabled", whatever the row holds.
             dgradiusserver.Rows(i).Cells(6).Value = "Enabled"
