@@ -55,21 +55,20 @@ Partial Public Class frmwirelesssimulator
             .Location = New System.Drawing.Point(3, 3)
         End With
         addcontentsto_controller_summary()
-        add_listtomonitor_treview()
+        add_listtomonitor_treeview()
     End Sub
     ''' <summary>
     ''' Builds the Monitor menu. Only nodes that have children get image index 1, the right arrow.
     ''' Every other node falls back to the blank index 0 set as the tree default.
     ''' </summary>
-    Private Sub add_listtomonitor_treview()
+    Private Sub add_listtomonitor_treeview()
         Dim tmprootnode_accesspoints As TreeNode
         Dim tmprootmonitor_clients As TreeNode
-        Dim tmprootmonitor_radioa As TreeNode
-        Dim tmprootmonitor_radiob As TreeNode
+        Dim tmprootmonitor_cleanair As TreeNode
         Dim tmprootmonitor_stats As TreeNode
         Dim tmprootmonitor_cdp As TreeNode
-        Dim tmprootmonitor_rogies As TreeNode
-        Dim tmprootregister2 As TreeNode
+        Dim tmprootmonitor_rogues As TreeNode
+        Dim tmprootmonitor_multicast As TreeNode
         Dim tmprootradio As TreeNode
 
         '/ Add image to treeview
@@ -81,20 +80,19 @@ Partial Public Class frmwirelesssimulator
         ' default blank image. The image settings and the Radios child below apply to
         ' AccessPoints.
         tmprootnode_accesspoints = treDevices.Nodes.Add("AccessPoints")
-        ' tmprootmonitor_radioa holds the Cisco CleanAir node.
-        tmprootmonitor_radioa = treDevices.Nodes.Add("Cisco CleanAir")
+        tmprootmonitor_cleanair = treDevices.Nodes.Add("Cisco CleanAir")
         tmprootmonitor_stats = treDevices.Nodes.Add("Statistics")
         tmprootmonitor_cdp = treDevices.Nodes.Add("CDP")
-        tmprootmonitor_rogies = treDevices.Nodes.Add("Rogues")
+        tmprootmonitor_rogues = treDevices.Nodes.Add("Rogues")
         ' Clients and Multicast get no children here, so they keep the blank default image.
         tmprootmonitor_clients = treDevices.Nodes.Add("Clients")
-        tmprootregister2 = treDevices.Nodes.Add("Multicast")
+        tmprootmonitor_multicast = treDevices.Nodes.Add("Multicast")
 
         With tmprootnode_accesspoints
             .ImageIndex = 1
             .SelectedImageIndex = 1
         End With
-        With tmprootmonitor_radioa
+        With tmprootmonitor_cleanair
 
             .ImageIndex = 1
             .SelectedImageIndex = 1
@@ -109,7 +107,7 @@ Partial Public Class frmwirelesssimulator
             .ImageIndex = 1
             .SelectedImageIndex = 1
         End With
-        With tmprootmonitor_rogies
+        With tmprootmonitor_rogues
 
             .ImageIndex = 1
             .SelectedImageIndex = 1
@@ -127,23 +125,23 @@ Partial Public Class frmwirelesssimulator
 
         ' Both band nodes, this one and 802.11b/g/n below, are added under the Cisco CleanAir
         ' node. Each gets the same two report leaves.
-        Dim tmpniceradioa As TreeNode = tmprootmonitor_radioa.Nodes.Add("802.11a/n")
-        With tmpniceradioa
+        Dim tmpcleanairradioa As TreeNode = tmprootmonitor_cleanair.Nodes.Add("802.11a/n")
+        With tmpcleanairradioa
             .ImageIndex = 1
             .SelectedImageIndex = 1
         End With
 
-        Dim tmpradioa_1child As TreeNode = tmpniceradioa.Nodes.Add("Interference Devices")
-        Dim tmpradioa_2child As TreeNode = tmpniceradioa.Nodes.Add("Air Quality Report")
+        Dim tmpradioa_1child As TreeNode = tmpcleanairradioa.Nodes.Add("Interference Devices")
+        Dim tmpradioa_2child As TreeNode = tmpcleanairradioa.Nodes.Add("Air Quality Report")
 
         '/ Tree view 802.11b/
-        Dim tmpniceradiob As TreeNode = tmprootmonitor_radioa.Nodes.Add("802.11b/g/n")
-        With tmpniceradiob
+        Dim tmpcleanairradiob As TreeNode = tmprootmonitor_cleanair.Nodes.Add("802.11b/g/n")
+        With tmpcleanairradiob
             .ImageIndex = 1
             .SelectedImageIndex = 1
         End With
-        Dim tmpradiob_1child As TreeNode = tmpniceradiob.Nodes.Add("Interference Devices")
-        Dim tmpradiob_2child As TreeNode = tmpniceradiob.Nodes.Add("Air Quality Report")
+        Dim tmpradiob_1child As TreeNode = tmpcleanairradiob.Nodes.Add("Interference Devices")
+        Dim tmpradiob_2child As TreeNode = tmpcleanairradiob.Nodes.Add("Air Quality Report")
 
         With tmprootmonitor_stats.Nodes
             '/ Statistics child view
@@ -165,7 +163,7 @@ Partial Public Class frmwirelesssimulator
         End With
 
         '/ Tree view rogies
-        With tmprootmonitor_rogies.Nodes
+        With tmprootmonitor_rogues.Nodes
             Dim tmpcdpchild1 As TreeNode = .Add("Friendly APs")
             Dim tmpcdpchild2 As TreeNode = .Add("Malicious APs")
             Dim tmpcdpchild3 As TreeNode = .Add("Unclassified APs")
@@ -336,7 +334,7 @@ Partial Public Class frmwirelesssimulator
         End With
         ' Clear before rebuilding, or the add routine appends a second copy of every root node.
         treDevices.Nodes.Clear()
-        add_listtomonitor_treview()
+        add_listtomonitor_treeview()
     End Sub
     ''' <summary>
     ''' Runs the same steps as proctodisplay_wlans, so a change to one belongs in the other.
@@ -376,7 +374,7 @@ Partial Public Class frmwirelesssimulator
         '*** Refreshing listview
         display_wlan_details()
         treDevices.Nodes.Clear()
-        add_listtowlans_treview()
+        add_listtowlans_treeview()
     End Sub
 
     ''' <summary>
@@ -411,12 +409,12 @@ Partial Public Class frmwirelesssimulator
         '*** Refreshing listview
         display_wlan_details()
         treDevices.Nodes.Clear()
-        add_listtowlans_treview()
+        add_listtowlans_treeview()
     End Sub
     ''' <summary>
     ''' Builds the WLANs menu: two parents with arrows, each with one leaf.
     ''' </summary>
-    Private Sub add_listtowlans_treview()
+    Private Sub add_listtowlans_treeview()
         '/ Add image to treeview
         adding_imageto_treeview()
 
@@ -854,7 +852,7 @@ Partial Public Class frmwirelesssimulator
         Dim tmprootinventory As TreeNode
         Dim tmprootinterface As TreeNode
         Dim tmproot_ig As TreeNode
-        Dim tmprootmultcast As TreeNode
+        Dim tmprootmulticast As TreeNode
         Dim tmprootintdhcp As TreeNode
         Dim tmproot_mm As TreeNode
         Dim tmproot_ports As TreeNode
@@ -869,7 +867,7 @@ Partial Public Class frmwirelesssimulator
         tmprootinventory = treDevices.Nodes.Add("Inventory")
         tmprootinterface = treDevices.Nodes.Add("Interfaces")
         tmproot_ig = treDevices.Nodes.Add("Interface Groups")
-        tmprootmultcast = treDevices.Nodes.Add("Multicast")
+        tmprootmulticast = treDevices.Nodes.Add("Multicast")
         tmprootintdhcp = treDevices.Nodes.Add("Internal DHCP server")
         Dim tmprootintdhcp1 As TreeNode = tmprootintdhcp.Nodes.Add("DHCP Scope")
         Dim tmprootintdhcp2 As TreeNode = tmprootintdhcp.Nodes.Add("DHCP Allocated leases")
@@ -973,18 +971,18 @@ Partial Public Class frmwirelesssimulator
         Dim tmprootadvance As TreeNode
         Dim tmpimagerootap As TreeNode
         Dim tmprootmesh As TreeNode
-        Dim tmphreapaps As TreeNode
+        Dim tmproothreapgroups As TreeNode
         Dim tmprootmstream As TreeNode
-        Dim tmprootmcontry As TreeNode
+        Dim tmprootmcountry As TreeNode
         Dim tmprootmtimers As TreeNode
         Dim tmprootqos As TreeNode
 
         tmprootap = treDevices.Nodes.Add("Access Points")
         tmprootadvance = treDevices.Nodes.Add("Advanced")
         tmprootmesh = treDevices.Nodes.Add("Mesh")
-        tmphreapaps = treDevices.Nodes.Add("HREAP Groups")
+        tmproothreapgroups = treDevices.Nodes.Add("HREAP Groups")
         tmprootmstream = treDevices.Nodes.Add("Media Stream")
-        tmprootmcontry = treDevices.Nodes.Add("Country")
+        tmprootmcountry = treDevices.Nodes.Add("Country")
         tmprootmtimers = treDevices.Nodes.Add("Timers")
         tmprootqos = treDevices.Nodes.Add("QoS")
 
@@ -1000,17 +998,17 @@ Partial Public Class frmwirelesssimulator
         tmpimagerootap = tmprootap.Nodes.Add("All APs")
 
         '/ Radio childs
-        Dim tmproot802a As TreeNode = tmprootap.Nodes.Add("Radios")
-        With tmproot802a
+        Dim tmprootapradios As TreeNode = tmprootap.Nodes.Add("Radios")
+        With tmprootapradios
 
             .ImageIndex = 1
             .SelectedImageIndex = 1
         End With
-        tmproot802a.Nodes.Add("802.11a/n")
-        tmproot802a.Nodes.Add("802.11b/g/n")
+        tmprootapradios.Nodes.Add("802.11a/n")
+        tmprootapradios.Nodes.Add("802.11b/g/n")
 
 
-        Dim tmprootglobalconfig_ra As TreeNode = tmproot802a.Nodes.Add("Global Configuration")
+        Dim tmprootglobalconfig_ra As TreeNode = tmprootapradios.Nodes.Add("Global Configuration")
         '/ Advance treeview
         With tmprootadvance
 
@@ -1092,14 +1090,14 @@ Partial Public Class frmwirelesssimulator
         adding_imageto_treeview()
 
         Dim tmprootaaa As TreeNode
-        Dim tmpimgaaa As TreeNode
+        Dim tmprootaaa_gen As TreeNode
         Dim tmprootradius As TreeNode
         Dim tmproottacacs As TreeNode
-        Dim tmprootldaphyper As TreeNode
+        Dim tmprootldap As TreeNode
         Dim tmprootlocalnetuser As TreeNode
         Dim tmprootmacfilter As TreeNode
         Dim tmprootdisclients As TreeNode
-        Dim tmprootuserlogi As TreeNode
+        Dim tmprootuserlogin As TreeNode
         Dim tmprootappolicies As TreeNode
         Dim tmprootpasspolicies As TreeNode
         Dim tmprootleap As TreeNode
@@ -1118,7 +1116,7 @@ Partial Public Class frmwirelesssimulator
             .SelectedImageIndex = 1
         End With
         '/ Child for AAA
-        tmpimgaaa = tmprootaaa.Nodes.Add("General")
+        tmprootaaa_gen = tmprootaaa.Nodes.Add("General")
 
         tmprootradius = tmprootaaa.Nodes.Add("RADIUS")
         '/ Tree 1 img for radius parent
@@ -1143,11 +1141,11 @@ Partial Public Class frmwirelesssimulator
         Dim tmproottacacs_az As TreeNode = tmproottacacs.Nodes.Add("Authorization")
 
 
-        tmprootldaphyper = tmprootaaa.Nodes.Add("LDAP")
+        tmprootldap = tmprootaaa.Nodes.Add("LDAP")
         tmprootlocalnetuser = tmprootaaa.Nodes.Add("Local Net Users")
         tmprootmacfilter = tmprootaaa.Nodes.Add("MAC Filtering")
         tmprootdisclients = tmprootaaa.Nodes.Add("Disabled Clients")
-        tmprootuserlogi = tmprootaaa.Nodes.Add("User Login Policies")
+        tmprootuserlogin = tmprootaaa.Nodes.Add("User Login Policies")
         tmprootappolicies = tmprootaaa.Nodes.Add("AP Policies")
         tmprootpasspolicies = tmprootaaa.Nodes.Add("Password Policies")
 
@@ -1210,8 +1208,8 @@ Partial Public Class frmwirelesssimulator
             .ImageIndex = 1
             .SelectedImageIndex = 1
         End With
-        Dim tmprooth323_ca As TreeNode = tmprootadv_v.Nodes.Add("CA Certificate")
-        Dim tmprooth323_pki As TreeNode = tmprootadv_v.Nodes.Add("ID Certificate")
+        Dim tmprootvendor_ca As TreeNode = tmprootadv_v.Nodes.Add("CA Certificate")
+        Dim tmprootvendor_id As TreeNode = tmprootadv_v.Nodes.Add("ID Certificate")
 
 
     End Sub

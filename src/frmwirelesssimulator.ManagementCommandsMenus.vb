@@ -47,12 +47,12 @@ Partial Public Class frmwirelesssimulator
         roottelnetssh = treDevices.Nodes.Add("Telnet-SSH")
         Dim rootserialport As TreeNode
         rootserialport = treDevices.Nodes.Add("Serial Port")
-        Dim rootusersessions As TreeNode
-        rootusersessions = treDevices.Nodes.Add("Local Management Users")
+        Dim rootlocalmgmtusers As TreeNode
+        rootlocalmgmtusers = treDevices.Nodes.Add("Local Management Users")
         Dim rootlogs As TreeNode
         rootlogs = treDevices.Nodes.Add("Logs")
-        Dim rootmgmtwireless As TreeNode
-        rootmgmtwireless = treDevices.Nodes.Add("User Sessions")
+        Dim rootusersessions As TreeNode
+        rootusersessions = treDevices.Nodes.Add("User Sessions")
         Dim rootmgmtvia As TreeNode
         rootmgmtvia = treDevices.Nodes.Add("Mgmt Via Wireless")
         Dim roottechnicalsupport As TreeNode

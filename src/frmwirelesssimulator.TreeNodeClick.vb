@@ -315,7 +315,7 @@ Partial Public Class frmwirelesssimulator
         ' The tree is rebuilt with the monitor list, so the clicked node is detached before the
         ' handler toggles it.
         treDevices.Nodes.Clear()
-        add_listtomonitor_treview()
+        add_listtomonitor_treeview()
 
 
     End Sub

@@ -440,7 +440,7 @@ Partial Public Class frmwirelesssimulator
         tblwlans.Location = New Point(3, 3)
         ' The tree is cleared before it is rebuilt, so nodes are not added twice.
         treDevices.Nodes.Clear()
-        Me.add_listtowlans_treview()
+        Me.add_listtowlans_treeview()
         display_wlan_details()
 
     End Sub
