@@ -544,13 +544,13 @@ Partial Public Class frmwirelesssimulator
         buttacacsnew.Visible = True
         buttacacsnew.Text = "New"
         proctodisplay_tacacs_detailsongrid()
-        ' strradiustext selects which of the three TACACS+ tables and titles is in use. Any other
+        ' straaaservertype selects which of the three TACACS+ tables and titles is in use. Any other
         ' value leaves the header unchanged.
-        If strradiustext = "tauth" Then
+        If straaaservertype = "tauth" Then
             lbltacacsdes.Text = "TACACS+ Authentication Servers"
-        ElseIf strradiustext = "tacc" Then
+        ElseIf straaaservertype = "tacc" Then
             lbltacacsdes.Text = "TACACS+ Accounting Servers"
-        ElseIf strradiustext = "tauthor" Then
+        ElseIf straaaservertype = "tauthor" Then
             lbltacacsdes.Text = "TACACS+ Authorization Servers"
         End If
 
@@ -625,11 +625,11 @@ Partial Public Class frmwirelesssimulator
             txttacacsconfirmsharedsecret.Text = ""
             cbotacacsservindex.Visible = True
             lbltacacsserverind.Visible = False
-            If strradiustext = "tauth" Then
+            If straaaservertype = "tauth" Then
                 lbltacacsdes.Text = "TACACS+ Authentication Servers" & " > " & "New"
-            ElseIf strradiustext = "tacc" Then
+            ElseIf straaaservertype = "tacc" Then
                 lbltacacsdes.Text = "TACACS+ Accounting Servers" & " > " & "New"
-            ElseIf strradiustext = "tauthor" Then
+            ElseIf straaaservertype = "tauthor" Then
                 lbltacacsdes.Text = "TACACS+ Authorization Servers" & " > " & "New"
             End If
         ElseIf buttacacsnew.Text = "Apply" Then
@@ -667,13 +667,13 @@ Partial Public Class frmwirelesssimulator
     Private Sub savetacacsserverdetails()
         Dim strtablename As String
         strtablename = ""
-        ' If strradiustext is none of the three codes, the table name stays empty and the command
+        ' If straaaservertype is none of the three codes, the table name stays empty and the command
         ' text cannot run.
-        If strradiustext = "tauth" Then
+        If straaaservertype = "tauth" Then
             strtablename = "tbl_tacacsauthentication"
-        ElseIf strradiustext = "tacc" Then
+        ElseIf straaaservertype = "tacc" Then
             strtablename = "tbl_tacacsaccounting"
-        ElseIf strradiustext = "tauthor" Then
+        ElseIf straaaservertype = "tauthor" Then
             strtablename = "tbl_tacacsauthorization"
         End If
         Dim cmdtacacs As OleDbCommand
@@ -700,11 +700,11 @@ Partial Public Class frmwirelesssimulator
     Private Sub updatetacacsserverdetails()
         Dim strtablename As String
         strtablename = ""
-        If strradiustext = "tauth" Then
+        If straaaservertype = "tauth" Then
             strtablename = "tbl_tacacsauthentication"
-        ElseIf strradiustext = "tacc" Then
+        ElseIf straaaservertype = "tacc" Then
             strtablename = "tbl_tacacsaccounting"
-        ElseIf strradiustext = "tauthor" Then
+        ElseIf straaaservertype = "tauthor" Then
             strtablename = "tbl_tacacsauthorization"
         End If
         Dim cmdtacacs As OleDbCommand
@@ -737,11 +737,11 @@ Partial Public Class frmwirelesssimulator
         Dim drtacacs As OleDbDataReader
         Dim intcount As Integer
         strtablename = ""
-        If strradiustext = "tauth" Then
+        If straaaservertype = "tauth" Then
             strtablename = "tbl_tacacsauthentication"
-        ElseIf strradiustext = "tacc" Then
+        ElseIf straaaservertype = "tacc" Then
             strtablename = "tbl_tacacsaccounting"
-        ElseIf strradiustext = "tauthor" Then
+        ElseIf straaaservertype = "tauthor" Then
             strtablename = "tbl_tacacsauthorization"
         End If
         cmdtacacs = New OleDbCommand("select * from " & strtablename & "", con)
@@ -763,11 +763,11 @@ Partial Public Class frmwirelesssimulator
         Dim strtablename As String
         Dim j As Integer
         strtablename = ""
-        If strradiustext = "tauth" Then
+        If straaaservertype = "tauth" Then
             strtablename = "tbl_tacacsauthentication"
-        ElseIf strradiustext = "tacc" Then
+        ElseIf straaaservertype = "tacc" Then
             strtablename = "tbl_tacacsaccounting"
-        ElseIf strradiustext = "tauthor" Then
+        ElseIf straaaservertype = "tauthor" Then
             strtablename = "tbl_tacacsauthorization"
         End If
         cbotacacsservindex.Items.Clear()

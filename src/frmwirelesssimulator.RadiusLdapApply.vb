@@ -203,7 +203,7 @@ Partial Public Class frmwirelesssimulator
     End Sub
     Private Function validate_radius_server_controls() As Boolean
         ' The result starts True, and each failed check shows one message and exits, so the
-        ' trainee sees only the first problem. Any strradiustext other than the three known values
+        ' trainee sees only the first problem. Any straaaservertype other than the three known values
         ' skips the secret checks.
         validate_radius_server_controls = True
         If txtserveripadd.Text = "" Then
@@ -219,7 +219,7 @@ Partial Public Class frmwirelesssimulator
         ' For "auth" and "acc" the two secret boxes hold the secret and its confirmation. For
         ' "ldap" the same boxes hold the user Base DN and the user attribute, so only the messages
         ' differ.
-        If strradiustext = "auth" Or strradiustext = "acc" Then
+        If straaaservertype = "auth" Or straaaservertype = "acc" Then
             If txtsharedsecret.Text = "" Then
                 MsgBox("Shared secret attribute is mandatory,please specify it")
                 validate_radius_server_controls = False
@@ -246,7 +246,7 @@ Partial Public Class frmwirelesssimulator
                 validate_radius_server_controls = False
                 Exit Function
             End If
-        ElseIf strradiustext = "ldap" Then
+        ElseIf straaaservertype = "ldap" Then
             If txtsharedsecret.Text = "" Then
                 MsgBox("User  Base DN is mandatory,please specify it")
                 validate_radius_server_controls = False
@@ -305,11 +305,11 @@ Partial Public Class frmwirelesssimulator
         Dim cmdradiusserver As OleDb.OleDbCommand
         Dim drserverdetails As OleDb.OleDbDataReader
         Dim strserver As String = ""
-        If strradiustext = "auth" Then
+        If straaaservertype = "auth" Then
             strserver = "tbl_radiusauthentication"
-        ElseIf strradiustext = "acc" Then
+        ElseIf straaaservertype = "acc" Then
             strserver = "tbl_radiusaccounting"
-        ElseIf strradiustext = "ldap" Then
+        ElseIf straaaservertype = "ldap" Then
             strserver = "tbl_ldap"
         End If
         ' A table name cannot be a parameter, so it is concatenated from the fixed names above
@@ -347,7 +347,7 @@ Partial Public Class frmwirelesssimulator
     ''' with the values the trainee entered.
     ''' </summary>
     Private Sub butradiusapply_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles butradiusapply.Click
-        If strradiustext = "auth" Then
+        If straaaservertype = "auth" Then
 
             If lblradiusdescription.Text = "RADIUS Authentication Servers" Then
                 If gblnuserres = True Then
@@ -374,7 +374,7 @@ Partial Public Class frmwirelesssimulator
                 procto_visible_radiuscontrols()
 
             End If
-        ElseIf strradiustext = "acc" Then
+        ElseIf straaaservertype = "acc" Then
             If lblradiusdescription.Text = "RADIUS Accounting Servers" Then
                 If gblnuserres = True Then
                     Exit Sub
@@ -401,7 +401,7 @@ Partial Public Class frmwirelesssimulator
                 procto_visible_radiusacccontrols()
 
             End If
-        ElseIf strradiustext = "ldap" Then
+        ElseIf straaaservertype = "ldap" Then
             If lblradiusdescription.Text = "LDAP Servers" Then
                 If gblnuserres = True Then
                     Exit Sub
@@ -703,13 +703,13 @@ Partial Public Class frmwirelesssimulator
     Private Sub butradiusback_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles butradiusback.Click
         ' Back closes the panel without saving, and the values entered are not written.
         panelradiusauthentication.Visible = False
-        If strradiustext = "auth" Then
+        If straaaservertype = "auth" Then
             lblradiusdescription.Text = "RADIUS Authentication Servers"
             proctovisible_radiusauthback()
-        ElseIf strradiustext = "acc" Then
+        ElseIf straaaservertype = "acc" Then
             lblradiusdescription.Text = "RADIUS Accounting Servers"
             proctovisiblecontrolsfor_radiusaccounting()
-        ElseIf strradiustext = "ldap" Then
+        ElseIf straaaservertype = "ldap" Then
             lblradiusdescription.Text = "LDAP Servers"
             proctovisiblecontrolsfor_ldap()
         End If

@@ -57,15 +57,15 @@ Partial Public Class frmwirelesssimulator
     End Sub
 
     Private Sub butradiusnew_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles butradiusnew.Click
-        ' strradiustext picks the server kind. Any value other than "auth", "acc" or "ldap" leaves
+        ' straaaservertype picks the server kind. Any value other than "auth", "acc" or "ldap" leaves
         ' the screen unchanged.
-        If strradiustext = "auth" Then
+        If straaaservertype = "auth" Then
             lblradiusdescription.Text = "RADIUS Authentication Servers > New"
             proctovisinvis_radiusauthnew()
-        ElseIf strradiustext = "acc" Then
+        ElseIf straaaservertype = "acc" Then
             lblradiusdescription.Text = "RADIUS Accounting Servers > New"
             proctovisinvis_radiusaccnew()
-        ElseIf strradiustext = "ldap" Then
+        ElseIf straaaservertype = "ldap" Then
             lblradiusdescription.Text = "LDAP Servers > New"
             proctovisinvis_ldapnew()
         End If

@@ -63,7 +63,7 @@ Partial Public Class frmwirelesssimulator
     End Function
 
     ''' <summary>
-    ''' Fills dgtacacs from the table picked by strradiustext, one row per server with index,
+    ''' Fills dgtacacs from the table picked by straaaservertype, one row per server with index,
     ''' address, port and Enabled/Disabled status.
     ''' </summary>
     Private Sub proctodisplay_tacacs_detailsongrid()
@@ -73,13 +73,13 @@ Partial Public Class frmwirelesssimulator
         Dim strtacacsserveripadd As String
         Dim blntacacsserverstatus As Boolean
         Dim strtblname As String = ""
-        ' strradiustext must be "tauth", "tacc" or "tauthor"; it alone picks the table that is
+        ' straaaservertype must be "tauth", "tacc" or "tauthor"; it alone picks the table that is
         ' read.
-        If strradiustext = "tauth" Then
+        If straaaservertype = "tauth" Then
             strtblname = "tbl_tacacsauthentication"
-        ElseIf strradiustext = "tacc" Then
+        ElseIf straaaservertype = "tacc" Then
             strtblname = "tbl_tacacsaccounting"
-        ElseIf strradiustext = "tauthor" Then
+        ElseIf straaaservertype = "tauthor" Then
             strtblname = "tbl_tacacsauthorization"
         End If
         cmd = New OleDbCommand("select * from " & strtblname, con)
@@ -137,11 +137,11 @@ Partial Public Class frmwirelesssimulator
     ''' "New" and reloads the grid so saved changes show.
     ''' </summary>
     Private Sub buttacacsback_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles buttacacsback.Click
-        If strradiustext = "tauth" Then
+        If straaaservertype = "tauth" Then
             lbltacacsdes.Text = "TACACS+ Authentication Servers"
-        ElseIf strradiustext = "tacc" Then
+        ElseIf straaaservertype = "tacc" Then
             lbltacacsdes.Text = "TACACS+ Accounting Servers"
-        ElseIf strradiustext = "tauthor" Then
+        ElseIf straaaservertype = "tauthor" Then
             lbltacacsdes.Text = "TACACS+ Authorization Servers"
         End If
         paneltacacsnew.Visible = False
@@ -193,15 +193,15 @@ Partial Public Class frmwirelesssimulator
 
     ''' <summary>
     ''' Loads one stored server into the edit fields, keyed by serv_index in the table picked by
-    ''' strradiustext.
+    ''' straaaservertype.
     ''' </summary>
     Private Sub procto_fetch_tacacsserverdetails(ByVal intservind As Integer)
         Dim strtblname As String = ""
-        If strradiustext = "tauth" Then
+        If straaaservertype = "tauth" Then
             strtblname = "tbl_tacacsauthentication"
-        ElseIf strradiustext = "tacc" Then
+        ElseIf straaaservertype = "tacc" Then
             strtblname = "tbl_tacacsaccounting"
-        ElseIf strradiustext = "tauthor" Then
+        ElseIf straaaservertype = "tauthor" Then
             strtblname = "tbl_tacacsauthorization"
         End If
         ' The index is an Integer turned into text, so only digits go into the where clause.
@@ -233,11 +233,11 @@ Partial Public Class frmwirelesssimulator
 
 
     Private Sub proctodisptacacstextineditmode()
-        If strradiustext = "tauth" Then
+        If straaaservertype = "tauth" Then
             lbltacacsdes.Text = "TACACS+ Authentication Servers > Edit"
-        ElseIf strradiustext = "tacc" Then
+        ElseIf straaaservertype = "tacc" Then
             lbltacacsdes.Text = "TACACS+ Accounting Servers > Edit"
-        ElseIf strradiustext = "tauthor" Then
+        ElseIf straaaservertype = "tauthor" Then
             lbltacacsdes.Text = "TACACS+ Authorization Servers > Edit"
         End If
 

@@ -18,7 +18,7 @@ Partial Public Class frmwirelesssimulator
         Dim parenttext As String = ""
         ' Cleared on every click so that a value left by an earlier RADIUS, LDAP or TACACS+ click
         ' does not carry over; only those branches set it again.
-        strradiustext = ""
+        straaaservertype = ""
         ' A right-click does not select a TreeView node by default, so the clicked node is
         ' selected here for every mouse button.
         treDevices.SelectedNode = e.Node
@@ -45,18 +45,18 @@ Partial Public Class frmwirelesssimulator
         ElseIf strtext = "Profiles" And parenttext = "QoS" Then
             procto_visinvisible_qoscontrols()
         ElseIf strtext = "Authentication" And parenttext = "RADIUS" Then
-            strradiustext = "auth"
+            straaaservertype = "auth"
             procto_enable_radius_server_controls()
         ElseIf strtext = "Accounting" And parenttext = "RADIUS" Then
-            ' Here the procedure runs before strradiustext is assigned, so during the call it
+            ' Here the procedure runs before straaaservertype is assigned, so during the call it
             ' still holds the empty value from the reset above.
             procto_enable_radius_serveracc_controls()
-            strradiustext = "acc"
+            straaaservertype = "acc"
         ElseIf strtext = "LDAP" And parenttext = "AAA" Then
-            ' As with Accounting, the LDAP procedure runs while strradiustext is still empty;
+            ' As with Accounting, the LDAP procedure runs while straaaservertype is still empty;
             ' "ldap" is only set once it returns.
             procto_enable_ldap_controls()
-            strradiustext = "ldap"
+            straaaservertype = "ldap"
         ElseIf strtext = "All APs" And parenttext = "Access Points" Then
             procto_fetch_accesspoints_nodes()
         ElseIf strtext = "Timers" Then
@@ -88,15 +88,15 @@ Partial Public Class frmwirelesssimulator
         ElseIf strtext = "Fallback" And parenttext = "RADIUS" Then
             procto_enable_webloginpage("fallback")
         ElseIf strtext = "Authentication" And parenttext = "TACACS+" Then
-            strradiustext = "tauth"
+            straaaservertype = "tauth"
             proctoenable_tacacscontrols()
         ElseIf strtext = "Accounting" And parenttext = "TACACS+" Then
-            strradiustext = "tacc"
+            straaaservertype = "tacc"
             ' The three TACACS+ nodes share one procedure, which can only tell them apart by
-            ' strradiustext, so the value must be assigned before the call.
+            ' straaaservertype, so the value must be assigned before the call.
             proctoenable_tacacscontrols()
         ElseIf strtext = "Authorization" And parenttext = "TACACS+" Then
-            strradiustext = "tauthor"
+            straaaservertype = "tauthor"
             proctoenable_tacacscontrols()
         ElseIf parenttext = "AAA" And strtext = "MAC Filtering" Then
             proctoenable_macfiltering()

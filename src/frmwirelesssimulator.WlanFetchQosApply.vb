@@ -734,14 +734,14 @@ Partial Public Class frmwirelesssimulator
         Dim intmax As Integer
         Dim strtable As String = ""
         intmax = 0
-        If strradiustext = "auth" Then
+        If straaaservertype = "auth" Then
             strtable = "tbl_radiusauthentication"
-        ElseIf strradiustext = "acc" Then
+        ElseIf straaaservertype = "acc" Then
             strtable = "tbl_radiusaccounting"
-        ElseIf strradiustext = "ldap" Then
+        ElseIf straaaservertype = "ldap" Then
             strtable = "tbl_ldap"
         End If
-        ' The maximum is taken over the whole table, not just the current qid. strradiustext must
+        ' The maximum is taken over the whole table, not just the current qid. straaaservertype must
         ' be "auth", "acc" or "ldap" to name a table.
         objcmd = New OleDbCommand("select max(serv_index) from " & strtable, con)
         objdr = objcmd.ExecuteReader

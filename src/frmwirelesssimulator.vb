@@ -76,7 +76,7 @@ Partial Public Class frmwirelesssimulator
     ''' Trim on one before it is assigned throws NullReferenceException.
     ''' </summary>
     Dim strwlanmode As String
-    Dim strradiustext As String
+    Dim straaaservertype As String
 
     ''' <summary>
     ''' A class-level Const without an access modifier is Private. Its value is substituted at each
