@@ -145,11 +145,11 @@ Partial Public Class frmwirelesssimulator
 
         With tmprootmonitor_stats.Nodes
             '/ Statistics child view
-            Dim tmpcdpchild1 As TreeNode = .Add("Controller")
-            Dim tmpcdpchild2 As TreeNode = .Add("AP Join")
-            Dim tmpcdpchild3 As TreeNode = .Add("Ports")
-            Dim tmpcdpchild4 As TreeNode = .Add("Radius Servers")
-            Dim tmpcdpchild5 As TreeNode = .Add("Mobility Statistics")
+            Dim tmpstatschild1 As TreeNode = .Add("Controller")
+            Dim tmpstatschild2 As TreeNode = .Add("AP Join")
+            Dim tmpstatschild3 As TreeNode = .Add("Ports")
+            Dim tmpstatschild4 As TreeNode = .Add("Radius Servers")
+            Dim tmpstatschild5 As TreeNode = .Add("Mobility Statistics")
 
         End With
 
@@ -164,12 +164,12 @@ Partial Public Class frmwirelesssimulator
 
         '/ Tree view rogies
         With tmprootmonitor_rogues.Nodes
-            Dim tmpcdpchild1 As TreeNode = .Add("Friendly APs")
-            Dim tmpcdpchild2 As TreeNode = .Add("Malicious APs")
-            Dim tmpcdpchild3 As TreeNode = .Add("Unclassified APs")
-            Dim tmpcdpchild4 As TreeNode = .Add("Rogue clients")
-            Dim tmpcdpchild5 As TreeNode = .Add("Adhoc Rogues")
-            Dim tmpcdpchild6 As TreeNode = .Add("Rogue AP ignore list")
+            Dim tmproguechild1 As TreeNode = .Add("Friendly APs")
+            Dim tmproguechild2 As TreeNode = .Add("Malicious APs")
+            Dim tmproguechild3 As TreeNode = .Add("Unclassified APs")
+            Dim tmproguechild4 As TreeNode = .Add("Rogue clients")
+            Dim tmproguechild5 As TreeNode = .Add("Adhoc Rogues")
+            Dim tmproguechild6 As TreeNode = .Add("Rogue AP ignore list")
         End With
 
 
@@ -772,7 +772,7 @@ Partial Public Class frmwirelesssimulator
         lblcontrollergeneral.Text = "General"
 
         '/ Visible the general controller controls
-        procto_visible_controlercontrols()
+        procto_visible_controllercontrols()
         dgcontrollerinterface.Visible = False
         ButcontrollerBack.Visible = False
         butcontrollerapply.Visible = False
@@ -805,7 +805,7 @@ Partial Public Class frmwirelesssimulator
         txtarptimeout.Text = "300"
 
     End Sub
-    Private Sub procto_visible_controlercontrols()
+    Private Sub procto_visible_controllercontrols()
         lblcontrollername.Visible = True
         txtcontrollernmae.Visible = True
         lblflowcontrolmode.Visible = True

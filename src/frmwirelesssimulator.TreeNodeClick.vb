@@ -373,7 +373,7 @@ Partial Public Class frmwirelesssimulator
         panelcontroller.Dock = DockStyle.Fill
         panelcontroller.AutoScroll = True
         lblcontrollergeneral.Text = "General"
-        procto_visible_controlercontrols()
+        procto_visible_controllercontrols()
         ' panelcontroller is also used by the Interfaces view, so its grid and buttons are hidden
         ' for the General page.
         dgcontrollerinterface.Visible = False
