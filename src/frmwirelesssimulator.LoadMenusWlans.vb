@@ -162,7 +162,7 @@ Partial Public Class frmwirelesssimulator
 
         End With
 
-        '/ Tree view rogies
+        '/ Tree view rogues
         With tmprootmonitor_rogues.Nodes
             Dim tmproguechild1 As TreeNode = .Add("Friendly APs")
             Dim tmproguechild2 As TreeNode = .Add("Malicious APs")
