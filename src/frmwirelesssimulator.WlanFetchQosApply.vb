@@ -3,7 +3,6 @@ Imports System.IO.StringReader
 Imports System.Drawing.Color
 Imports System.Drawing.Graphics
 Imports System.Drawing.Drawing2D
-Imports Support
 Partial Public Class frmwirelesssimulator
     Inherits System.Windows.Forms.Form
 
@@ -17,8 +16,6 @@ Partial Public Class frmwirelesssimulator
         Dim blnwpa2policy As Boolean
         Dim blnmacfiltering As Boolean
         Dim strwpa2encrp As String = ""
-        Dim strprofilename As String
-        Dim strtempmacfilterstatus As String
         fill_wlan_interface_group()
         fill_radiusserver_details()
         ' The ? is bound by position, not by the parameter name, so exactly one parameter must be
@@ -179,8 +176,6 @@ Partial Public Class frmwirelesssimulator
         Dim blnwpa2policy As Boolean
         Dim blnmacfiltering As Boolean
         Dim strwpa2encrp As String = ""
-        Dim strprofilename As String
-        Dim strtempmacfilterstatus As String
         ' This is the AnsCor=yes row, used only when procto_fetch_wlandetails found no AnsCor=No
         ' row for the same profile.
         objcmd = New OleDbCommand("select * from tbl_wlans where wlanprofname=? and qid=" & (gcurqid) & " and userstatus=yes and AnsCor=yes", con)
@@ -770,13 +765,10 @@ Partial Public Class frmwirelesssimulator
     Private Sub display_radiusserver_detailsingrid()
         Dim objcmd As OleDbCommand
         Dim objdr As OleDbDataReader
-        Dim strnwuser As String
         Dim blnmngt As Boolean
         Dim strstatus As String = ""
         Dim intservindex As Integer
         Dim strsa As String
-        Dim intport As Integer
-        Dim stripsec As String
         Dim blnipsec As Boolean
         Dim blnnetworkuser As Boolean
         objcmd = New OleDbCommand("select * from tbl_radiusauthentication where qid=" & gcurqid & " and userstatus=yes", con)
