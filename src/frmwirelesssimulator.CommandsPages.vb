@@ -570,7 +570,7 @@ Partial Public Class frmwirelesssimulator
     Private Sub cbocommmonth_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles cbocommmonth.KeyPress
         ' Both branches mark the key handled, backspace (code 8) included, so no typed text
         ' reaches the box.
-        If Asc(e.KeyChar) = 8 Then
+        If Asc(e.KeyChar) = Keys.Back Then
             e.Handled = True
         Else
             e.Handled = True
@@ -584,7 +584,7 @@ Partial Public Class frmwirelesssimulator
         If e.KeyCode = Keys.Delete Then e.Handled = True
     End Sub
     Private Sub cbocommhour_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles cbocommhour.KeyPress
-        If Asc(e.KeyChar) = 8 Then
+        If Asc(e.KeyChar) = Keys.Back Then
             e.Handled = True
         Else
             e.Handled = True
@@ -598,7 +598,7 @@ Partial Public Class frmwirelesssimulator
         If e.KeyCode = Keys.Delete Then e.Handled = True
     End Sub
     Private Sub cbocommday_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles cbocommday.KeyPress
-        If Asc(e.KeyChar) = 8 Then
+        If Asc(e.KeyChar) = Keys.Back Then
             e.Handled = True
         Else
             e.Handled = True
@@ -859,7 +859,7 @@ Partial Public Class frmwirelesssimulator
         If e.KeyCode = Keys.Delete Then e.Handled = True
     End Sub
     Private Sub cbobaudrate_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles cbobaudrate.KeyPress
-        If Asc(e.KeyChar) = 8 Then
+        If Asc(e.KeyChar) = Keys.Back Then
             e.Handled = True
         Else
             e.Handled = True
